@@ -235,7 +235,7 @@ Partial Public Class Frm_find
         ' InStr returns 2 to 11 for a leading digit, so only digit input takes this branch. It
         ' replaces the address filter with a codeposti match. "$" gives 1, and empty text gives 1,
         ' so both fall through.
-        If InStr("$0123456789", Left(txt_advahed.Text, 1)) > 1 Then
+        If InStr("$0123456789", Microsoft.VisualBasic.Left(txt_advahed.Text, 1)) > 1 Then
             S_advahed = "and codeposti like '" & sqlText(txt_advahed.Text) & "'"
             sharikmobasher = False
         End If

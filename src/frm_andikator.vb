@@ -312,4 +312,28 @@ Public Class frm_andikator
             template = "a5.doc"
         End If
     End Sub
+
+    ''' <summary>
+    ''' Fills the letter's template (datapath\templates\template) with the letter. True leaves it
+    ''' open in Word; False prints it and quits Word.
+    ''' </summary>
+    Private Sub printdoc(ByVal show As Boolean)
+        Try
+            Word = New Microsoft.Office.Interop.Word.Application
+            Doc = Word.Documents.Open(datapath & "\templates\" & template)
+            wordreplace(Doc, "id", lab_id.Text, "date", lab_date.Text, "shomare", txt_shomare.Text, "tarikh", txt_tarikh.Text, "saheb", txt_saheb.Text, _
+                        "mozo", txt_mozo.Text, "matn", txt_matn.Text, "parvande", txt_parvande.Text)
+            If chk_pic.Checked And picname <> "" Then
+                If File.Exists(datapath & "\pics\" & picname & ".jpg") Then Doc.InlineShapes.AddPicture(datapath & "\pics\" & picname & ".jpg")
+            End If
+            If show Then
+                Word.Visible = True
+            Else
+                Doc.PrintOut()
+                Word.Quit(False)
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "خطا...!")
+        End Try
+    End Sub
 End Class

@@ -58,6 +58,8 @@ Public Class frm_base
       My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/moarefi.doc", datapath & "\templates\moarefi.doc", "", "", True, 100, True)
       My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/tahod.doc", datapath & "\templates\tahod.doc", "", "", True, 100, True)
       My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/sabege.doc", datapath & "\templates\sabege.doc", "", "", True, 100, True)
+      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/ejare.doc", datapath & "\templates\ejare.doc", "", "", True, 100, True)
+      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/fish.doc", datapath & "\templates\fish.doc", "", "", True, 100, True)
       If File.Exists(datapath & "\data.mdb") Then
       Else
         My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/data.empty", datapath & "\data.mdb", "", "", True, 100, False)

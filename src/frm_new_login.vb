@@ -114,7 +114,7 @@ Public Class frm_new_login
                     Return
                 End If
                 If msgurl <> "" Then
-                    If Right(msgurl, 1) = "0" Then
+                    If Microsoft.VisualBasic.Right(msgurl, 1) = "0" Then
                         MessageBox.Show("مدت زمان بهره برداری از نرم افزار به پایان رسیده است" & vbCrLf & "لطفا نسبت به شارژ و تمدید حساب خود اقدام فرمایید", "", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign)
                     End If
                     Try
@@ -124,7 +124,7 @@ Public Class frm_new_login
                     Catch ex As Exception
                         MessageBox.Show(ex.Message, "Error Message", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
-                    If Right(msgurl, 1) = "0" Then Application.Exit()
+                    If Microsoft.VisualBasic.Right(msgurl, 1) = "0" Then Application.Exit()
                 End If
 
                 Try

@@ -92,4 +92,25 @@ Public Class frm_printfish
         Call printdoc(False)
     End Sub
 
+
+    ''' <summary>
+    ''' Fills the deposit slip template (datapath\templates\fish.doc). True leaves it open in Word;
+    ''' False prints it and quits Word.
+    ''' </summary>
+    Private Sub printdoc(ByVal show As Boolean)
+        Try
+            Word = New Microsoft.Office.Interop.Word.Application
+            Doc = Word.Documents.Open(datapath & "\templates\fish.doc")
+            wordreplace(Doc, "bank", cmb_bank.Text, "sahebhesab", cmb_hesab.Text, "hesab", txt_hesab.Text, "mablagh", txt_number.Text, "horof", lab_word.Text, _
+                        "nam", txt_nam.Text, "codemeli", txt_codemeli.Text, "advahed", txt_advahed.Text, "tel", txt_telvahed.Text, "codeposti", txt_codeposti.Text)
+            If show Then
+                Word.Visible = True
+            Else
+                Doc.PrintOut()
+                Word.Quit(False)
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "خطا...!")
+        End Try
+    End Sub
 End Class

@@ -527,4 +527,11 @@ Namespace lorlavo
             End Get
         End Property
     End Class
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.4084.0")>  _
+    Public Delegate Sub getUserInfoCompletedEventHandler(ByVal sender As Object, ByVal e As getUserInfoCompletedEventArgs)
+
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.4084.0")>  _
+    Public Delegate Sub ChengPassCompletedEventHandler(ByVal sender As Object, ByVal e As ChengPassCompletedEventArgs)
 End Namespace

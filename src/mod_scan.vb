@@ -1,0 +1,50 @@
+Imports System.Drawing.Imaging
+Module mod_scan
+    ''' <summary>
+    ''' Lets the user pick the TWAIN source that later scans use.
+    ''' </summary>
+    Public Sub selectscaner(ByVal hwnd As String)
+        TWAIN_SelectImageSource(CInt(hwnd))
+    End Sub
+
+    ''' <summary>
+    ''' Acquires one page from the selected scanner and saves it at path as a JPEG of the given
+    ''' resolution (dpi) and quality (0-100).
+    ''' </summary>
+    Public Sub scan(ByVal path As String, ByVal resolution As Integer, ByVal quality As Integer)
+        Dim temp As String = IO.Path.GetTempFileName() & ".bmp"
+        Try
+            If TWAIN_AcquireToFilename(0, temp) <> 0 Then Throw New Exception("تصویری از اسکنر دریافت نشد")
+            ResizePhoto(temp, path, resolution, quality)
+        Finally
+            If IO.File.Exists(temp) Then IO.File.Delete(temp)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Saves the picture in source as a JPEG at dest: resampled so that its printed size stays the
+    ''' same at resolution dpi (pixels = pixels * resolution / source dpi), at the given quality.
+    ''' The source is read into memory first, so dest may be the same file; both files are closed
+    ''' on return.
+    ''' </summary>
+    Public Sub ResizePhoto(ByVal source As String, ByVal dest As String, ByVal resolution As Integer, ByVal quality As Integer)
+        Dim original As Image
+        Using ms As New IO.MemoryStream(IO.File.ReadAllBytes(source))
+            original = Image.FromStream(ms)
+            Dim w As Integer = Math.Max(1, CInt(Math.Round(original.Width * resolution / original.HorizontalResolution)))
+            Dim h As Integer = Math.Max(1, CInt(Math.Round(original.Height * resolution / original.VerticalResolution)))
+            Using pic As New Bitmap(w, h)
+                pic.SetResolution(resolution, resolution)
+                Using g As Graphics = Graphics.FromImage(pic)
+                    g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+                    g.DrawImage(original, 0, 0, w, h)
+                End Using
+                original.Dispose()
+                Dim jpeg As ImageCodecInfo = ImageCodecInfo.GetImageEncoders().First(Function(c) c.FormatID = ImageFormat.Jpeg.Guid)
+                Dim params As New EncoderParameters(1)
+                params.Param(0) = New EncoderParameter(Encoder.Quality, CLng(quality))
+                pic.Save(dest, jpeg, params)
+            End Using
+        End Using
+    End Sub
+End Module
