@@ -1,19 +1,23 @@
 Imports System.IO
 Imports System.Threading
+Imports System.Reflection
 Imports System.Runtime.ExceptionServices
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
 ''' Runs test code on one WinForms thread, closes message boxes as they open (recording their
-''' text and answering them with the next queued answer, else OK/Yes), and waits for workers.
+''' text and answering them with the next queued answer, else OK/Yes), answers file and folder
+''' dialogs with the next queued path (else Cancel), and waits for workers.
 ''' </summary>
 Public Module Ui
     Private uiThread As Thread
     Private host As Control
     Private ReadOnly ready As New ManualResetEvent(False)
+    Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
     Public ReadOnly Messages As New List(Of String)
     Public ReadOnly Answers As New Queue(Of DialogResult)
+    Public ReadOnly Files As New Queue(Of String)
 
     Private Sub Start()
         If uiThread IsNot Nothing Then Return
@@ -68,12 +72,32 @@ Public Module Ui
 
     Private Sub CloseBoxes(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If f.GetType().Name <> "MessageBoxForm" OrElse Not f.Visible Then Continue For
-            Dim field = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If Not f.Visible Then Continue For
+            If f.GetType().Name = "DialogForm" Then ChooseFile(f)
+            If f.GetType().Name <> "MessageBoxForm" Then Continue For
+            Dim field = f.GetType().GetField("msgbox_text", Hidden)
             Messages.Add(If(field Is Nothing, f.Text, CStr(field.GetValue(f))))
-            Dim answer = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
-            f.DialogResult = answer
+            Dim yesNo = f.Controls.OfType(Of Button)().Any(Function(b) b.Text.Replace("&", "") = "Yes")
+            f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), If(yesNo, DialogResult.Yes, DialogResult.OK))
             f.Close()
         Next
+    End Sub
+
+    ' The file or folder dialog takes the queued path as the one the user chose.
+    Private Sub ChooseFile(ByVal f As Form)
+        Dim owner = f.GetType().GetField("owner", Hidden).GetValue(f)
+        If Files.Count = 0 Then
+            f.DialogResult = DialogResult.Cancel
+            f.Close()
+        ElseIf TypeOf owner Is FolderBrowserDialog Then
+            owner.GetType().GetField("selectedPath", Hidden).SetValue(owner, Files.Dequeue())
+            f.DialogResult = DialogResult.OK
+            f.Close()
+        Else
+            GetType(FileDialog).GetField("fileNames", Hidden).SetValue(owner, New String() {Files.Dequeue()})
+            GetType(FileDialog).GetField("disable_form_closed_event", Hidden).SetValue(owner, True)
+            f.DialogResult = DialogResult.OK
+            f.Close()
+        End If
     End Sub
 End Module

@@ -1,7 +1,7 @@
 ' Stand-in for the Jet 4.0 OLE DB provider (System.Data.OleDb), handing on to SQLite through
 ' Mono.Data.Sqlite; the Jet database password is ignored. This file turns the Jet SQL the program
 ' sends into SQLite SQL: positional ? and @name parameters, SELECT TOP n, order-free BETWEEN,
-' @@IDENTITY, double-quoted strings, and Jet DDL types (COUNTER, IDENTITY(seed,inc), memo, bit...).
+' @@IDENTITY, and Jet DDL types (COUNTER, IDENTITY(seed,inc), memo, bit...).
 Option Strict On
 Option Explicit On
 Imports System
@@ -172,7 +172,8 @@ Namespace Global.System.Data.OleDb
       Return (nm & " " & ty & rest).Trim() & " CHECK (typeof(" & nm & ") IN ('integer','real','null'))"
     End Function
 
-    ' ---- tokens: whitespace, strings, [names], `names`, words, numbers, parameters, operators
+    ' Tokens: whitespace (and -- comments), 'strings', "names", [names], `names`, words, numbers,
+    ' parameters, operators.
     Private Shared Function Tokens(s As String) As List(Of String)
       Dim r As New List(Of String), i As Integer = 0
       While i < s.Length
@@ -182,9 +183,6 @@ Namespace Global.System.Data.OleDb
         ElseIf c = "-"c AndAlso j < s.Length AndAlso s(j) = "-"c Then
           j = s.IndexOf(ChrW(10), i) : If j < 0 Then j = s.Length
           r.Add(" ") : i = j : Continue While
-        ElseIf c = "/"c AndAlso j < s.Length AndAlso s(j) = "*"c Then
-          j = s.IndexOf("*/", i + 2) : j = If(j < 0, s.Length, j + 2)
-          r.Add(" ") : i = j : Continue While
         ElseIf c = "'"c OrElse c = """"c OrElse c = "`"c OrElse c = "["c Then
           Dim e As Char = If(c = "["c, "]"c, c)
           Do
@@ -193,10 +191,6 @@ Namespace Global.System.Data.OleDb
             If c = "["c OrElse j >= s.Length OrElse s(j) <> e Then Exit Do
             j += 1 ' doubled quote inside the literal
           Loop
-          If c = """"c AndAlso j - i >= 2 AndAlso s(j - 1) = """"c Then ' Jet "text" is a string
-            r.Add("'" & s.Substring(i + 1, j - i - 2).Replace("""""", """").Replace("'", "''") & "'")
-            i = j : Continue While
-          End If
         ElseIf c = "@"c OrElse c = "_"c OrElse Char.IsLetterOrDigit(c) Then
           While j < s.Length AndAlso (Char.IsLetterOrDigit(s(j)) OrElse s(j) = "_"c OrElse s(j) = "@"c OrElse (Char.IsDigit(c) AndAlso s(j) = "."c))
             j += 1

@@ -24,25 +24,25 @@ Namespace Global.System.Data.OleDb
     End Sub
 
     ' SQLite's error as Jet would word it.
-    Private Shared ReadOnly Map As String()() = {
-      New String() {"^no such table: (?:\w+\.)?(.*)$", "The Microsoft Jet database engine cannot find the input table or query '$1'."},
-      New String() {"^no such column: ", "No value given for one or more required parameters."},
-      New String() {"^table (\S+) has no column named (.*)$", "The INSERT INTO statement contains the following unknown field name: '$2'."},
-      New String() {"^table (\S+) already exists", "Table '$1' already exists."},
-      New String() {"^CHECK constraint failed", "Data type mismatch in criteria expression."},
-      New String() {"^datatype mismatch", "Data type mismatch in criteria expression."},
-      New String() {"^NOT NULL constraint failed: (.*)$", "The field '$1' cannot contain a Null value because the Required property for this field is set to True."},
-      New String() {"^UNIQUE constraint failed", "The changes you requested to the table were not successful because they would create duplicate values in the index, primary key, or relationship."},
-      New String() {"^database is locked", "Could not update; currently locked."},
-      New String() {"syntax error", "Syntax error in SQL statement ($0)."}}
+    Private Shared ReadOnly Map As String() = {
+      "^no such table: (?:\w+\.)?(.*)$", "The Microsoft Jet database engine cannot find the input table or query '$1'.",
+      "^no such column: ", "No value given for one or more required parameters.",
+      "^table (\S+) has no column named (.*)$", "The INSERT INTO statement contains the following unknown field name: '$2'.",
+      "^table (\S+) already exists", "Table '$1' already exists.",
+      "^CHECK constraint failed", "Data type mismatch in criteria expression.",
+      "^datatype mismatch", "Data type mismatch in criteria expression.",
+      "^NOT NULL constraint failed: (.*)$", "The field '$1' cannot contain a Null value because the Required property for this field is set to True.",
+      "^UNIQUE constraint failed", "The changes you requested to the table were not successful because they would create duplicate values in the index, primary key, or relationship.",
+      "^database is locked", "Could not update; currently locked.",
+      "syntax error", "Syntax error in SQL statement ($0)."}
 
     Friend Shared Function From(ex As Exception) As Exception
       If Not TypeOf ex Is SqliteException Then Return ex
       Dim m As String = ex.Message, nl As Integer = m.IndexOf(ChrW(10))
       If nl >= 0 Then m = m.Substring(nl + 1).Trim()
-      For Each p As String() In Map
-        Dim g As Match = Regex.Match(m, p(0))
-        If g.Success Then Return New OleDbException(g.Result(p(1)), ex)
+      For i As Integer = 0 To Map.Length - 1 Step 2
+        Dim g As Match = Regex.Match(m, Map(i))
+        If g.Success Then Return New OleDbException(g.Result(Map(i + 1)), ex)
       Next
       Return New OleDbException(m, ex)
     End Function
@@ -69,7 +69,6 @@ Namespace Global.System.Data.OleDb
         Return _cs
       End Get
       Set(value As String)
-        If _sq IsNot Nothing Then Throw New InvalidOperationException("Not allowed to change the 'ConnectionString' property. The connection's current state is open.")
         _cs = If(value, "")
       End Set
     End Property
@@ -107,13 +106,13 @@ Namespace Global.System.Data.OleDb
     ' The SQLite connection of an open connection (used by the commands).
     Friend ReadOnly Property Sqlite As SqliteConnection
       Get
-        If _sq Is Nothing Then Throw New InvalidOperationException("The connection's current state is closed; it must be open.")
+        If _sq Is Nothing Then Throw New InvalidOperationException("The connection's current state is Closed.")
         Return _sq
       End Get
     End Property
 
     Public Overrides Sub Open()
-      If _sq IsNot Nothing Then Throw New InvalidOperationException("The connection was not closed. The connection's current state is open.")
+      If _sq IsNot Nothing Then Throw New InvalidOperationException("The connection was not closed. The connection's current state is Open.")
       If _cs.Trim() = "" Then Throw New InvalidOperationException("The ConnectionString property has not been initialized.")
       Dim src As String = Prop("Data Source"), path As String = Resolve(src)
       If path Is Nothing Then Throw New OleDbException("Could not find file '" & src & "'.")
@@ -233,7 +232,6 @@ Namespace Global.System.Data.OleDb
     Inherits DbCommand
     Private _conn As OleDbConnection
     Private ReadOnly _params As New OleDbParameterCollection()
-    Private _text As String = ""
 
     Public Sub New()
     End Sub
@@ -245,14 +243,7 @@ Namespace Global.System.Data.OleDb
       _conn = connection
     End Sub
 
-    Public Overrides Property CommandText As String
-      Get
-        Return _text
-      End Get
-      Set(value As String)
-        _text = If(value, "")
-      End Set
-    End Property
+    Public Overrides Property CommandText As String = ""
     Public Overrides Property CommandTimeout As Integer = 30
     Public Overrides Property CommandType As CommandType = CommandType.Text
     Public Overrides Property DesignTimeVisible As Boolean = True
@@ -296,21 +287,20 @@ Namespace Global.System.Data.OleDb
     ' Translates CommandText and binds the parameters by position.
     Private Function Bind(what As String, ByRef t As JetSql) As SqliteCommand
       If _conn Is Nothing Then Throw New InvalidOperationException(what & ": Connection property has not been initialized.")
-      If _conn.State <> ConnectionState.Open Then Throw New InvalidOperationException(what & " requires an open and available Connection. The connection's current state is closed.")
-      t = JetSql.Translate(_text)
+      If _conn.State <> ConnectionState.Open Then Throw New InvalidOperationException(what & " requires an open and available Connection. The connection's current state is Closed.")
+      t = JetSql.Translate(CommandText)
       If t.AddTable IsNot Nothing Then
-        Dim has As Boolean = False, found As Boolean = False
+        Dim has As Long, found As Long
         Using k As SqliteCommand = _conn.Sqlite.CreateCommand()
-          k.CommandText = "PRAGMA table_info('" & t.AddTable.Replace("'", "''") & "')"
+          k.CommandText = "SELECT count(*), count(CASE WHEN name = @c COLLATE NOCASE THEN 1 END) FROM pragma_table_info(@t)"
+          k.Parameters.AddWithValue("@c", t.AddColumn)
+          k.Parameters.AddWithValue("@t", t.AddTable)
           Using r As SqliteDataReader = k.ExecuteReader()
-            While r.Read()
-              has = True
-              If String.Equals(Convert.ToString(r.GetValue(1)), t.AddColumn, StringComparison.OrdinalIgnoreCase) Then found = True
-            End While
+            r.Read() : has = r.GetInt64(0) : found = r.GetInt64(1)
           End Using
         End Using
-        If Not has Then Throw New OleDbException("The Microsoft Jet database engine cannot find the input table or query '" & t.AddTable & "'.")
-        If found Then Throw New OleDbException("Field '" & t.AddColumn & "' already exists in table '" & t.AddTable & "'.")
+        If has = 0 Then Throw New OleDbException("The Microsoft Jet database engine cannot find the input table or query '" & t.AddTable & "'.")
+        If found > 0 Then Throw New OleDbException("Field '" & t.AddColumn & "' already exists in table '" & t.AddTable & "'.")
       End If
       If t.Refuse IsNot Nothing Then Throw New OleDbException(t.Refuse)
       If t.ParamCount > _params.Count Then Throw New OleDbException("No value given for one or more required parameters.")
