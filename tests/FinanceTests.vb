@@ -1,12 +1,11 @@
 Imports System.Reflection
 
 ''' <summary>Opening windows from Frm_Main's menus and calling a form's own private handlers.</summary>
-Public Module MenuUi
-    ''' <summary>Clicks a main-window menu item and returns the newest open form of type T.</summary>
-    Public Function OpenFromMenu(Of T As Form)(ByVal item As Func(Of Frm_Main, ToolStripMenuItem)) As T
+Public NotInheritable Class MenuWindows
+    ''' <summary>Clicks a main-window menu item (the main window itself stays unshown, so its Load
+    ''' is left to the tests of the main window) and returns the newest open form of type T.</summary>
+    Public Shared Function OpenFromMenu(Of T As Form)(ByVal item As Func(Of Frm_Main, ToolStripMenuItem)) As T
         Dim m = Global.lorlavo.My.MyProject.Forms.Frm_Main
-        m.Show()
-        Ui.Pump(100)
         Ui.Messages.Clear()
         item(m).PerformClick()
         Ui.Pump(100)
@@ -14,24 +13,24 @@ Public Module MenuUi
     End Function
 
     ''' <summary>Closes the form and hides the main window (never closed: its FormClosed ends the run).</summary>
-    Public Sub Done(ByVal f As Form)
+    Public Shared Sub Done(ByVal f As Form)
         If f IsNot Nothing Then f.Close()
         Global.lorlavo.My.MyProject.Forms.Frm_Main.Hide()
     End Sub
 
     ''' <summary>Runs a form's private event handler, as the user's double-click or focus change does.</summary>
-    Public Sub Fire(ByVal f As Form, ByVal handler As String, ByVal sender As Object, ByVal e As EventArgs)
+    Public Shared Sub Fire(ByVal f As Form, ByVal handler As String, ByVal sender As Object, ByVal e As EventArgs)
         f.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {sender, e})
     End Sub
 
-    Public Function DoubleClick() As MouseEventArgs
+    Public Shared Function DoubleClick() As MouseEventArgs
         Return New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)
     End Function
 
-    Public Function Column(ByVal list As ListView, ByVal index As Integer) As String()
+    Public Shared Function Column(ByVal list As ListView, ByVal index As Integer) As String()
         Return list.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(index).Text).ToArray()
     End Function
-End Module
+End Class
 
 Public Class FinanceTests
     ' J38: the deposit slip writes the amount in words, finds the depositor by file number and
@@ -42,7 +41,7 @@ Public Class FinanceTests
         AddMember(2001, "nam", "مریم", "namkha", "احمدی", "codemeli", "0012345678", "advahed", "خیابان آزادی", "pevahed", "12", "telvahed", "02155555555", "codeposti", "1234567890")
         Ui.Run(Sub()
                    Ui.Messages.Clear()
-                   Dim f = OpenFromMenu(Of frm_printfish)(Function(m) m.mno_printfish)
+                   Dim f = MenuWindows.OpenFromMenu(Of frm_printfish)(Function(m) m.mno_printfish)
                    Assert.Equal(ethesab, f.txt_hesab.Text)
                    f.cmb_hesab.SelectedIndex = 2
                    Assert.Equal("0102073629006", f.txt_hesab.Text)
@@ -54,7 +53,7 @@ Public Class FinanceTests
                    f.txt_id.Text = "200"
                    Assert.Equal("", f.txt_nam.Text & f.txt_codemeli.Text & f.txt_advahed.Text & f.txt_telvahed.Text & f.txt_codeposti.Text)
                    Assert.Empty(Ui.Messages)
-                   Done(f)
+                   MenuWindows.Done(f)
                End Sub)
     End Sub
 
@@ -64,7 +63,7 @@ Public Class FinanceTests
     Public Sub AmountWordsFollowTheGroupRule()
         Login()
         Ui.Run(Sub()
-                   Dim f = OpenFromMenu(Of frm_printfish)(Function(m) m.mno_printfish)
+                   Dim f = MenuWindows.OpenFromMenu(Of frm_printfish)(Function(m) m.mno_printfish)
                    Dim words = Function(s As String)
                                    f.txt_number.Text = s
                                    Return f.lab_word.Text
@@ -75,7 +74,7 @@ Public Class FinanceTests
                    Assert.Equal("دو میلیون و بیست و یک", words("2000021"))
                    Assert.Equal("سه میلیارد و چهارصد میلیون و دوازده هزار", words("3400012000"))
                    Assert.Equal("صفر", words(""))
-                   Done(f)
+                   MenuWindows.Done(f)
                End Sub)
     End Sub
 
@@ -92,13 +91,13 @@ Public Class FinanceTests
         SeedLedger()
         Ui.Run(Sub()
                    Ui.Messages.Clear()
-                   Dim f = OpenFromMenu(Of frm_hesabaza)(Function(m) m.mno_hesabaza)
+                   Dim f = MenuWindows.OpenFromMenu(Of frm_hesabaza)(Function(m) m.mno_hesabaza)
                    f.cmb_count.Text = "2"
                    f.btn_serch.PerformClick()
-                   Assert.Equal({"1403/05/10", "1403/03/10"}, Column(f.list_ghesab, 1))
+                   Assert.Equal({"1403/05/10", "1403/03/10"}, MenuWindows.Column(f.list_ghesab, 1))
                    Assert.Equal("250", f.txt_bedehi.Text)
                    Assert.Empty(Ui.Messages)
-                   Done(f)
+                   MenuWindows.Done(f)
                End Sub)
     End Sub
 
@@ -110,7 +109,7 @@ Public Class FinanceTests
         SeedLedger()
         Ui.Run(Sub()
                    Ui.Messages.Clear()
-                   Dim f = OpenFromMenu(Of frm_hesabaza)(Function(m) m.mno_hesabaza)
+                   Dim f = MenuWindows.OpenFromMenu(Of frm_hesabaza)(Function(m) m.mno_hesabaza)
                    f.opt_all.Checked = True
                    f.cmb_count.Text = "0"
                    f.btn_serch.PerformClick()
@@ -120,10 +119,10 @@ Public Class FinanceTests
                    f.txt_tarikh1.Text = "1403/02/01"
                    f.txt_tarikh2.Text = "1403/04/30"
                    f.btn_serch.PerformClick()
-                   Assert.Equal({"1403/04/10", "1403/03/10", "1403/02/10"}, Column(f.list_ghesab, 1))
+                   Assert.Equal({"1403/04/10", "1403/03/10", "1403/02/10"}, MenuWindows.Column(f.list_ghesab, 1))
                    Assert.Equal("500", f.txt_bedehi.Text)
                    Assert.Empty(Ui.Messages)
-                   Done(f)
+                   MenuWindows.Done(f)
                End Sub)
     End Sub
 
@@ -160,7 +159,7 @@ Public Class FinanceTests
         SeedFeeMembers()
         Ui.Run(Sub()
                    Ui.Messages.Clear()
-                   Dim f = OpenFromMenu(Of frm_grouphesab)(Function(m) m.mno_grouphesab)
+                   Dim f = MenuWindows.OpenFromMenu(Of frm_grouphesab)(Function(m) m.mno_grouphesab)
                    Assert.Equal("حق عضویت سال " & Shamsi().Substring(0, 4), f.txt_sharh.Text)
                    PickFee(f)
                    Assert.Equal("101010", f.lab_isic.Text)
@@ -169,13 +168,13 @@ Public Class FinanceTests
                    Assert.Equal("عملیات ذخیره سازی اطلاعات با موفقیت به پایان رسید", Ui.Messages.Last())
                    Assert.Equal(2, f.ProgressBar1.Value)
                    Assert.True(f.btn_save.Enabled)
-                   Dim rows = Env.Sql("SELECT code,name,sharh,bedehkar,[user] FROM hesabaza WHERE sharh=? ORDER BY code", f.txt_sharh.Text)
-                   Assert.Equal({"3001|علی یکم|1000|tester", "3002|رضا دوم|1000|tester"},
-                                rows.Rows.Cast(Of DataRow)().Select(Function(r) r("code") & "|" & r("name") & "|" & r("bedehkar") & "|" & r("user")).ToArray())
+                   Dim rows = Env.Sql("SELECT code,name,bedehkar,[user],[date] FROM hesabaza WHERE sharh=? ORDER BY code", f.txt_sharh.Text)
+                   Assert.Equal({"3001|علی یکم|1000|tester|" & Shamsi(), "3002|رضا دوم|1000|tester|" & Shamsi()},
+                                rows.Rows.Cast(Of DataRow)().Select(Function(r) r("code") & "|" & r("name") & "|" & r("bedehkar") & "|" & r("user") & "|" & r("date")).ToArray())
                    Dim bal = Env.Sql("SELECT id,bedehkar FROM table1 ORDER BY id")
                    Assert.Equal({"3001:700", "3002:1000", "3003:", "3004:", "3005:"},
                                 bal.Rows.Cast(Of DataRow)().Select(Function(r) r("id") & ":" & r("bedehkar")).ToArray())
-                   Done(f)
+                   MenuWindows.Done(f)
                End Sub)
     End Sub
 
@@ -187,7 +186,7 @@ Public Class FinanceTests
         SeedFeeMembers()
         Ui.Run(Sub()
                    Ui.Messages.Clear()
-                   Dim f = OpenFromMenu(Of frm_grouphesab)(Function(m) m.mno_grouphesab)
+                   Dim f = MenuWindows.OpenFromMenu(Of frm_grouphesab)(Function(m) m.mno_grouphesab)
                    f.txt_sharh.Text = "x"
                    f.btn_save.PerformClick()
                    f.cmb_noepar.SelectedItem = "تولیدی"
@@ -207,7 +206,7 @@ Public Class FinanceTests
                    Post(f)
                    Assert.Equal(3, Ui.Messages.Count)
                    Assert.Equal(1, Env.Sql("SELECT * FROM hesabaza").Rows.Count)
-                   Done(f)
+                   MenuWindows.Done(f)
                End Sub)
     End Sub
 End Class
