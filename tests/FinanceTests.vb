@@ -132,6 +132,7 @@ Public Class FinanceTests
         AddMember(3001, "nam", "علی", "namkha", "یکم", "vazyat", "فعال", "noepar", "تولیدی", "daraje", "1", "codeshogl", "101010")
         AddMember(3002, "nam", "رضا", "namkha", "دوم", "vazyat", "فعال", "noepar", "توليدي", "daraje", "1", "codeshogl", "101010")
         AddMember(3003, "nam", "حسن", "namkha", "باطل", "vazyat", "باطل", "noepar", "تولیدی", "daraje", "1", "codeshogl", "101010")
+        AddMember(3006, "nam", "مهدی", "namkha", "حذف", "vazyat", "حذف", "noepar", "تولیدی", "daraje", "1", "codeshogl", "101010")
         AddMember(3004, "nam", "نادر", "namkha", "درجه", "vazyat", "فعال", "noepar", "تولیدی", "daraje", "2", "codeshogl", "101010")
         AddMember(3005, "nam", "کاوه", "namkha", "رسته", "vazyat", "فعال", "noepar", "تولیدی", "daraje", "1", "codeshogl", "202020")
         Env.Sql("INSERT INTO hesabaza (code,name,sharh,bedehkar,bestankar,[date]) VALUES (3001,'علی یکم','واریز',0,300,'1403/01/01')")
@@ -172,7 +173,7 @@ Public Class FinanceTests
                    Assert.Equal({"3001|علی یکم|1000|tester|" & Shamsi(), "3002|رضا دوم|1000|tester|" & Shamsi()},
                                 rows.Rows.Cast(Of DataRow)().Select(Function(r) r("code") & "|" & r("name") & "|" & r("bedehkar") & "|" & r("user") & "|" & r("date")).ToArray())
                    Dim bal = Env.Sql("SELECT id,bedehkar FROM table1 ORDER BY id")
-                   Assert.Equal({"3001:700", "3002:1000", "3003:", "3004:", "3005:"},
+                   Assert.Equal({"3001:700", "3002:1000", "3003:", "3004:", "3005:", "3006:"},
                                 bal.Rows.Cast(Of DataRow)().Select(Function(r) r("id") & ":" & r("bedehkar")).ToArray())
                    MenuWindows.Done(f)
                End Sub)
