@@ -60,6 +60,13 @@ Public Class frm_base
       My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/sabege.doc", datapath & "\templates\sabege.doc", "", "", True, 100, True)
       My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/ejare.doc", datapath & "\templates\ejare.doc", "", "", True, 100, True)
       My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/fish.doc", datapath & "\templates\fish.doc", "", "", True, 100, True)
+      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/form1.doc", datapath & "\templates\form1.doc", "", "", True, 100, True)
+      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/form2.doc", datapath & "\templates\form2.doc", "", "", True, 100, True)
+      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/form3.doc", datapath & "\templates\form3.doc", "", "", True, 100, True)
+      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/form4.doc", datapath & "\templates\form4.doc", "", "", True, 100, True)
+      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/form5.doc", datapath & "\templates\form5.doc", "", "", True, 100, True)
+      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/form6.doc", datapath & "\templates\form6.doc", "", "", True, 100, True)
+      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/driverpar.doc", datapath & "\templates\driverpar.doc", "", "", True, 100, True)
       If File.Exists(datapath & "\data.mdb") Then
       Else
         My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/data.empty", datapath & "\data.mdb", "", "", True, 100, False)

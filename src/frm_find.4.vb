@@ -84,6 +84,10 @@ Partial Public Class Frm_find
     Private Sub btn_print_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_print.Click
         On Error Resume Next
         Call serch()
+        ' serch only starts BackgroundWorker1; the rows are bound once it has filled dtable.
+        Do While BackgroundWorker1.IsBusy
+            Application.DoEvents()
+        Loop
 
         frm_report.ReportViewer1.LocalReport.ReportEmbeddedResource = "lorlavo.Report_1.rdlc"
 
