@@ -194,6 +194,61 @@ Public Class PrintTests
                End Sub)
     End Sub
 
+    ' J22 rules: an unpaid debt with "چاپ" ticked blocks the letter; the file's partners are named
+    ' after the holder in the body.
+    <Fact>
+    Public Sub LetterPresetBlockedByDebtAndNamesPartners()
+        Login()
+        AddMember(3003, "nam", "جواد", "namkha", "صالحی", "codemeli", "3333333333", "raste", "نانوایی", "bedehkar", 5000)
+        Env.Sql("INSERT INTO sharik (id, sex, nam, namkha, codemeli) VALUES (3003, 'خانم', 'لیلا', 'صالحی', '4444444444')")
+        Ui.Run(Sub()
+                   Ui.Messages.Clear()
+                   Dim f = OpenFile(3003)
+                   f.TabControl1.SelectedTab = f.Tab_print
+                   f.cmb_noename.SelectedIndex = 1
+                   f.btn_addname.PerformClick()
+                   Assert.Equal({"قبل از تسویه بدهی امکان چاپ وجود ندارد"}, Ui.Messages.ToArray())
+                   f.chk_bedehi.Checked = False
+                   ClickWithDialog(Of frm_andikator)(Sub() f.btn_addname.PerformClick(),
+                       Sub(d)
+                           Assert.Equal("شهرداری منطقه مربوطه", d.txt_saheb.Text)
+                           Assert.Contains("آقای جواد صالحی به کد ملی 3333333333 و خانم لیلا صالحی به کد ملی 4444444444 متقاضی", d.txt_matn.Text)
+                           Assert.Contains("در رسته نانوایی", d.txt_matn.Text)
+                           Assert.Equal("a5.doc", d.template)
+                       End Sub)
+                   Assert.Single(Ui.Messages)
+                   f.Close()
+               End Sub)
+    End Sub
+
+    ' J22: a preset of a partner's record (frm_shagelin) takes the partner's name and photo and the
+    ' file's trade.
+    <Fact>
+    Public Sub PartnerLetterPresetTakesTheFilesTrade()
+        Login()
+        AddMember(3004, "nam", "اکبر", "namkha", "رحیمی", "raste", "قنادی")
+        Env.Sql("INSERT INTO sharik (id, nam, namkha, codemeli) VALUES (3004, 'امید', 'رحیمی', '5555555555')")
+        Dim id0 = CInt(Env.Sql("SELECT id0 FROM sharik WHERE id = 3004").Rows(0)(0))
+        Ui.Run(Sub()
+                   Ui.Messages.Clear()
+                   Dim s As New frm_shagelin With {.id = 3004, .id0 = id0, .semat = 2}
+                   s.Show()
+                   s.open()
+                   s.TabControl1.SelectedTab = s.TabPage2
+                   s.cmb_noename.SelectedIndex = 4
+                   ClickWithDialog(Of frm_andikator)(Sub() s.btn_addname.PerformClick(),
+                       Sub(d)
+                           Assert.Equal("معرفی به آزمون", d.txt_mozo.Text)
+                           Assert.Contains("آقای امید رحیمی به کد ملی 5555555555 جهت آزمون در رسته قنادی", d.txt_matn.Text)
+                           Assert.Equal("a5.doc", d.template)
+                           Assert.Equal("5555555555", d.picname)
+                           Assert.Equal("3004", d.txt_parvande.Text)
+                       End Sub)
+                   Assert.Empty(Ui.Messages)
+                   s.Close()
+               End Sub)
+    End Sub
+
     ' J31: Frm_find's print shows the search's rows in the chosen report.
     <Fact>
     Public Sub FindPrintShowsTheSearchedFiles()
@@ -247,8 +302,8 @@ Public Class PrintTests
                End Sub)
     End Sub
 
-    ' J21: both arrears notices (A4, A5) take the nine parameters and show the notice text; a
-    ' parameter name the report does not declare is refused.
+    ' J21: both arrears notices (A4, A5) take the nine parameters and show the notice text, without
+    ' the head's name when it is unticked; a parameter name the report does not declare is refused.
     <Fact>
     Public Sub ArrearsNoticesShowTheTextAndUnknownParameterIsRefused()
         Login()
@@ -257,7 +312,9 @@ Public Class PrintTests
                    Ui.Messages.Clear()
                    Dim f = OpenFile(5002)
                    f.TabControl1.SelectedTab = f.Tab_mali
+                   Dim matn = f.txt_matnname.Text
                    f.txt_matnname.Text = "لطفا بدهی خود را پرداخت نمایید"
+                   f.chk_rais.Checked = False
                    Dim report = Global.lorlavo.My.MyProject.Forms.frm_report
                    For Each i In {1, 2}
                        f.cmb_rpt.SelectedIndex = i
@@ -265,10 +322,12 @@ Public Class PrintTests
                        Assert.Equal("lorlavo.Report_hesab" & (i + 1) & ".rdlc", report.ReportViewer1.LocalReport.ReportEmbeddedResource)
                        Assert.Contains("لطفا بدهی خود را پرداخت نمایید", report.ReportViewer1.Text)
                        Assert.Contains("مبلغ قابل پرداخت : 90000", report.ReportViewer1.Text)
+                       Assert.DoesNotContain(etrais, report.ReportViewer1.Text)
                    Next
                    Assert.Throws(Of LocalProcessingException)(Sub() report.ReportViewer1.LocalReport.SetParameters(New ReportParameter("mablagh", "1")))
                    Assert.Empty(Ui.Messages)
                    report.Close()
+                   f.txt_matnname.Text = matn : f.chk_rais.Checked = True ' closing keeps both in the registry
                    f.Close()
                End Sub)
     End Sub
