@@ -9,13 +9,15 @@ Imports Microsoft.Reporting.WinForms
 Public Class PrintTests
     Private Shared ReadOnly WordDir As String = Path.Combine(Path.GetTempPath(), "word")
 
-    ' The shipped templates in <datapath>\templates, as the download job leaves them; no earlier
-    ' Word output.
+    ' Every template the code names, fetched from the vendor stand-in into <datapath>\templates as
+    ' the download job fetches them; no earlier Word output.
     Private Shared Sub Templates()
         Directory.CreateDirectory(Path.Combine(datapath, "templates"))
-        For Each f In Directory.GetFiles(Path.Combine(Bin, "templates"))
-            File.Copy(f, Path.Combine(datapath, "templates", Path.GetFileName(f)), True)
-        Next
+        Using client As New Net.WebClient()
+            For Each name In {"a4", "a5", "a51", "tagaza", "moarefi", "tahod", "sabege", "ejare", "fish", "form1", "form2", "form3", "form4", "form5", "form6", "driverpar"}
+                client.DownloadFile("http://www.vendor.example/downloads/app/templates/" & name & ".doc", Path.Combine(datapath, "templates", name & ".doc"))
+            Next
+        End Using
         If Directory.Exists(WordDir) Then Directory.Delete(WordDir, True)
     End Sub
 
@@ -112,7 +114,7 @@ Public Class PrintTests
     End Sub
 
     ' J38: the slip carries the account, the amount in digits and words and the depositor found
-    ' by file number.
+    ' by file number; printed, or left open in Word.
     <Fact>
     Public Sub DepositSlipPrintsAmountInWordsAndDepositor()
         Login() : Templates()
@@ -132,6 +134,8 @@ Public Class PrintTests
                    Assert.Contains("نام واریز کننده: مریم احمدی", slip)
                    Assert.Contains("نشانی: خیابان امام پلاک 12", slip)
                    Assert.Contains("کد پستی: 5155555555", slip)
+                   f.btn_word.PerformClick()
+                   Assert.Contains("مبلغ به حروف: یک میلیون و دویست و پنجاه هزار", Docs("shown").Single())
                    Assert.Empty(Ui.Messages)
                    f.Close()
                End Sub)
