@@ -148,7 +148,7 @@ Partial Public Class Frm_find
 
 
         If cmb_noebimeh.Text <> "" Then
-            s_serial = "and noebimeh like '" & sqlText(cmb_noebimeh.Text) & "'"
+            s_serial = "and bimeh like '" & sqlText(cmb_noebimeh.Text) & "'"
             sharikmobasher = False
         End If
 
