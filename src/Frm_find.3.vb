@@ -97,6 +97,7 @@ Partial Public Class Frm_find
         s_par = ""
         s_emza = ""
         S_guid = ""
+        sharikmobasher = False
 
 
 
