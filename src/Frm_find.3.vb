@@ -488,6 +488,7 @@ Partial Public Class Frm_find
 
 
             If ListView1.Items.Count = 0 Then
+                exl = False
                 Exit Sub
             End If
             ListView1.Items(0).Selected = True

@@ -177,6 +177,7 @@ Public Class frm_findname
     Private Sub btn_excel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_excel.Click
         exl = True
         btn_serch_Click(sender, New System.EventArgs)
+        exl = False
     End Sub
     Sub loadexcel()
         If dtable.Rows.Count = 0 Then Exit Sub
