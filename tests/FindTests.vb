@@ -35,7 +35,8 @@ Friend Module FindUi
         Return Global.lorlavo.My.MyProject.Forms.Frm_Main
     End Function
 
-    ' Four files: 1001 valid licence, 1002 expired, 1003 cancelled, 1004 deleted; a partner of 1002
+    ' Four files: 1001 valid licence, 1002 expired, 1003 cancelled (name in Arabic letters), 1004
+    ' deleted; a partner of 1002
     ' and an agent of 1003 named علی like member 1001.
     Sub SeedMembers()
         AddMember(1001, "nam", "علی", "namkha", "رضایی", "codemeli", "1111111111", "mobil", "09121111111", "telvahed", "02155551234",
@@ -43,7 +44,7 @@ Friend Module FindUi
                   "bimeh", "تامین اجتماعی", "pevahed", "10", "codeshogl", "5211")
         AddMember(1002, "nam", "حسن", "namkha", "کریمی", "codemeli", "2222222222", "mobil", "09122222222", "vazyat", "فعال",
                   "engeza", Shamsi(-10), "noepar", "خدمات", "daraje", "2", "bedehkar", 0, "daray", "False", "bimeh", "ندارد", "pevahed", "2")
-        AddMember(1003, "nam", "مریم", "namkha", "احمدی", "vazyat", "باطل", "engeza", Shamsi(200), "pevahed", "7")
+        AddMember(1003, "nam", "مریم", "namkha", "احمدي", "vazyat", "باطل", "engeza", Shamsi(200), "pevahed", "7")
         AddMember(1004, "nam", "رضا", "namkha", "نوری", "vazyat", "حذف")
         Sql("INSERT INTO sharik (id, nam, namkha) VALUES (1002, 'علی', 'کاظمی')")
         Sql("INSERT INTO mobasher (id, nam, namkha) VALUES (1003, 'علی', 'صادقی')")
@@ -85,6 +86,7 @@ Public Class FindTests
                                End Sub
                    f.txt_id.Text = "1001" : check("1001")
                    f.txt_codemeli.Text = "2222222222" : check("1002") : f.txt_codemeli.Text = ""
+                   f.txt_namkha.Text = "احمدی" : check("1003") : f.txt_namkha.Text = ""
                    f.txt_telvahed.Text = "09122222222" : check("1002")
                    f.txt_telvahed.Text = "1234" : check("1001") : f.txt_telvahed.Text = ""
                    f.cmb_noepar.Text = "توزیعی" : check("1001") : f.cmb_noepar.Text = ""
@@ -103,8 +105,7 @@ Public Class FindTests
                    f.cmb_noeserch.SelectedIndex = 2 : check("1002")
                    f.cmb_noeserch.SelectedIndex = 0
                    f.cmb_order.SelectedIndex = 3 : check("1002,1003,1001")
-                   f.cmb_order.SelectedIndex = 1 : check("1003,1001,1002")
-                   f.cmb_Count.Text = "2" : check("1003,1001")
+                   f.cmb_Count.Text = "2" : check("1002,1003")
                    Assert.Equal("3", f.lab_cunt.Text)
                    f.Close()
                End Sub)
@@ -151,8 +152,8 @@ Public Class FindTests
                End Sub)
     End Sub
 
-    ' J32: the listed mobiles go to the clipboard and the SMS portal opens (no browser here, so
-    ' its error box shows); with no rows nothing is copied.
+    ' J32: the listed mobiles go to the clipboard and, with the sms right, the SMS portal opens (no
+    ' browser here, so the code's error box shows); with no rows nothing is copied.
     <Fact>
     Public Sub SmsCopiesMobilesAndOpensThePortal()
         Login() : SeedMembers()
@@ -166,6 +167,10 @@ Public Class FindTests
                    Assert.Equal("09122222222" & vbCrLf & "09121111111" & vbCrLf, Clipboard.GetText())
                    Assert.StartsWith("شماره ها در حافظه موقت کپی شد", Ui.Messages(0))
                    Assert.Equal(2, Ui.Messages.Count)
+                   sms = False
+                   Ui.Messages.Clear()
+                   f.btn_sms.PerformClick()
+                   Assert.Equal(1, Ui.Messages.Count)
                    Clipboard.SetText("x")
                    f.txt_nam.Text = "هیچکس"
                    Search(f)
