@@ -84,7 +84,7 @@ Public Class FindTests
                                    Search(f)
                                    Assert.Equal(expected, Ids(f.ListView1))
                                End Sub
-                   f.txt_id.Text = "1001" : check("1001")
+                   f.txt_id.Text = "1001" : check("1001") ' selecting the first row found empties the box
                    f.txt_codemeli.Text = "2222222222" : check("1002") : f.txt_codemeli.Text = ""
                    f.txt_namkha.Text = "احمدی" : check("1003") : f.txt_namkha.Text = ""
                    f.txt_telvahed.Text = "09122222222" : check("1002")
