@@ -97,6 +97,7 @@ Partial Public Class Frm_find
         s_par = ""
         s_emza = ""
         S_guid = ""
+        sharikmobasher = False
 
 
 
@@ -148,7 +149,7 @@ Partial Public Class Frm_find
 
 
         If cmb_noebimeh.Text <> "" Then
-            s_serial = "and noebimeh like '" & sqlText(cmb_noebimeh.Text) & "'"
+            s_serial = "and bimeh like '" & sqlText(cmb_noebimeh.Text) & "'"
             sharikmobasher = False
         End If
 
@@ -487,6 +488,7 @@ Partial Public Class Frm_find
 
 
             If ListView1.Items.Count = 0 Then
+                exl = False
                 Exit Sub
             End If
             ListView1.Items(0).Selected = True
