@@ -51,18 +51,19 @@ Public Class frm_base
       Exit Sub
     End If
     Try
-      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/a4.doc", datapath & "\templates\a4.doc", "", "", True, 100, True)
-      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/a5.doc", datapath & "\templates\a5.doc", "", "", True, 100, True)
-      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/a51.doc", datapath & "\templates\a51.doc", "", "", True, 100, True)
-      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/tagaza.doc", datapath & "\templates\tagaza.doc", "", "", True, 100, True)
-      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/moarefi.doc", datapath & "\templates\moarefi.doc", "", "", True, 100, True)
-      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/tahod.doc", datapath & "\templates\tahod.doc", "", "", True, 100, True)
-      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/sabege.doc", datapath & "\templates\sabege.doc", "", "", True, 100, True)
-      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/ejare.doc", datapath & "\templates\ejare.doc", "", "", True, 100, True)
-      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/fish.doc", datapath & "\templates\fish.doc", "", "", True, 100, True)
+      Directory.CreateDirectory(datapath & "\templates")
+      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/a4.doc", datapath & "\templates\a4.doc", "", "", False, 100, True)
+      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/a5.doc", datapath & "\templates\a5.doc", "", "", False, 100, True)
+      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/a51.doc", datapath & "\templates\a51.doc", "", "", False, 100, True)
+      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/tagaza.doc", datapath & "\templates\tagaza.doc", "", "", False, 100, True)
+      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/moarefi.doc", datapath & "\templates\moarefi.doc", "", "", False, 100, True)
+      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/tahod.doc", datapath & "\templates\tahod.doc", "", "", False, 100, True)
+      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/sabege.doc", datapath & "\templates\sabege.doc", "", "", False, 100, True)
+      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/ejare.doc", datapath & "\templates\ejare.doc", "", "", False, 100, True)
+      My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/templates/fish.doc", datapath & "\templates\fish.doc", "", "", False, 100, True)
       If File.Exists(datapath & "\data.mdb") Then
       Else
-        My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/data.empty", datapath & "\data.mdb", "", "", True, 100, False)
+        My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/data.empty", datapath & "\data.mdb", "", "", False, 100, False)
       End If
       If File.Exists(Application.StartupPath & "\Microsoft.Office.Interop.Excel.dll") Then
       Else
@@ -76,11 +77,11 @@ Public Class frm_base
       Else
         My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/Microsoft.ReportViewer.Common.dll", Application.StartupPath & "\Microsoft.ReportViewer.Common.dll", "", "", True, 100, False)
       End If
-      If File.Exists(Application.StartupPath & "\Microsoft.ReportViewer.ProcessingObjectModel.DLL") Then
+      If File.Exists(Application.StartupPath & "\Microsoft.ReportViewer.ProcessingObjectModel.dll") Then
       Else
         My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/Microsoft.ReportViewer.ProcessingObjectModel.DLL", Application.StartupPath & "\Microsoft.ReportViewer.ProcessingObjectModel.DLL", "", "", True, 100, False)
       End If
-      If File.Exists(Application.StartupPath & "\Microsoft.ReportViewer.WinForms.DLL") Then
+      If File.Exists(Application.StartupPath & "\Microsoft.ReportViewer.WinForms.dll") Then
       Else
         My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/Microsoft.ReportViewer.WinForms.DLL", Application.StartupPath & "\Microsoft.ReportViewer.WinForms.DLL", "", "", True, 100, False)
       End If
