@@ -73,9 +73,9 @@ Public Class MainSettingsTests
         Environment.SetEnvironmentVariable("PATH", dir & ":" & oldPath)
         Try
             Ui.Run(Sub()
-                       Ui.Messages.Clear()
                        Dim f = Global.lorlavo.My.MyProject.Forms.Frm_Main
                        f.Show()
+                       Ui.Messages.Clear()
                        Dim clicks As New List(Of Action) From {
                            Sub() ClickOn(f.Pic_sms), Sub() ClickOn(f.Pic_iranianasnaf), Sub() ClickOn(f.Pic_auto),
                            Sub() ClickOn(f.pic_post), Sub() ClickOn(f.pic_amlak), Sub() f.lab_valdara.PerformClick(),
@@ -181,7 +181,8 @@ Public Class MainSettingsTests
     End Sub
 
     ' J8: on a fresh folder the download brings the templates and the empty database without an
-    ' error box; an existing data.mdb is kept; with no folder set the code's own box shows.
+    ' error box (and the upgrade then runs on it, as a new user goes on); an existing data.mdb is
+    ' kept; with no folder set the code's own box shows.
     <Fact>
     Public Sub DownloadFillsAFreshFolder()
         Login()
@@ -190,10 +191,6 @@ Public Class MainSettingsTests
                    Ui.Messages.Clear()
                    Dim b As New frm_base()
                    b.Show()
-                   b.txt_datapath.Text = ""
-                   b.Button1.PerformClick()
-                   Assert.Equal({"لطفا ابتدا آدرس پایگاه داده را وارد نمایید"}, Ui.Messages)
-                   Ui.Messages.Clear()
                    b.txt_datapath.Text = folder
                    b.Button1.PerformClick()
                    Assert.Empty(Ui.Messages)
@@ -201,10 +198,16 @@ Public Class MainSettingsTests
                        Assert.Equal(File.ReadAllBytes(Path.Combine(Root, "src", "templates", name & ".doc")),
                                     File.ReadAllBytes(Path.Combine(folder, "templates", name & ".doc")))
                    Next
+                   b.Button3.PerformClick()
+                   Assert.Equal({"جدول با موفقیت به روز رسانی شد"}, Ui.Messages)
+                   Ui.Messages.Clear()
                    AddMember(7001, "nam", "کیان")
                    b.Button1.PerformClick()
                    Assert.Empty(Ui.Messages)
                    Assert.Equal(1, Sql("SELECT id FROM table1 WHERE id = 7001").Rows.Count)
+                   b.txt_datapath.Text = ""
+                   b.Button1.PerformClick()
+                   Assert.Equal({"لطفا ابتدا آدرس پایگاه داده را وارد نمایید"}, Ui.Messages)
                    b.Dispose()
                End Sub)
     End Sub
