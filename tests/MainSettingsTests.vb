@@ -3,8 +3,8 @@ Imports System.Reflection
 Imports Microsoft.Win32
 
 ' Jobs J4-J9: the main window's picture, links and font check, and the settings window (frm_base).
-' Frm_Main is never closed here (its FormClosed ends the program): a test that needs its Load shows
-' a new instance and hides it.
+' Frm_Main is never closed here (its FormClosed ends the program): each test shows a new instance
+' and hides it, leaving the default instance's first load to the J3 test.
 Public Class MainSettingsTests
     Private Shared Function Setting(ByVal name As String) As Object
         Using key = Registry.CurrentUser.OpenSubKey("Software\lorlavo")
@@ -73,8 +73,7 @@ Public Class MainSettingsTests
         Environment.SetEnvironmentVariable("PATH", dir & ":" & oldPath)
         Try
             Ui.Run(Sub()
-                       Dim f = Global.lorlavo.My.MyProject.Forms.Frm_Main
-                       f.Show()
+                       Dim f = ShowMain()
                        Ui.Messages.Clear()
                        Dim clicks As New List(Of Action) From {
                            Sub() ClickOn(f.Pic_sms), Sub() ClickOn(f.Pic_iranianasnaf), Sub() ClickOn(f.Pic_auto),
@@ -100,8 +99,7 @@ Public Class MainSettingsTests
     Public Sub SmsLinksNeedPermissionAndDataFolder()
         Login()
         Ui.Run(Sub()
-                   Dim f = Global.lorlavo.My.MyProject.Forms.Frm_Main
-                   f.Show()
+                   Dim f = ShowMain()
                    Ui.Messages.Clear()
                    sms = False
                    ClickOn(f.Pic_sms)
