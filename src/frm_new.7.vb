@@ -319,6 +319,7 @@ Partial Public Class frm_new
             ' With no entries left the sum is DBNull, whose text is empty, so Val gives a balance
             ' of 0.
             txt_bedehi.Text = Val(olecom.ExecuteScalar.ToString)
+            lab_bedehi.Text = txt_bedehi.Text
             olecom.CommandText = "UPDATE table1 SET bedehkar=? WHERE id like ?"
             olecom.Parameters.Clear()
             olecom.Parameters.AddWithValue("?", Val(txt_bedehi.Text))

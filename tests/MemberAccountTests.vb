@@ -85,7 +85,7 @@ Public Class MemberAccountTests
                    Assert.Equal(2, f.list_ghesab.Items.Count)
                    Pick(f, "واریز فیش")
                    f.btn_del.PerformClick()
-                   Assert.Equal({"800", "800"}, {f.txt_bedehi.Text, Stored(6002)})
+                   Assert.Equal({"800", "800", "800"}, {f.txt_bedehi.Text, f.lab_bedehi.Text, Stored(6002)})
                    Assert.Equal({"800"}, MenuWindows.Column(f.list_ghesab, 3))
                    Dim row = Env.Sql("SELECT name, [user] FROM hesabaza WHERE code=6002").Rows.Cast(Of DataRow)().Single()
                    Assert.Equal({"لیلا نوری", username}, {row(0), row(1)})
