@@ -31,8 +31,11 @@ Module mod_scan
         Dim original As Image
         Using ms As New IO.MemoryStream(IO.File.ReadAllBytes(source))
             original = Image.FromStream(ms)
-            Dim w As Integer = Math.Max(1, CInt(Math.Round(original.Width * resolution / original.HorizontalResolution)))
-            Dim h As Integer = Math.Max(1, CInt(Math.Round(original.Height * resolution / original.VerticalResolution)))
+            ' A picture that carries no resolution (libgdiplus reports 0 for it) counts as 96 dpi.
+            Dim dpiX As Single = If(original.HorizontalResolution > 0, original.HorizontalResolution, 96)
+            Dim dpiY As Single = If(original.VerticalResolution > 0, original.VerticalResolution, 96)
+            Dim w As Integer = Math.Max(1, CInt(Math.Round(original.Width * resolution / dpiX)))
+            Dim h As Integer = Math.Max(1, CInt(Math.Round(original.Height * resolution / dpiY)))
             Using pic As New Bitmap(w, h)
                 pic.SetResolution(resolution, resolution)
                 Using g As Graphics = Graphics.FromImage(pic)
@@ -43,7 +46,18 @@ Module mod_scan
                 Dim jpeg As ImageCodecInfo = ImageCodecInfo.GetImageEncoders().First(Function(c) c.FormatID = ImageFormat.Jpeg.Guid)
                 Dim params As New EncoderParameters(1)
                 params.Param(0) = New EncoderParameter(Encoder.Quality, CLng(quality))
-                pic.Save(dest, jpeg, params)
+                Using outStream As New IO.MemoryStream()
+                    pic.Save(outStream, jpeg, params)
+                    Dim bytes As Byte() = outStream.ToArray()
+                    ' libgdiplus leaves the JFIF density without units (no dpi): write it in dots per inch.
+                    If bytes.Length > 17 AndAlso bytes(3) = &HE0 AndAlso bytes(13) = 0 Then
+                        bytes(13) = 1
+                        bytes(14) = CByte(resolution >> 8) : bytes(15) = CByte(resolution And 255)
+                        bytes(16) = bytes(14) : bytes(17) = bytes(15)
+                    End If
+                    ' Written through IO.File, so a path with backslashes lands where MONO_IOMAP maps it.
+                    IO.File.WriteAllBytes(dest, bytes)
+                End Using
             End Using
         End Using
     End Sub

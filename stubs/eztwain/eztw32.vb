@@ -1,6 +1,7 @@
 ' Stand-in for the EZTwain scanner library (eztw32.dll, TWAIN), which this machine does not have.
 ' It holds only the two functions that mod_scan calls. There is no scanner device here: the
-' "selected source" is a flat-bed that always delivers one blank white A4 page at 100 dpi.
+' "selected source" is a flat-bed that always delivers one blank white A4 page at 96 dpi (the
+' resolution libgdiplus assumes for a bitmap file, whose own dpi it does not read).
 Module eztw32
     ''' <summary>Shows no dialog; the one source is always selected. Returns 1 (a source is chosen).</summary>
     Public Function TWAIN_SelectImageSource(ByVal hwnd As Integer) As Integer
@@ -9,8 +10,8 @@ Module eztw32
 
     ''' <summary>Scans one page into filename as a bitmap file. Returns 0 on success.</summary>
     Public Function TWAIN_AcquireToFilename(ByVal hwnd As Integer, ByVal filename As String) As Integer
-        Using page As New Bitmap(827, 1169)
-            page.SetResolution(100, 100)
+        Using page As New Bitmap(794, 1123)
+            page.SetResolution(96, 96)
             Using g As Graphics = Graphics.FromImage(page)
                 g.Clear(Color.White)
             End Using
