@@ -1,6 +1,10 @@
 Imports System.Reflection
 
-''' <summary>Letters: frm_andikator (J34) and frm_findname (J37) as the main window opens them.</summary>
+''' <summary>
+''' Letters: frm_andikator (J34) and frm_findname (J37) as the main window opens them. The tests click
+''' the menus of a main window of their own, never shown (it does not load, so the default instance's
+''' first load stays with the tests that read it) and disposed, not closed.
+''' </summary>
 Public Class LetterTests
     ' J34: "ثبت نامه" opens a letter numbered idandi+1 dated today; the first save takes the
     ' number from idandi and inserts, a second save updates the same row, and the next letter
@@ -10,8 +14,7 @@ Public Class LetterTests
         Login()
         Ui.Run(Sub()
                    Ui.Messages.Clear()
-                   Dim main = Global.lorlavo.My.MyProject.Forms.Frm_Main
-                   main.Show()
+                   Dim main As New Frm_Main()
                    main.mno_addname.PerformClick()
                    Dim f = Application.OpenForms.OfType(Of frm_andikator)().Last()
                    Assert.Equal("1001", f.lab_id.Text)
@@ -28,7 +31,7 @@ Public Class LetterTests
                    g.cmb_noename.SelectedIndex = 1
                    g.btn_save.PerformClick()
                    g.Close()
-                   main.Hide()
+                   main.Dispose()
                    Assert.Equal(3, Ui.Messages.Where(Function(m) m.StartsWith("عمليات ذخيره سازي")).Count())
                End Sub)
         Dim rows = Sql("SELECT id, sr, shomare, mozo, template, username, [date] FROM andikator ORDER BY id")
@@ -72,8 +75,7 @@ Public Class LetterTests
         Letter.Seed(1001, "1403/01/10", "S", "الف-1", "1403/01/09", "شهرداری", "پروانه", "متن یک", "7", "a5.doc")
         Letter.Seed(1002, "1403/02/10", "R", "ب-2", "1403/02/08", "دارایی", "مالیات", "متن دو", "8", "a4.doc")
         Ui.Run(Sub()
-                   Dim main = Global.lorlavo.My.MyProject.Forms.Frm_Main
-                   main.Show()
+                   Dim main As New Frm_Main()
                    main.mno_findname.PerformClick()
                    Dim s = Application.OpenForms.OfType(Of frm_findname)().Last()
                    s.btn_serch.PerformClick()
@@ -94,7 +96,7 @@ Public Class LetterTests
                    Assert.False(f.chk_A4.Checked)
                    f.Close()
                    s.Close()
-                   main.Hide()
+                   main.Dispose()
                End Sub)
     End Sub
 

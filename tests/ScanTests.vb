@@ -152,9 +152,7 @@ Public Class ScanTests
         Dim output = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "scan-" & Guid.NewGuid().ToString("N"))).FullName
         Ui.Run(Sub()
                    Ui.Messages.Clear()
-                   Dim main = Global.lorlavo.My.MyProject.Forms.Frm_Main
-                   main.Show()
-                   Ui.Messages.Clear()
+                   Dim main As New Frm_Main()
                    main.mno_selectscaner.PerformClick()
                    main.mno_scan.PerformClick()
                    Dim f = Application.OpenForms.OfType(Of frm_scan)().Last()
@@ -178,7 +176,7 @@ Public Class ScanTests
                    Next
                    g.btn_scanpic.PerformClick()
                    g.Close()
-                   main.Hide()
+                   main.Dispose()
                    Assert.Equal({"در محل ذخیره انتخاب شده فایلهای قبلی را حذف کنید"}, Ui.Messages.ToArray())
                End Sub)
     End Sub
