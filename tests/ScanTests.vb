@@ -4,7 +4,8 @@ Imports System.Drawing.Imaging
 ''' <summary>Scanner and pictures (J23, J24, J35, J19, J43) through the scanner stand-in.</summary>
 Public Class ScanTests
     ' J23: a member's photo is refused before the file is saved, then uploaded and scanned into
-    ' pics\<id>.jpg at 100 dpi and shown; a double-click opens it.
+    ' pics\<id>.jpg at 100 dpi, quality 50, and shown; a double-click hands it to Process.Start,
+    ' whose refusal under Mono (see OpenedByMono) the code ignores silently.
     <Fact>
     Public Sub MemberPhotoIsUploadedScannedAndOpened()
         Dim folder = Login()
@@ -117,7 +118,8 @@ Public Class ScanTests
                End Sub)
     End Sub
 
-    ' J19: a saved partner's photo goes to pics\<national id>.jpg, is shown and opens on double-click.
+    ' J19: a saved partner's photo goes to pics\<national id>.jpg and is shown; the double-click's
+    ' refusal under Mono is ignored silently, as in J23.
     <Fact>
     Public Sub PartnerPhotoIsNamedByNationalId()
         Dim folder = Login()

@@ -1,7 +1,7 @@
 ' Stand-in for the EZTwain scanner library (eztw32.dll, TWAIN), which this machine does not have.
 ' It holds only the two functions that mod_scan calls. There is no scanner device here: the
-' "selected source" is a flat-bed that always delivers one blank white A4 page at 96 dpi (the
-' resolution libgdiplus assumes for a bitmap file, whose own dpi it does not read).
+' "selected source" is a flat-bed that always delivers one blank white A4 page at 96 dpi (libgdiplus does
+' not read a bitmap file's dpi, and the scanner module counts a picture without one as 96 dpi).
 Module eztw32
     ''' <summary>Shows no dialog; the one source is always selected. Returns 1 (a source is chosen).</summary>
     Public Function TWAIN_SelectImageSource(ByVal hwnd As Integer) As Integer
