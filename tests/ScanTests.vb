@@ -23,7 +23,7 @@ Public Class ScanTests
                    Ui.Files.Enqueue(photo)
                    f.btn_uploadpic.PerformClick()
                    Dim file = Path.Combine(folder, "pics", "2001.jpg")
-                   Dim expected = Path.Combine(Path.GetTempPath(), "2001-100-50.jpg")
+                   Dim expected = Path.Combine(folder, "expected.sample")
                    ResizePhoto(photo, expected, 100, 50)
                    Assert.Equal(IO.File.ReadAllBytes(expected), IO.File.ReadAllBytes(file))
                    Assert.Equal(417, f.PictureBox1.Image.Width)
@@ -187,7 +187,7 @@ Public Class ScanTests
     ' and the file is closed when it returns.
     <Fact>
     Public Sub ResizePhotoResamplesToTheResolution()
-        Dim dest = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".jpg")
+        Dim dest = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".out")
         ResizePhoto(Pictures.Sample(), dest, 100, 50)
         Using s As New FileStream(dest, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
             Using img = Image.FromStream(s)
@@ -199,9 +199,13 @@ Public Class ScanTests
 End Class
 
 Friend Module Pictures
-    ''' <summary>A 400x300 picture at 96 dpi, as a user's camera file.</summary>
+    ''' <summary>
+    ''' A 400x300 JPEG at 96 dpi, as a user's camera file. Its name has no picture extension: Mono's
+    ''' file dialog draws thumbnails of the pictures in its folder on a thread that fails when the
+    ''' harness has already closed the dialog (the program reads the file whatever its name).
+    ''' </summary>
     Function Sample() As String
-        Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".jpg")
+        Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".sample")
         Using b As New Bitmap(400, 300)
             b.SetResolution(96, 96)
             Using g = Graphics.FromImage(b)
