@@ -61,13 +61,13 @@ Public Class FindTests
                    Dim f = FromMenu(Of Frm_find)(Main.mno_find)
                    f.txt_nam.Text = "علی"
                    Search(f)
-                   Assert.Equal("1001,1002,1003", Ids(f.ListView1))
+                   Assert.Equal("1001,1002,1003", FindUi.Ids(f.ListView1))
                    Assert.Equal({"اصلی", "شریک", "مباشر"}, f.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(3).Text))
                    Assert.Equal("علی کاظمی", f.ListView1.Items(1).SubItems(4).Text)
                    Assert.Equal("1", f.lab_cunt.Text)
                    f.txt_nam.Text = ""
                    Search(f)
-                   Assert.Equal("1003,1002,1001", Ids(f.ListView1))
+                   Assert.Equal("1003,1002,1001", FindUi.Ids(f.ListView1))
                    f.Close()
                End Sub)
     End Sub
@@ -82,7 +82,7 @@ Public Class FindTests
                    Dim f = FromMenu(Of Frm_find)(Main.mno_find)
                    Dim check = Sub(expected As String)
                                    Search(f)
-                                   Assert.Equal(expected, Ids(f.ListView1))
+                                   Assert.Equal(expected, FindUi.Ids(f.ListView1))
                                End Sub
                    f.txt_id.Text = "1001" : check("1001") ' selecting the first row found empties the box
                    f.txt_codemeli.Text = "2222222222" : check("1002") : f.txt_codemeli.Text = ""
@@ -124,7 +124,7 @@ Public Class FindTests
                    Assert.Equal("*", Sql("SELECT mark FROM table1 WHERE id = 1001").Rows(0)(0))
                    f.cmb_noeserch.SelectedIndex = 9
                    Search(f)
-                   Assert.Equal("1001", Ids(f.ListView1))
+                   Assert.Equal("1001", FindUi.Ids(f.ListView1))
                    Fire(f.ListView1, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.Enter))
                    Assert.Equal("", f.ListView1.Items(0).SubItems(1).Text)
                    Assert.Equal("", Sql("SELECT mark FROM table1 WHERE id = 1001").Rows(0)(0))
@@ -193,7 +193,7 @@ Public Class FindTests
                    Pick(f.ListView1, 0, 2)
                    Assert.Equal("1003,1001,", f.txt_id.Text)
                    Search(f)
-                   Assert.Equal("1003,1001", Ids(f.ListView1))
+                   Assert.Equal("1003,1001", FindUi.Ids(f.ListView1))
                    f.Close()
                End Sub)
     End Sub

@@ -187,6 +187,7 @@ Public Class MemberAccountTests
         AddMember(6007, "nam", "هادی")
         Dim key = Registry.CurrentUser.CreateSubKey("Software\lorlavo")
         Dim matn = key.GetValue("matnname"), rais = key.GetValue("rais")
+        key.Close()
         Try
             Ui.Run(Sub()
                        Dim designed As String
@@ -209,6 +210,7 @@ Public Class MemberAccountTests
                        f.Close()
                    End Sub)
         Finally
+            key = Registry.CurrentUser.CreateSubKey("Software\lorlavo")
             If matn Is Nothing Then key.DeleteValue("matnname", False) Else key.SetValue("matnname", matn)
             If rais Is Nothing Then key.DeleteValue("rais", False) Else key.SetValue("rais", rais)
             key.Close()
