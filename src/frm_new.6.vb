@@ -339,8 +339,7 @@ L0:
             cmb_getebar.Text = dtable.Rows(0).Item("getebar").ToString
             txt_pe1.Text = dtable.Rows(0).Item("pe1").ToString
             cmb_pe2.Text = dtable.Rows(0).Item("pe2").ToString
-            ' pe3 and pekhodro are joined with no separator into a single box.
-            txt_pekhodro.Text = dtable.Rows(0).Item("pe3").ToString & dtable.Rows(0).Item("pekhodro").ToString
+            txt_pekhodro.Text = dtable.Rows(0).Item("pe3").ToString
             txt_pe4.Text = dtable.Rows(0).Item("pe4").ToString
             txt_motor.Text = dtable.Rows(0).Item("motor").ToString
             txt_shasi.Text = dtable.Rows(0).Item("shasi").ToString

@@ -1,0 +1,355 @@
+Imports System.Reflection
+
+' Member file (frm_new) and its partners / agents / drivers (frm_shagelin): jobs J10-J20, J26.
+Public Class MemberTests
+    Private Shared ReadOnly Forms As Object = Global.lorlavo.My.MyProject.Forms
+
+    ' A national id whose check digit passes the rule the program uses (codemelli).
+    Private Shared Function NationalId(ByVal nine As String) As String
+        Dim s = 0
+        For i = 0 To 8
+            s += (AscW(nine(i)) - 48) * (10 - i)
+        Next
+        Dim r = s Mod 11
+        Return nine & If(r < 2, r, 11 - r).ToString()
+    End Function
+
+    ' Opens a new member file as the menu "متقاضی جدید" does.
+    Private Shared Function OpenNew() As frm_new
+        Dim f As New frm_new()
+        f.semat = 1
+        f.Show()
+        Return f
+    End Function
+
+    ' Opens a saved file as the search window does (id set, open(), Show) and waits for the load.
+    Private Shared Function OpenFile(ByVal id As Integer) As frm_new
+        Dim f As New frm_new()
+        f.id = id
+        f.open()
+        f.Show()
+        Ui.WaitUntil(Function() Not f.BackgroundWorker1.IsBusy)
+        Ui.Pump()
+        Return f
+    End Function
+
+    ' Fills every field the save checks ask for with valid values.
+    Private Shared Sub Fill(ByVal f As frm_new, ByVal code As String, Optional ByVal nam As String = "علی", Optional ByVal namkha As String = "رضایی")
+        f.cmb_sex.SelectedIndex = 0
+        f.txt_codemeli.Text = code
+        f.txt_nam.Text = nam
+        f.txt_namkha.Text = namkha
+        f.txt_tavalod.Text = "1360/05/12"
+        f.txt_shenas.Text = "123"
+        f.txt_namped.Text = "حسن"
+        f.txt_sadere.Text = sadereh(code.Substring(0, 3))
+        f.cmb_tahsil.SelectedIndex = 4
+        f.cmb_tahol.SelectedIndex = 0
+        f.txt_ttahol.Text = "2"
+        f.txt_telvahed.Text = "04133334444"
+        f.txt_telmanzel.Text = "04133335555"
+        f.txt_mobil.Text = "09121234567"
+    End Sub
+
+    Private Shared Sub Save(ByVal f As frm_new)
+        f.btn_save.PerformClick()
+        Ui.WaitUntil(Function() Not f.BackgroundWorker2.IsBusy)
+        Ui.Pump()
+    End Sub
+
+    ' Saves a complete new file through the form and returns its id.
+    Private Shared Function SaveNew(ByVal code As String) As Integer
+        Dim id = 0
+        Ui.Run(Sub()
+                   Dim f = OpenNew()
+                   Fill(f, code)
+                   Save(f)
+                   id = f.id
+                   f.Close()
+               End Sub)
+        Return id
+    End Function
+
+    Private Shared Function Row(ByVal id As Integer) As DataRow
+        Return Env.Sql("SELECT * FROM table1 WHERE id = ?", id).Rows(0)
+    End Function
+
+    ' J10: the menu opens an empty file; a complete form is saved as id 1001 with every column of
+    ' the insert filled, the next as max(id)+1, and the id table follows.
+    <Fact>
+    Public Sub NewFileFromTheMenuIsSaved()
+        Login()
+        Ui.Run(Sub()
+                   Ui.Messages.Clear()
+                   Dim main = Global.lorlavo.My.MyProject.Forms.Frm_Main
+                   main.mno_new.PerformClick()
+                   Dim f = Application.OpenForms.OfType(Of frm_new)().Last()
+                   Fill(f, NationalId("001234567"))
+                   Save(f)
+                   Assert.Contains("عملیات ذخیره سازی اطلاعات با موفقیت به پایان رسید", Ui.Messages)
+                   Assert.Equal("1001", f.lab_id.Text)
+                   f.Close()
+               End Sub)
+        Dim r = Row(1001)
+        Assert.Equal("علی", r("nam"))
+        Assert.Equal("تهران مرکزی", r("sadere"))
+        Assert.Equal("اقدام", r("vazyat"))
+        Dim empty = r.Table.Columns.Cast(Of DataColumn)().Where(Function(c) IsDBNull(r(c))).Select(Function(c) c.ColumnName)
+        Assert.Equal({"pekhodro", "mark", "sharik", "mobasher"}, empty.ToArray())
+        Env.Sql("UPDATE table1 SET id = 1041 WHERE id = 1001")
+        Assert.Equal(1042, SaveNew(NationalId("001234568")))
+        Assert.Equal(1042L, Env.Sql("SELECT id FROM id").Rows(0)(0))
+    End Sub
+
+    ' J10: the checks stop at the first short field with its message, and nothing is written.
+    <Fact>
+    Public Sub SaveStopsAtTheFirstShortField()
+        Login()
+        Ui.Run(Sub()
+                   Dim f = OpenNew()
+                   Fill(f, NationalId("001234567"))
+                   f.txt_mobil.Text = "0912123456"
+                   Ui.Messages.Clear()
+                   Save(f)
+                   Assert.Equal({"  شماره تلفن همراه درج نشده است  "}, Ui.Messages.ToArray())
+                   f.txt_nam.Text = "ع"
+                   Ui.Messages.Clear()
+                   Save(f)
+                   Assert.Equal({"  نام فرد درج نشده است  "}, Ui.Messages.ToArray())
+                   f.Close()
+               End Sub)
+        Assert.Equal(0, Env.Sql("SELECT * FROM table1").Rows.Count)
+    End Sub
+
+    ' J11: a file opened from search shows its row (expired licence as منقضی), an edit updates
+    ' the same row, and the plate number does not grow over load and save.
+    <Fact>
+    Public Sub OpenedFileIsEditedAndSaved()
+        Login()
+        Dim id = SaveNew(NationalId("001234567"))
+        Env.Sql("UPDATE table1 SET vazyat = 'فعال', engeza = ?, pe3 = '12', pekhodro = 'ب' WHERE id = ?", Env.Shamsi(-5), id)
+        For i = 1 To 2
+            Ui.Run(Sub()
+                       Dim f = OpenFile(id)
+                       Assert.Equal("علی", f.txt_nam.Text)
+                       Assert.Equal("منقضی", f.lab_vazyat.Text)
+                       Assert.Equal(Color.Red, f.lab_vazyat.ForeColor)
+                       f.txt_mobil.Text = "0914000000" & i
+                       Save(f)
+                       f.Close()
+                   End Sub)
+        Next
+        Dim rows = Env.Sql("SELECT mobil, pe3 FROM table1")
+        Assert.Equal(1, rows.Rows.Count)
+        Assert.Equal("09140000002", rows.Rows(0)("mobil"))
+        Assert.Equal("12", rows.Rows(0)("pe3"))
+    End Sub
+
+    ' J12: a bad check digit is refused and cleared; a good one fills the issuing office and, on a
+    ' new file, warns when the code is in table1, sharik or mobasher.
+    <Fact>
+    Public Sub NationalIdIsCheckedAndDuplicatesWarned()
+        Login()
+        Dim taken = NationalId("001234567")
+        Dim partner = NationalId("011111111")
+        Env.AddMember(1001, "codemeli", taken)
+        Env.Sql("INSERT INTO mobasher (id, codemeli) VALUES (1001, ?)", partner)
+        Ui.Run(Sub()
+                   Dim f = OpenNew()
+                   Dim bad = taken.Substring(0, 9) & ((CInt(taken.Substring(9)) + 1) Mod 10).ToString()
+                   For Each code In {bad, taken, partner, NationalId("020000000")}
+                       Ui.Messages.Clear()
+                       f.txt_sadere.Text = ""
+                       f.txt_codemeli.Focus()
+                       f.txt_codemeli.Text = code
+                       f.txt_telvahed.Focus()
+                       Ui.Pump(100)
+                       Select Case code
+                           Case bad
+                               Assert.Equal({" کد ملی وارد شده صحیح نمی باشد "}, Ui.Messages.ToArray())
+                               Assert.Equal("", f.txt_codemeli.Text)
+                           Case NationalId("020000000")
+                               Assert.Empty(Ui.Messages)
+                               Assert.Equal("تهران شرق", f.txt_sadere.Text)
+                           Case Else
+                               Assert.Equal({"کد ملی وارد شده قبلا در سیستم ثبت شده است"}, Ui.Messages.ToArray())
+                               Assert.Equal(sadereh(code.Substring(0, 3)), f.txt_sadere.Text)
+                       End Select
+                   Next
+                   f.Close()
+               End Sub)
+    End Sub
+
+    ' Runs the action on the first dialog of type T once it shows, then closes it (for forms the
+    ' program opens with ShowDialog); a failure inside is thrown again by Rethrow.
+    Private Shared dialogError As Exception
+    Private Shared Sub WhenShown(Of T As Form)(ByVal act As Action(Of T))
+        dialogError = Nothing
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim d = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                                   If d Is Nothing Then Return
+                                   timer.Stop()
+                                   Try
+                                       act(d)
+                                   Catch ex As Exception
+                                       dialogError = ex
+                                   End Try
+                                   If Not d.IsDisposed Then d.Close()
+                               End Sub
+        timer.Start()
+    End Sub
+    Private Shared Sub Rethrow(Optional ByVal owner As Form = Nothing)
+        Ui.Pump()
+        ' The window under the closed dialog is activated again, as the window system does for the
+        ' user (Xvfb has no window manager to do it).
+        If owner IsNot Nothing Then GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(owner, {EventArgs.Empty})
+        If dialogError IsNot Nothing Then Throw dialogError
+    End Sub
+
+    ' Selects the list row whose column col reads text and double-clicks it.
+    Private Shared Sub DoubleClick(ByVal list As ListView, ByVal col As Integer, ByVal text As String)
+        Dim item = list.Items.Cast(Of ListViewItem)().First(Function(x) x.SubItems(col).Text = text)
+        list.SelectedItems.Clear()
+        item.Selected = True
+        GetType(Control).GetMethod("OnMouseDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list, {New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)})
+    End Sub
+
+    Private Shared Sub FillPerson(ByVal d As frm_shagelin, ByVal code As String, ByVal nam As String)
+        d.txt_codemeli.Text = code
+        d.txt_nam.Text = nam
+        d.txt_namkha.Text = "کریمی"
+        d.txt_tavalod.Text = "1365/01/01"
+        d.txt_shenas.Text = "77"
+        d.txt_namped.Text = "رضا"
+        d.txt_sadere.Text = sadereh(code.Substring(0, 3))
+        d.cmb_tahsil.SelectedIndex = 4
+        d.txt_telmanzel.Text = "04133336666"
+        d.txt_mobil.Text = "09147654321"
+    End Sub
+
+    ' J17: issuing is refused while a document or the guild id is missing, then sets فعال, the
+    ' issue date and the expiry (today + etebar years); renew and cancel set their statuses; save
+    ' keeps them.
+    <Fact>
+    Public Sub LicenceIsIssuedRenewedAndCancelled()
+        Login()
+        Dim id = SaveNew(NationalId("001234567"))
+        Dim today = Env.Shamsi()
+        Dim expiry = (CInt(today.Substring(0, 4)) + 5).ToString() & today.Substring(4)
+        Ui.Run(Sub()
+                   Dim f = OpenFile(id)
+                   Ui.Messages.Clear()
+                   f.btn_sodor.PerformClick()
+                   f.chk_selectall.Checked = True
+                   f.list_madarek.SetItemChecked(16, False)
+                   f.btn_sodor.PerformClick()
+                   f.list_madarek.SetItemChecked(16, True)
+                   f.btn_sodor.PerformClick()
+                   Assert.Equal({"  عکس متقاضی ناقص است", "  نتیجه استعلام بهداشت ناقص است", "  شناسه صنفی وارد نشده است"}, Ui.Messages.ToArray())
+                   f.txt_shenase.Text = "987654"
+                   f.btn_sodor.PerformClick()
+                   Assert.Equal("فعال", f.lab_vazyat.Text)
+                   Assert.Equal(expiry, f.lab_engeza.Text)
+                   Save(f)
+                   f.Close()
+               End Sub)
+        Dim r = Row(id)
+        Assert.Equal({"فعال", today, expiry, id.ToString()}, {r("vazyat"), r("sodor"), r("engeza"), r("parvane")})
+        Ui.Run(Sub()
+                   Dim f = OpenFile(id)
+                   Assert.Equal(Color.Green, f.lab_vazyat.ForeColor)
+                   f.btn_tamdid.PerformClick()
+                   Assert.Equal("تمدید", f.cmb_vazyat.Text)
+                   Assert.Equal(0, f.list_madarek.CheckedItems.Count)
+                   f.btn_ebtal.PerformClick()
+                   Assert.Equal("باطل", f.cmb_vazyat.Text)
+                   Save(f)
+                   f.Close()
+               End Sub)
+        Assert.Equal("باطل", Row(id)("vazyat"))
+    End Sub
+
+    ' J19: partners and agents are added from the file once it is saved, edited and deleted from
+    ' its list; partners go to sharik, the others to mobasher.
+    <Fact>
+    Public Sub PartnersAndAgentsAreKeptWithTheFile()
+        Login()
+        Dim id = SaveNew(NationalId("001234567"))
+        Ui.Run(Sub()
+                   Dim n = OpenNew()
+                   n.TabControl1.SelectedTab = n.Tab_mobasherin
+                   Ui.Messages.Clear()
+                   n.btn_add.PerformClick()
+                   Assert.Equal({"  این پرونده هنوز ثبت نشده است"}, Ui.Messages.ToArray())
+                   n.Close()
+                   Dim f = OpenFile(id)
+                   f.TabControl1.SelectedTab = f.Tab_mobasherin
+                   f.cmb_semat.SelectedIndex = 0
+                   WhenShown(Of frm_shagelin)(Sub(d)
+                                                  FillPerson(d, NationalId("002000001"), "مریم")
+                                                  d.btn_save.PerformClick()
+                                              End Sub)
+                   f.btn_add.PerformClick()
+                   Rethrow(f)
+                   f.cmb_semat.SelectedIndex = 1
+                   WhenShown(Of frm_shagelin)(Sub(d)
+                                                  FillPerson(d, NationalId("003000001"), "کاظم")
+                                                  d.btn_save.PerformClick()
+                                              End Sub)
+                   f.btn_add.PerformClick()
+                   Rethrow(f)
+                   Assert.Equal({"شریک|مریم کریمی", "مباشر|کاظم کریمی"}, f.list_shagelin.Items.Cast(Of ListViewItem)().Select(Function(x) x.SubItems(3).Text & "|" & x.SubItems(4).Text).ToArray())
+                   WhenShown(Of frm_shagelin)(Sub(d)
+                                                  Assert.Equal("کاظم", d.txt_nam.Text)
+                                                  d.txt_nam.Text = "ناصر"
+                                                  d.btn_save.PerformClick()
+                                              End Sub)
+                   DoubleClick(f.list_shagelin, 4, "کاظم کریمی")
+                   Rethrow(f)
+                   WhenShown(Of frm_shagelin)(Sub(d) d.btn_del.PerformClick())
+                   DoubleClick(f.list_shagelin, 4, "مریم کریمی")
+                   Rethrow(f)
+                   Assert.Equal({"ناصر کریمی"}, f.list_shagelin.Items.Cast(Of ListViewItem)().Select(Function(x) x.SubItems(4).Text).ToArray())
+                   f.Close()
+               End Sub)
+        Assert.Equal(0, Env.Sql("SELECT * FROM sharik").Rows.Count)
+        Dim m = Env.Sql("SELECT id, semat, nam FROM mobasher").Rows(0)
+        Assert.Equal({id.ToString(), "3", "ناصر"}, m.ItemArray.Select(Function(v) v.ToString()).ToArray())
+        Assert.Equal({"True", "True"}, {Row(id)("sharik"), Row(id)("mobasher")})
+    End Sub
+
+    ' J20: entries are inserted, edited by double-click and deleted after a Yes; the balance
+    ' (debits - credits) shows on the file and is written to table1.bedehkar.
+    <Fact>
+    Public Sub AccountEntriesKeepTheBalance()
+        Login()
+        Dim id = SaveNew(NationalId("001234567"))
+        Ui.Run(Sub()
+                   Dim f = OpenFile(id)
+                   f.TabControl1.SelectedTab = f.Tab_mali
+                   f.txt_sharh.Text = "حق عضویت"
+                   f.txt_bedehkar.Text = "1500"
+                   f.btn_ins.PerformClick()
+                   f.txt_sharh.Text = "واریز فیش"
+                   f.txt_bestankar.Text = "400"
+                   f.btn_ins.PerformClick()
+                   Assert.Equal("1100", f.lab_bedehi.Text)
+                   DoubleClick(f.list_ghesab, 2, "واریز فیش")
+                   Assert.Equal("400", f.txt_bestankar.Text)
+                   f.txt_bestankar.Text = "500"
+                   f.btn_ins.PerformClick()
+                   Assert.Equal("1000", f.lab_bedehi.Text)
+                   DoubleClick(f.list_ghesab, 2, "حق عضویت")
+                   Ui.Answers.Enqueue(DialogResult.No)
+                   f.btn_del.PerformClick()
+                   Assert.Equal(2, f.list_ghesab.Items.Count)
+                   f.btn_del.PerformClick()
+                   Assert.Equal(1, f.list_ghesab.Items.Count)
+                   Assert.Equal("-500", f.txt_bedehi.Text)
+                   f.Close()
+               End Sub)
+        Assert.Equal(-500L, Row(id)("bedehkar"))
+        Assert.Equal(1, Env.Sql("SELECT * FROM hesabaza WHERE code = ?", id).Rows.Count)
+    End Sub
+End Class
