@@ -146,7 +146,7 @@ Public Class MemberTests
     End Sub
 
     ' J12: a bad check digit is refused and cleared; a good one fills the issuing office and, on a
-    ' new file, warns when the code is in table1, sharik or mobasher.
+    ' new file only, warns when the code is in table1, sharik or mobasher.
     <Fact>
     Public Sub NationalIdIsCheckedAndDuplicatesWarned()
         Login()
@@ -177,6 +177,13 @@ Public Class MemberTests
                        End Select
                    Next
                    f.Close()
+                   Dim opened = OpenFile(1001)
+                   Ui.Messages.Clear()
+                   opened.txt_codemeli.Focus()
+                   opened.txt_codemeli.Text = partner
+                   opened.txt_telvahed.Focus()
+                   Assert.Empty(Ui.Messages)
+                   opened.Close()
                End Sub)
     End Sub
 
@@ -351,5 +358,240 @@ Public Class MemberTests
                End Sub)
         Assert.Equal(-500L, Row(id)("bedehkar"))
         Assert.Equal(1, Env.Sql("SELECT * FROM hesabaza WHERE code = ?", id).Rows.Count)
+    End Sub
+
+    ' J10: with the database gone the save shows the database error and closes the file.
+    <Fact>
+    Public Sub SaveWithoutDatabaseShowsTheErrorAndCloses()
+        Login()
+        IO.File.Delete(IO.Path.Combine(datapath, "data.mdb"))
+        Ui.Run(Sub()
+                   Dim f = OpenNew()
+                   Fill(f, NationalId("001234567"))
+                   Ui.Messages.Clear()
+                   Save(f)
+                   Assert.StartsWith("عملیات ذخیره سازی اطلاعات با خطای پایگاه داده مواجه شد", Ui.Messages.Single())
+                   Assert.False(f.Visible)
+                   f.Dispose()
+               End Sub)
+    End Sub
+
+    ' J11: status colours on open: a future expiry keeps فعال green and shows the date; باطل wins
+    ' over a past expiry; تغییرمحل is red.
+    <Fact>
+    Public Sub OpenShowsTheStatusRules()
+        Login()
+        Env.AddMember(1001, "vazyat", "فعال", "engeza", Env.Shamsi(30))
+        Env.AddMember(1002, "vazyat", "باطل", "engeza", Env.Shamsi(-30))
+        Env.AddMember(1003, "vazyat", "تغییرمحل")
+        Dim seen As New List(Of String)
+        Ui.Run(Sub()
+                   For Each id In {1001, 1002, 1003}
+                       Dim f = OpenFile(id)
+                       seen.Add(f.lab_vazyat.Text & "|" & f.lab_vazyat.ForeColor.Name & "|" & f.lab_engeza.Text)
+                       f.Close()
+                   Next
+               End Sub)
+        Assert.Equal({"فعال|Green|" & Env.Shamsi(30), "باطل|Red|" & Env.Shamsi(-30), "تغییرمحل|Red|-"}, seen.ToArray())
+    End Sub
+
+    ' J13: leaving the last name or the mobile warns of misc records (ekhtar) that match, also when
+    ' stored with Arabic letters; before ekhtar exists nothing shows.
+    <Fact>
+    Public Sub MiscRecordsAreWarnedOnNameAndMobile()
+        Login()
+        Dim leave = Sub(f As frm_new, box As TextBox, text As String)
+                        box.Focus()
+                        box.Text = text
+                        f.txt_telvahed.Focus()
+                        Ui.Pump(50)
+                    End Sub
+        Ui.Run(Sub()
+                   Dim f = OpenNew()
+                   f.txt_nam.Text = "محمد"
+                   Ui.Messages.Clear()
+                   leave(f, f.txt_namkha, "کریمی")
+                   Assert.Empty(Ui.Messages)
+                   Env.Sql("CREATE TABLE ekhtar (id INTEGER PRIMARY KEY AUTOINCREMENT, nam varchar(250), namkha varchar(250), mobile varchar(250), advahed varchar(250), tozih TEXT)")
+                   Env.Sql("INSERT INTO ekhtar (nam, namkha, mobile) VALUES ('محمد', 'كريمي', '09351112233')")
+                   leave(f, f.txt_namkha, "کریمی")
+                   leave(f, f.txt_namkha, "احمدی")
+                   leave(f, f.txt_mobil, "09351112233")
+                   leave(f, f.txt_mobil, "09350000000")
+                   Assert.Equal({"توجه...!    1 سابقه متفرقه مشابه با این نام قبلا ثبت شده است", "توجه...!    1 سابقه متفرقه با این تلفن همراه قبلا ثبت شده است"}, Ui.Messages.ToArray())
+                   f.Close()
+               End Sub)
+    End Sub
+
+    ' J14: typing a shop name lists at most six stored names that contain it, in order, matching
+    ' Arabic ي/ك too.
+    <Fact>
+    Public Sub ShopNamesAreSuggestedWhileTyping()
+        Login()
+        Env.AddMember(1001, "namvahed", "نانوايي بربري")
+        Env.AddMember(1002, "namvahed", "نانوایی سنتی")
+        Env.AddMember(1003, "namvahed", "قصابی")
+        For i = 1 To 6
+            Env.AddMember(1003 + i, "namvahed", "نان " & i)
+        Next
+        Ui.Run(Sub()
+                   Dim f = OpenNew()
+                   f.TabControl1.SelectedTab = f.Tab_vahed
+                   f.txt_namvahed.Focus()
+                   Dim shown = Function() f.list_namvahed.Items.Cast(Of DataRowView)().Select(Function(r) CStr(r("namvahed"))).ToArray()
+                   f.txt_namvahed.Text = "نانوایی"
+                   Assert.Equal({"نانوايي بربري", "نانوایی سنتی"}, shown())
+                   f.txt_namvahed.Text = "نان"
+                   Assert.Equal({"نان 1", "نان 2", "نان 3", "نان 4", "نان 5", "نان 6"}, shown())
+                   f.Close()
+               End Sub)
+    End Sub
+
+    ' J15: the category combo lists the raste rows; choosing one fills the ISIC code and licence
+    ' type, and save keeps them.
+    <Fact>
+    Public Sub CategoryFillsIsicAndLicenceType()
+        Login()
+        Env.Sql("INSERT INTO raste (code, raste, noepar) VALUES ('5211', 'خواربار فروشی', 'توزیعی'), ('9302', 'آرایشگاه', 'خدمات')")
+        Ui.Run(Sub()
+                   Dim f = OpenNew()
+                   Fill(f, NationalId("001234567"))
+                   f.TabControl1.SelectedTab = f.Tab_vahed
+                   f.cmb_raste.Focus()
+                   Assert.Equal(2, f.cmb_raste.Items.Count)
+                   f.cmb_raste.SelectedIndex = 1
+                   Assert.Equal({"5211", "توزیعی"}, {f.lab_isic.Text, f.cmb_noepar.Text})
+                   Save(f)
+                   f.Close()
+               End Sub)
+        Dim r = Row(1001)
+        Assert.Equal({"خواربار فروشی", "5211", "توزیعی"}, {r("raste"), r("codeshogl"), r("noepar")})
+    End Sub
+
+    ' J16: select-all ticks the 22 documents; each is stored in its own flag column and restored
+    ' on open.
+    <Fact>
+    Public Sub DocumentsChecklistIsStoredAndRestored()
+        Login()
+        Dim id = SaveNew(NationalId("001234567"))
+        Ui.Run(Sub()
+                   Dim f = OpenFile(id)
+                   f.TabControl1.SelectedTab = f.Tab_madarek
+                   f.chk_selectall.Checked = True
+                   Assert.Equal(22, f.list_madarek.CheckedItems.Count)
+                   f.list_madarek.SetItemChecked(4, False)
+                   f.list_madarek.SetItemChecked(11, False)
+                   Save(f)
+                   f.Close()
+               End Sub)
+        Dim r = Row(id)
+        Dim flags = {"aks", "photoejare", "photokhedmat", "photoshenas", "photomelli", "shahdar", "daray", "azmon", "angosht", "amaken", "par", "gabztel", "ozvyat", "20", "tambar", "bazargani", "maj", "bazras", "tahsil1", "behdasht", "emza", "tahvil"}
+        Assert.Equal({"photokhedmat", "20"}, flags.Where(Function(c) CStr(r(c)) = "False").ToArray())
+        Assert.Equal(20, flags.Count(Function(c) CStr(r(c)) = "True"))
+        Ui.Run(Sub()
+                   Dim f = OpenFile(id)
+                   Assert.Equal({4, 11}, Enumerable.Range(0, 22).Where(Function(i) Not f.list_madarek.GetItemChecked(i)).ToArray())
+                   f.chk_selectall.Checked = True
+                   f.chk_selectall.Checked = False
+                   Assert.Equal(0, f.list_madarek.CheckedItems.Count)
+                   f.Close()
+               End Sub)
+    End Sub
+
+    ' J18: the licence window opens with the file's fields.
+    <Fact>
+    Public Sub LicenceWindowShowsTheFile()
+        Login()
+        Dim code = NationalId("001234567")
+        Ui.Run(Sub()
+                   Dim f = OpenNew()
+                   Fill(f, code)
+                   f.txt_shenase.Text = "987654"
+                   f.btn_parvane.PerformClick()
+                   Dim p = Application.OpenForms.OfType(Of frm_parvane)().Single()
+                   Assert.Equal({"نام : علی", "کدملی : " & code, "شناسه صنفی : 987654", etsarbarg, etrais}, {p.lab_nam.Text, p.lab_codemeli.Text, p.lab_shenase.Text, p.lab_etsarbarg.Text, p.lab_etrais.Text})
+                   p.Close()
+                   f.Close()
+               End Sub)
+    End Sub
+
+    ' J26: the notes badge shows while there are notes; the report text and the chief's-signature
+    ' choice are kept in the registry for the next file opened.
+    <Fact>
+    Public Sub NotesBadgeAndReportSettingsAreKept()
+        Login()
+        Ui.Run(Sub()
+                   Dim f = OpenNew()
+                   f.TabControl1.SelectedTab = f.Tab_tozih
+                   f.txt_tozih.Text = "پیگیری"
+                   Assert.True(f.lab_notification.Visible)
+                   f.txt_tozih.Text = ""
+                   Assert.False(f.lab_notification.Visible)
+                   f.txt_matnname.Text = "متن آزمون"
+                   f.chk_rais.Checked = False
+                   f.Close()
+                   Dim g = OpenNew()
+                   Assert.Equal("متن آزمون", g.txt_matnname.Text)
+                   Assert.False(g.chk_rais.Checked)
+                   g.chk_rais.Checked = True
+                   g.Close()
+               End Sub)
+    End Sub
+
+    ' J19: the person form checks its fields and the national id, keeps a driver in mobasher, and
+    ' a second save updates the same row.
+    <Fact>
+    Public Sub PersonFormChecksAndSavesADriver()
+        Login()
+        Ui.Run(Sub()
+                   Dim d As New frm_shagelin()
+                   d.id = 1001
+                   d.semat = 4
+                   d.Show()
+                   Ui.Messages.Clear()
+                   d.btn_save.PerformClick()
+                   d.txt_codemeli.Focus()
+                   d.txt_codemeli.Text = "0012345678"
+                   d.txt_nam.Focus()
+                   FillPerson(d, NationalId("001234567"), "جواد")
+                   d.txt_mobil.Text = "0914765432"
+                   d.btn_save.PerformClick()
+                   Assert.Equal({"  کد ملی درج نشده است  ", " کد ملی وارد شده صحیح نمی باشد ", "  شماره تلفن همراه درج نشده است  "}, Ui.Messages.ToArray())
+                   d.txt_mobil.Text = "09147654321"
+                   d.btn_save.PerformClick()
+                   d.txt_nam.Text = "جلال"
+                   d.btn_save.PerformClick()
+                   d.Close()
+               End Sub)
+        Dim rows = Env.Sql("SELECT semat, nam FROM mobasher")
+        Assert.Equal(1, rows.Rows.Count)
+        Assert.Equal({"4", "جلال"}, rows.Rows(0).ItemArray.Select(Function(v) v.ToString()).ToArray())
+        Assert.Equal(0, Env.Sql("SELECT * FROM sharik").Rows.Count)
+    End Sub
+
+    ' J20: no entry on an unsaved file, a too short description is refused, and delete does
+    ' nothing until an entry is picked.
+    <Fact>
+    Public Sub AccountEntryChecks()
+        Login()
+        Dim id = SaveNew(NationalId("001234567"))
+        Ui.Run(Sub()
+                   Dim n = OpenNew()
+                   n.TabControl1.SelectedTab = n.Tab_mali
+                   n.txt_sharh.Text = "ورودیه"
+                   n.txt_bedehkar.Text = "100"
+                   Ui.Messages.Clear()
+                   n.btn_ins.PerformClick()
+                   n.Close()
+                   Dim f = OpenFile(id)
+                   f.TabControl1.SelectedTab = f.Tab_mali
+                   f.txt_sharh.Text = "و"
+                   f.txt_bedehkar.Text = "100"
+                   f.btn_ins.PerformClick()
+                   f.btn_del.PerformClick()
+                   Assert.Equal({"لطفا شرح عملکرد را بصورت صحیح وارد نمایید"}, Ui.Messages.ToArray())
+                   f.Close()
+               End Sub)
+        Assert.Equal(0, Env.Sql("SELECT * FROM hesabaza").Rows.Count)
     End Sub
 End Class
