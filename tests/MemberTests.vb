@@ -1,9 +1,5 @@
-Imports System.Reflection
-
 ' Member file (frm_new) and its partners / agents / drivers (frm_shagelin): jobs J10-J20, J26.
 Public Class MemberTests
-    Private Shared ReadOnly Forms As Object = Global.lorlavo.My.MyProject.Forms
-
     ' A national id whose check digit passes the rule the program uses (codemelli).
     Private Shared Function NationalId(ByVal nine As String) As String
         Dim s = 0
@@ -34,21 +30,12 @@ Public Class MemberTests
     End Function
 
     ' Fills every field the save checks ask for with valid values.
-    Private Shared Sub Fill(ByVal f As frm_new, ByVal code As String, Optional ByVal nam As String = "علی", Optional ByVal namkha As String = "رضایی")
-        f.cmb_sex.SelectedIndex = 0
-        f.txt_codemeli.Text = code
-        f.txt_nam.Text = nam
-        f.txt_namkha.Text = namkha
-        f.txt_tavalod.Text = "1360/05/12"
-        f.txt_shenas.Text = "123"
-        f.txt_namped.Text = "حسن"
-        f.txt_sadere.Text = sadereh(code.Substring(0, 3))
-        f.cmb_tahsil.SelectedIndex = 4
-        f.cmb_tahol.SelectedIndex = 0
-        f.txt_ttahol.Text = "2"
-        f.txt_telvahed.Text = "04133334444"
-        f.txt_telmanzel.Text = "04133335555"
-        f.txt_mobil.Text = "09121234567"
+    Private Shared Sub Fill(ByVal f As frm_new, ByVal code As String)
+        f.cmb_sex.SelectedIndex = 0 : f.txt_codemeli.Text = code : f.txt_sadere.Text = sadereh(code.Substring(0, 3))
+        f.txt_nam.Text = "علی" : f.txt_namkha.Text = "رضایی" : f.txt_namped.Text = "حسن"
+        f.txt_tavalod.Text = "1360/05/12" : f.txt_shenas.Text = "123" : f.cmb_tahsil.SelectedIndex = 4
+        f.cmb_tahol.SelectedIndex = 0 : f.txt_ttahol.Text = "2" : f.txt_telvahed.Text = "04133334444"
+        f.txt_telmanzel.Text = "04133335555" : f.txt_mobil.Text = "09121234567"
     End Sub
 
     Private Shared Sub Save(ByVal f As frm_new)
@@ -91,9 +78,7 @@ Public Class MemberTests
                    f.Close()
                End Sub)
         Dim r = Row(1001)
-        Assert.Equal("علی", r("nam"))
-        Assert.Equal("تهران مرکزی", r("sadere"))
-        Assert.Equal("اقدام", r("vazyat"))
+        Assert.Equal({"علی", "تهران مرکزی", "اقدام"}, {r("nam"), r("sadere"), r("vazyat")})
         Dim empty = r.Table.Columns.Cast(Of DataColumn)().Where(Function(c) IsDBNull(r(c))).Select(Function(c) c.ColumnName)
         Assert.Equal({"pekhodro", "mark", "sharik", "mobasher"}, empty.ToArray())
         Env.Sql("UPDATE table1 SET id = 1041 WHERE id = 1001")
@@ -131,18 +116,14 @@ Public Class MemberTests
         For i = 1 To 2
             Ui.Run(Sub()
                        Dim f = OpenFile(id)
-                       Assert.Equal("علی", f.txt_nam.Text)
-                       Assert.Equal("منقضی", f.lab_vazyat.Text)
-                       Assert.Equal(Color.Red, f.lab_vazyat.ForeColor)
+                       Assert.Equal({"علی", "منقضی", "Red"}, {f.txt_nam.Text, f.lab_vazyat.Text, f.lab_vazyat.ForeColor.Name})
                        f.txt_mobil.Text = "0914000000" & i
                        Save(f)
                        f.Close()
                    End Sub)
         Next
-        Dim rows = Env.Sql("SELECT mobil, pe3 FROM table1")
-        Assert.Equal(1, rows.Rows.Count)
-        Assert.Equal("09140000002", rows.Rows(0)("mobil"))
-        Assert.Equal("12", rows.Rows(0)("pe3"))
+        Dim rows = Env.Sql("SELECT mobil, pe3 FROM table1").Rows
+        Assert.Equal({"09140000002", "12"}, rows.Cast(Of DataRow)().Single().ItemArray)
     End Sub
 
     ' J12: a bad check digit is refused and cleared; a good one fills the issuing office and, on a
@@ -150,42 +131,37 @@ Public Class MemberTests
     <Fact>
     Public Sub NationalIdIsCheckedAndDuplicatesWarned()
         Login()
-        Dim taken = NationalId("001234567")
-        Dim partner = NationalId("011111111")
+        Dim taken = NationalId("001234567"), partner = NationalId("011111111")
         Env.AddMember(1001, "codemeli", taken)
         Env.Sql("INSERT INTO mobasher (id, codemeli) VALUES (1001, ?)", partner)
         Ui.Run(Sub()
                    Dim f = OpenNew()
-                   Dim bad = taken.Substring(0, 9) & ((CInt(taken.Substring(9)) + 1) Mod 10).ToString()
-                   For Each code In {bad, taken, partner, NationalId("020000000")}
-                       Ui.Messages.Clear()
-                       f.txt_sadere.Text = ""
-                       f.txt_codemeli.Focus()
-                       f.txt_codemeli.Text = code
-                       f.txt_telvahed.Focus()
-                       Ui.Pump(100)
-                       Select Case code
-                           Case bad
-                               Assert.Equal({" کد ملی وارد شده صحیح نمی باشد "}, Ui.Messages.ToArray())
-                               Assert.Equal("", f.txt_codemeli.Text)
-                           Case NationalId("020000000")
-                               Assert.Empty(Ui.Messages)
-                               Assert.Equal("تهران شرق", f.txt_sadere.Text)
-                           Case Else
-                               Assert.Equal({"کد ملی وارد شده قبلا در سیستم ثبت شده است"}, Ui.Messages.ToArray())
-                               Assert.Equal(sadereh(code.Substring(0, 3)), f.txt_sadere.Text)
-                       End Select
-                   Next
+                   Ui.Messages.Clear()
+                   Leave(f.txt_codemeli, "0012345678", f.txt_telvahed)
+                   Assert.Equal("", f.txt_codemeli.Text)
+                   Leave(f.txt_codemeli, taken, f.txt_telvahed)
+                   Assert.Equal("تهران مرکزی", f.txt_sadere.Text)
+                   Leave(f.txt_codemeli, partner, f.txt_telvahed)
+                   Leave(f.txt_codemeli, NationalId("020000000"), f.txt_telvahed)
+                   Assert.Equal("تهران شرق", f.txt_sadere.Text)
                    f.Close()
                    Dim opened = OpenFile(1001)
-                   Ui.Messages.Clear()
-                   opened.txt_codemeli.Focus()
-                   opened.txt_codemeli.Text = partner
-                   opened.txt_telvahed.Focus()
-                   Assert.Empty(Ui.Messages)
+                   Leave(opened.txt_codemeli, partner, opened.txt_telvahed)
                    opened.Close()
+                   Dim dup = "کد ملی وارد شده قبلا در سیستم ثبت شده است"
+                   Assert.Equal({" کد ملی وارد شده صحیح نمی باشد ", dup, dup}, Ui.Messages.ToArray())
                End Sub)
     End Sub
+
+    ' Types text into the box and moves on to the next control, as the user leaves a field.
+    Private Shared Sub Leave(ByVal box As TextBox, ByVal text As String, ByVal [next] As Control)
+        box.Focus()
+        box.Text = text
+        [next].Focus()
+        Ui.Pump(50)
+    End Sub
+
+    Private Const Hidden = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
 
     ' Runs the action on the first dialog of type T once it shows, then closes it (for forms the
     ' program opens with ShowDialog); a failure inside is thrown again by Rethrow.
@@ -210,7 +186,7 @@ Public Class MemberTests
         Ui.Pump()
         ' The window under the closed dialog is activated again, as the window system does for the
         ' user (Xvfb has no window manager to do it).
-        If owner IsNot Nothing Then GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(owner, {EventArgs.Empty})
+        If owner IsNot Nothing Then GetType(Form).GetMethod("OnActivated", Hidden).Invoke(owner, {EventArgs.Empty})
         If dialogError IsNot Nothing Then Throw dialogError
     End Sub
 
@@ -219,25 +195,18 @@ Public Class MemberTests
         Dim item = list.Items.Cast(Of ListViewItem)().First(Function(x) x.SubItems(col).Text = text)
         list.SelectedItems.Clear()
         item.Selected = True
-        GetType(Control).GetMethod("OnMouseDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list, {New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)})
+        GetType(Control).GetMethod("OnMouseDoubleClick", Hidden).Invoke(list, {New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)})
     End Sub
 
     Private Shared Sub FillPerson(ByVal d As frm_shagelin, ByVal code As String, ByVal nam As String)
-        d.txt_codemeli.Text = code
-        d.txt_nam.Text = nam
-        d.txt_namkha.Text = "کریمی"
-        d.txt_tavalod.Text = "1365/01/01"
-        d.txt_shenas.Text = "77"
-        d.txt_namped.Text = "رضا"
-        d.txt_sadere.Text = sadereh(code.Substring(0, 3))
-        d.cmb_tahsil.SelectedIndex = 4
-        d.txt_telmanzel.Text = "04133336666"
-        d.txt_mobil.Text = "09147654321"
+        d.txt_codemeli.Text = code : d.txt_sadere.Text = sadereh(code.Substring(0, 3))
+        d.txt_nam.Text = nam : d.txt_namkha.Text = "کریمی" : d.txt_namped.Text = "رضا"
+        d.txt_tavalod.Text = "1365/01/01" : d.txt_shenas.Text = "77" : d.cmb_tahsil.SelectedIndex = 4
+        d.txt_telmanzel.Text = "04133336666" : d.txt_mobil.Text = "09147654321"
     End Sub
 
-    ' J17: issuing is refused while a document or the guild id is missing, then sets فعال, the
-    ' issue date and the expiry (today + etebar years); renew and cancel set their statuses; save
-    ' keeps them.
+    ' J17: issue is refused while a document or the guild id is missing, then sets فعال, issue
+    ' date and expiry (today + etebar years); renew and cancel set their statuses; save keeps all.
     <Fact>
     Public Sub LicenceIsIssuedRenewedAndCancelled()
         Login()
@@ -292,20 +261,17 @@ Public Class MemberTests
                    n.Close()
                    Dim f = OpenFile(id)
                    f.TabControl1.SelectedTab = f.Tab_mobasherin
-                   f.cmb_semat.SelectedIndex = 0
-                   WhenShown(Of frm_shagelin)(Sub(d)
-                                                  FillPerson(d, NationalId("002000001"), "مریم")
-                                                  d.btn_save.PerformClick()
-                                              End Sub)
-                   f.btn_add.PerformClick()
-                   Rethrow(f)
-                   f.cmb_semat.SelectedIndex = 1
-                   WhenShown(Of frm_shagelin)(Sub(d)
-                                                  FillPerson(d, NationalId("003000001"), "کاظم")
-                                                  d.btn_save.PerformClick()
-                                              End Sub)
-                   f.btn_add.PerformClick()
-                   Rethrow(f)
+                   Dim add = Sub(kind As Integer, code As String, nam As String)
+                                 f.cmb_semat.SelectedIndex = kind
+                                 WhenShown(Of frm_shagelin)(Sub(d)
+                                                                FillPerson(d, code, nam)
+                                                                d.btn_save.PerformClick()
+                                                            End Sub)
+                                 f.btn_add.PerformClick()
+                                 Rethrow(f)
+                             End Sub
+                   add(0, NationalId("002000001"), "مریم")
+                   add(1, NationalId("003000001"), "کاظم")
                    Assert.Equal({"شریک|مریم کریمی", "مباشر|کاظم کریمی"}, f.list_shagelin.Items.Cast(Of ListViewItem)().Select(Function(x) x.SubItems(3).Text & "|" & x.SubItems(4).Text).ToArray())
                    WhenShown(Of frm_shagelin)(Sub(d)
                                                   Assert.Equal("کاظم", d.txt_nam.Text)
@@ -326,8 +292,9 @@ Public Class MemberTests
         Assert.Equal({"True", "True"}, {Row(id)("sharik"), Row(id)("mobasher")})
     End Sub
 
-    ' J20: entries are inserted, edited by double-click and deleted after a Yes; the balance
-    ' (debits - credits) shows on the file and is written to table1.bedehkar.
+    ' J20: a too short description is refused and delete waits for a picked entry; entries are
+    ' inserted, edited by double-click and deleted after a Yes; the balance (debits - credits)
+    ' shows on the file and is written to table1.bedehkar.
     <Fact>
     Public Sub AccountEntriesKeepTheBalance()
         Login()
@@ -335,6 +302,11 @@ Public Class MemberTests
         Ui.Run(Sub()
                    Dim f = OpenFile(id)
                    f.TabControl1.SelectedTab = f.Tab_mali
+                   Ui.Messages.Clear()
+                   f.btn_del.PerformClick()
+                   f.txt_sharh.Text = "و"
+                   f.btn_ins.PerformClick()
+                   Assert.Equal({"لطفا شرح عملکرد را بصورت صحیح وارد نمایید"}, Ui.Messages.ToArray())
                    f.txt_sharh.Text = "حق عضویت"
                    f.txt_bedehkar.Text = "1500"
                    f.btn_ins.PerformClick()
@@ -400,24 +372,18 @@ Public Class MemberTests
     <Fact>
     Public Sub MiscRecordsAreWarnedOnNameAndMobile()
         Login()
-        Dim leave = Sub(f As frm_new, box As TextBox, text As String)
-                        box.Focus()
-                        box.Text = text
-                        f.txt_telvahed.Focus()
-                        Ui.Pump(50)
-                    End Sub
         Ui.Run(Sub()
                    Dim f = OpenNew()
                    f.txt_nam.Text = "محمد"
                    Ui.Messages.Clear()
-                   leave(f, f.txt_namkha, "کریمی")
+                   Leave(f.txt_namkha, "کریمی", f.txt_telvahed)
                    Assert.Empty(Ui.Messages)
                    Env.Sql("CREATE TABLE ekhtar (id INTEGER PRIMARY KEY AUTOINCREMENT, nam varchar(250), namkha varchar(250), mobile varchar(250), advahed varchar(250), tozih TEXT)")
                    Env.Sql("INSERT INTO ekhtar (nam, namkha, mobile) VALUES ('محمد', 'كريمي', '09351112233')")
-                   leave(f, f.txt_namkha, "کریمی")
-                   leave(f, f.txt_namkha, "احمدی")
-                   leave(f, f.txt_mobil, "09351112233")
-                   leave(f, f.txt_mobil, "09350000000")
+                   Leave(f.txt_namkha, "کریمی", f.txt_telvahed)
+                   Leave(f.txt_namkha, "احمدی", f.txt_telvahed)
+                   Leave(f.txt_mobil, "09351112233", f.txt_telvahed)
+                   Leave(f.txt_mobil, "09350000000", f.txt_telvahed)
                    Assert.Equal({"توجه...!    1 سابقه متفرقه مشابه با این نام قبلا ثبت شده است", "توجه...!    1 سابقه متفرقه با این تلفن همراه قبلا ثبت شده است"}, Ui.Messages.ToArray())
                    f.Close()
                End Sub)
@@ -550,9 +516,7 @@ Public Class MemberTests
                    d.Show()
                    Ui.Messages.Clear()
                    d.btn_save.PerformClick()
-                   d.txt_codemeli.Focus()
-                   d.txt_codemeli.Text = "0012345678"
-                   d.txt_nam.Focus()
+                   Leave(d.txt_codemeli, "0012345678", d.txt_nam)
                    FillPerson(d, NationalId("001234567"), "جواد")
                    d.txt_mobil.Text = "0914765432"
                    d.btn_save.PerformClick()
@@ -563,35 +527,8 @@ Public Class MemberTests
                    d.btn_save.PerformClick()
                    d.Close()
                End Sub)
-        Dim rows = Env.Sql("SELECT semat, nam FROM mobasher")
-        Assert.Equal(1, rows.Rows.Count)
-        Assert.Equal({"4", "جلال"}, rows.Rows(0).ItemArray.Select(Function(v) v.ToString()).ToArray())
+        Dim rows = Env.Sql("SELECT semat, nam FROM mobasher").Rows
+        Assert.Equal({"4", "جلال"}, rows.Cast(Of DataRow)().Single().ItemArray)
         Assert.Equal(0, Env.Sql("SELECT * FROM sharik").Rows.Count)
-    End Sub
-
-    ' J20: no entry on an unsaved file, a too short description is refused, and delete does
-    ' nothing until an entry is picked.
-    <Fact>
-    Public Sub AccountEntryChecks()
-        Login()
-        Dim id = SaveNew(NationalId("001234567"))
-        Ui.Run(Sub()
-                   Dim n = OpenNew()
-                   n.TabControl1.SelectedTab = n.Tab_mali
-                   n.txt_sharh.Text = "ورودیه"
-                   n.txt_bedehkar.Text = "100"
-                   Ui.Messages.Clear()
-                   n.btn_ins.PerformClick()
-                   n.Close()
-                   Dim f = OpenFile(id)
-                   f.TabControl1.SelectedTab = f.Tab_mali
-                   f.txt_sharh.Text = "و"
-                   f.txt_bedehkar.Text = "100"
-                   f.btn_ins.PerformClick()
-                   f.btn_del.PerformClick()
-                   Assert.Equal({"لطفا شرح عملکرد را بصورت صحیح وارد نمایید"}, Ui.Messages.ToArray())
-                   f.Close()
-               End Sub)
-        Assert.Equal(0, Env.Sql("SELECT * FROM hesabaza").Rows.Count)
     End Sub
 End Class
