@@ -131,9 +131,10 @@ Public Class MemberTests
     <Fact>
     Public Sub NationalIdIsCheckedAndDuplicatesWarned()
         Login()
-        Dim taken = NationalId("001234567"), partner = NationalId("011111111")
+        Dim taken = NationalId("001234567"), partner = NationalId("011111111"), agent = NationalId("015111111")
         Env.AddMember(1001, "codemeli", taken)
-        Env.Sql("INSERT INTO mobasher (id, codemeli) VALUES (1001, ?)", partner)
+        Env.Sql("INSERT INTO sharik (id, codemeli) VALUES (1001, ?)", partner)
+        Env.Sql("INSERT INTO mobasher (id, codemeli) VALUES (1001, ?)", agent)
         Ui.Run(Sub()
                    Dim f = OpenNew()
                    Ui.Messages.Clear()
@@ -142,6 +143,7 @@ Public Class MemberTests
                    Leave(f.txt_codemeli, taken, f.txt_telvahed)
                    Assert.Equal("تهران مرکزی", f.txt_sadere.Text)
                    Leave(f.txt_codemeli, partner, f.txt_telvahed)
+                   Leave(f.txt_codemeli, agent, f.txt_telvahed)
                    Leave(f.txt_codemeli, NationalId("020000000"), f.txt_telvahed)
                    Assert.Equal("تهران شرق", f.txt_sadere.Text)
                    f.Close()
@@ -149,7 +151,7 @@ Public Class MemberTests
                    Leave(opened.txt_codemeli, partner, opened.txt_telvahed)
                    opened.Close()
                    Dim dup = "کد ملی وارد شده قبلا در سیستم ثبت شده است"
-                   Assert.Equal({" کد ملی وارد شده صحیح نمی باشد ", dup, dup}, Ui.Messages.ToArray())
+                   Assert.Equal({" کد ملی وارد شده صحیح نمی باشد ", dup, dup, dup}, Ui.Messages.ToArray())
                End Sub)
     End Sub
 
