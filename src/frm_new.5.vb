@@ -308,9 +308,9 @@ Partial Public Class frm_new
 
             ' It is reached only when every step above succeeded. Any exception skips the closes
             ' and disposals and goes to the Catch.
-            MsgBox("عملیات ذخیره سازی اطلاعات با موفقیت به پایان رسید", MsgBoxStyle.Information, "")
+            Me.Invoke(Sub() MsgBox("عملیات ذخیره سازی اطلاعات با موفقیت به پایان رسید", MsgBoxStyle.Information, ""))
         Catch ex As Exception
-            MsgBox("عملیات ذخیره سازی اطلاعات با خطای پایگاه داده مواجه شد" & vbCrLf & "لطفا آدرس پایگاه داده را از قسمت تنظیمات بررسی نمایید" & vbCrLf & ex.Message, MsgBoxStyle.Critical, "!...خطا")
+            Me.Invoke(Sub() MsgBox("عملیات ذخیره سازی اطلاعات با خطای پایگاه داده مواجه شد" & vbCrLf & "لطفا آدرس پایگاه داده را از قسمت تنظیمات بررسی نمایید" & vbCrLf & ex.Message, MsgBoxStyle.Critical, "!...خطا"))
             ' Any failure in the save, including a bad list index or a closed database, shows the
             ' error and closes the form.
             Me.Close()
