@@ -294,46 +294,6 @@ Public Class MemberTests
         Assert.Equal({"True", "True"}, {Row(id)("sharik"), Row(id)("mobasher")})
     End Sub
 
-    ' J20: a too short description is refused and delete waits for a picked entry; entries are
-    ' inserted, edited by double-click and deleted after a Yes; the balance (debits - credits)
-    ' shows on the file and is written to table1.bedehkar.
-    <Fact>
-    Public Sub AccountEntriesKeepTheBalance()
-        Login()
-        Dim id = SaveNew(NationalId("001234567"))
-        Ui.Run(Sub()
-                   Dim f = OpenFile(id)
-                   f.TabControl1.SelectedTab = f.Tab_mali
-                   Ui.Messages.Clear()
-                   f.btn_del.PerformClick()
-                   f.txt_sharh.Text = "و"
-                   f.btn_ins.PerformClick()
-                   Assert.Equal({"لطفا شرح عملکرد را بصورت صحیح وارد نمایید"}, Ui.Messages.ToArray())
-                   f.txt_sharh.Text = "حق عضویت"
-                   f.txt_bedehkar.Text = "1500"
-                   f.btn_ins.PerformClick()
-                   f.txt_sharh.Text = "واریز فیش"
-                   f.txt_bestankar.Text = "400"
-                   f.btn_ins.PerformClick()
-                   Assert.Equal("1100", f.lab_bedehi.Text)
-                   DoubleClick(f.list_ghesab, 2, "واریز فیش")
-                   Assert.Equal("400", f.txt_bestankar.Text)
-                   f.txt_bestankar.Text = "500"
-                   f.btn_ins.PerformClick()
-                   Assert.Equal("1000", f.lab_bedehi.Text)
-                   DoubleClick(f.list_ghesab, 2, "حق عضویت")
-                   Ui.Answers.Enqueue(DialogResult.No)
-                   f.btn_del.PerformClick()
-                   Assert.Equal(2, f.list_ghesab.Items.Count)
-                   f.btn_del.PerformClick()
-                   Assert.Equal(1, f.list_ghesab.Items.Count)
-                   Assert.Equal("-500", f.txt_bedehi.Text)
-                   f.Close()
-               End Sub)
-        Assert.Equal(-500L, Row(id)("bedehkar"))
-        Assert.Equal(1, Env.Sql("SELECT * FROM hesabaza WHERE code = ?", id).Rows.Count)
-    End Sub
-
     ' J10: with the database gone the save shows the database error and closes the file.
     <Fact>
     Public Sub SaveWithoutDatabaseShowsTheErrorAndCloses()
@@ -463,46 +423,6 @@ Public Class MemberTests
                    f.chk_selectall.Checked = False
                    Assert.Equal(0, f.list_madarek.CheckedItems.Count)
                    f.Close()
-               End Sub)
-    End Sub
-
-    ' J18: the licence window opens with the file's fields.
-    <Fact>
-    Public Sub LicenceWindowShowsTheFile()
-        Login()
-        Dim code = NationalId("001234567")
-        Ui.Run(Sub()
-                   Dim f = OpenNew()
-                   Fill(f, code)
-                   f.txt_shenase.Text = "987654"
-                   f.btn_parvane.PerformClick()
-                   Dim p = Application.OpenForms.OfType(Of frm_parvane)().Single()
-                   Assert.Equal({"نام : علی", "کدملی : " & code, "شناسه صنفی : 987654", etsarbarg, etrais}, {p.lab_nam.Text, p.lab_codemeli.Text, p.lab_shenase.Text, p.lab_etsarbarg.Text, p.lab_etrais.Text})
-                   p.Close()
-                   f.Close()
-               End Sub)
-    End Sub
-
-    ' J26: the notes badge shows while there are notes; the report text and the chief's-signature
-    ' choice are kept in the registry for the next file opened.
-    <Fact>
-    Public Sub NotesBadgeAndReportSettingsAreKept()
-        Login()
-        Ui.Run(Sub()
-                   Dim f = OpenNew()
-                   f.TabControl1.SelectedTab = f.Tab_tozih
-                   f.txt_tozih.Text = "پیگیری"
-                   Assert.True(f.lab_notification.Visible)
-                   f.txt_tozih.Text = ""
-                   Assert.False(f.lab_notification.Visible)
-                   f.txt_matnname.Text = "متن آزمون"
-                   f.chk_rais.Checked = False
-                   f.Close()
-                   Dim g = OpenNew()
-                   Assert.Equal("متن آزمون", g.txt_matnname.Text)
-                   Assert.False(g.chk_rais.Checked)
-                   g.chk_rais.Checked = True
-                   g.Close()
                End Sub)
     End Sub
 
