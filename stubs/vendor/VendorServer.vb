@@ -192,7 +192,7 @@ Public Module VendorServer
     Private Sub Answer(s As Stream, status As Integer, contentType As String, body As Byte(), headOnly As Boolean)
         Dim reason = If(status = 200, "OK", If(status = 404, "Not Found", If(status = 400, "Bad Request", "Internal Server Error")))
         Dim head = "HTTP/1.1 " & status & " " & reason & vbCrLf & "Content-Type: " & contentType & vbCrLf &
-                   "Content-Length: " & body.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf
+                   "Content-Length: " & body.Length & vbCrLf & "Connection: close" & vbCrLf & "Proxy-Connection: close" & vbCrLf & vbCrLf
         Dim h = Encoding.ASCII.GetBytes(head)
         s.Write(h, 0, h.Length)
         If Not headOnly Then s.Write(body, 0, body.Length)
