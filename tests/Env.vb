@@ -62,6 +62,16 @@ Public Module Env
         Sql("INSERT INTO table1 (" & String.Join(",", cols) & ") VALUES (" & String.Join(",", cols.Select(Function(c) "?")) & ")", vals.ToArray())
     End Sub
 
+    ''' <summary>A saved member file opened as the search opens it (id set, open(), Show); waits for the load.</summary>
+    Public Function OpenFile(ByVal id As Integer) As frm_new
+        Dim f As New frm_new With {.id = id}
+        f.open()
+        f.Show()
+        Ui.WaitUntil(Function() Not f.BackgroundWorker1.IsBusy)
+        Ui.Pump()
+        Return f
+    End Function
+
     ''' <summary>Today's Persian date as the program writes it, days added.</summary>
     Public Function Shamsi(Optional ByVal days As Integer = 0) As String
         Dim pc As New Globalization.PersianCalendar

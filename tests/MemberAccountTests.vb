@@ -5,13 +5,9 @@ Imports Microsoft.Win32
 ''' the report settings kept in the registry (J26).
 ''' </summary>
 Public Class MemberAccountTests
-    ' A file opened as search opens it: id set, open() started, then shown; waits for the load.
+    ' A file opened as search opens it, on its account tab.
     Private Shared Function OpenFile(ByVal id As Integer) As frm_new
-        Dim f As New frm_new With {.id = id}
-        f.open()
-        f.Show()
-        Ui.WaitUntil(Function() Not f.BackgroundWorker1.IsBusy)
-        Ui.Pump()
+        Dim f = Env.OpenFile(id)
         f.TabControl1.SelectedTab = f.Tab_mali
         Return f
     End Function

@@ -18,17 +18,6 @@ Public Class MemberTests
         Return f
     End Function
 
-    ' Opens a saved file as the search window does (id set, open(), Show) and waits for the load.
-    Private Shared Function OpenFile(ByVal id As Integer) As frm_new
-        Dim f As New frm_new()
-        f.id = id
-        f.open()
-        f.Show()
-        Ui.WaitUntil(Function() Not f.BackgroundWorker1.IsBusy)
-        Ui.Pump()
-        Return f
-    End Function
-
     ' Fills every field the save checks ask for with valid values.
     Private Shared Sub Fill(ByVal f As frm_new, ByVal code As String)
         f.cmb_sex.SelectedIndex = 0 : f.txt_codemeli.Text = code : f.txt_sadere.Text = sadereh(code.Substring(0, 3))

@@ -29,16 +29,6 @@ Public Class PrintTests
                         .Select(Function(f) File.ReadAllText(f)).ToArray()
     End Function
 
-    ' A member file opened in frm_new as a user opens it (open() loads it on the worker).
-    Private Shared Function OpenFile(ByVal id As Integer) As frm_new
-        Dim f As New frm_new With {.id = id}
-        f.Show()
-        f.open()
-        Ui.WaitUntil(Function() Not f.BackgroundWorker1.IsBusy)
-        Ui.Pump()
-        Return f
-    End Function
-
     ' Clicks, and when the window of type T that the click opens with ShowDialog shows, runs check
     ' on it and closes it; rethrows what check threw.
     Private Shared Sub ClickWithDialog(Of T As Form)(ByVal click As Action, ByVal check As Action(Of T))

@@ -19,7 +19,7 @@ Public Class ScanTests
                    unsaved.btn_scanpic.PerformClick()
                    unsaved.Close()
                    Assert.False(Directory.Exists(Path.Combine(folder, "pics")))
-                   Dim f = Pictures.OpenMember(2001)
+                   Dim f = OpenFile(2001)
                    Ui.Files.Enqueue(photo)
                    f.btn_uploadpic.PerformClick()
                    Dim file = Path.Combine(folder, "pics", "2001.jpg")
@@ -46,7 +46,7 @@ Public Class ScanTests
         File.Copy(Pictures.Sample(), Path.Combine(madarek, "2002-2.jpg"))
         Ui.Run(Sub()
                    Ui.Messages.Clear()
-                   Dim f = Pictures.OpenMember(2002)
+                   Dim f = OpenFile(2002)
                    f.TabControl1.SelectedTab = f.Tab_madarek
                    f.btn_scan_madarek.PerformClick()
                    Ui.Files.Enqueue(Pictures.Sample())
@@ -225,17 +225,6 @@ Friend Module Pictures
 
     Function Names(ByVal list As ListView) As String()
         Return list.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
-    End Function
-
-    ''' <summary>A saved member file opened the way the search opens it.</summary>
-    Function OpenMember(ByVal id As Integer) As frm_new
-        Dim f As New frm_new()
-        f.id = id
-        f.open()
-        f.Show()
-        Ui.WaitUntil(Function() Not f.BackgroundWorker1.IsBusy)
-        Ui.Pump()
-        Return f
     End Function
 
     ' Mono 6.8 hands no file to xdg-open: Process.Start of an existing picture (not executable)
