@@ -1,4 +1,3 @@
-Imports System.Reflection
 
 ''' <summary>Opening windows from the main menu, raising control events, waiting for the search.</summary>
 Friend Module FindUi
@@ -6,11 +5,6 @@ Friend Module FindUi
         item.PerformClick()
         Return Application.OpenForms.OfType(Of T)().Last()
     End Function
-
-    ' Raises a control's event the way input does (OnKeyDown, OnMouseDoubleClick, OnGotFocus...).
-    Sub Fire(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
-        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
-    End Sub
 
     Sub Search(ByVal f As Frm_find, Optional ByVal button As Button = Nothing)
         If button Is Nothing Then button = f.btn_serch
@@ -94,7 +88,7 @@ Public Class FindTests
                    f.txt_bedehi.Text = "1000" : check("1001") : f.txt_bedehi.Text = ""
                    f.cmb_daray.Text = "ناقص" : check("1002") : f.cmb_daray.Text = ""
                    f.cmb_noebimeh.Text = "تامین اجتماعی" : check("1001") : f.cmb_noebimeh.Text = ""
-                   Fire(f.cmb_raste, "OnGotFocus", EventArgs.Empty)
+                   Ui.Raise(f.cmb_raste, "OnGotFocus", EventArgs.Empty)
                    f.cmb_raste.SelectedIndex = 1
                    Assert.Equal("5211", f.lab_isic.Text)
                    check("1001") : f.cmb_raste.Text = ""
@@ -119,13 +113,13 @@ Public Class FindTests
                    Dim f = FromMenu(Of Frm_find)(Main.mno_find)
                    Search(f)
                    Pick(f.ListView1, 2)
-                   Fire(f.ListView1, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.Enter))
+                   Ui.Raise(f.ListView1, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.Enter))
                    Assert.Equal("*", f.ListView1.Items(2).SubItems(1).Text)
                    Assert.Equal("*", Sql("SELECT mark FROM table1 WHERE id = 1001").Rows(0)(0))
                    f.cmb_noeserch.SelectedIndex = 9
                    Search(f)
                    Assert.Equal("1001", FindUi.Ids(f.ListView1))
-                   Fire(f.ListView1, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.Enter))
+                   Ui.Raise(f.ListView1, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.Enter))
                    Assert.Equal("", f.ListView1.Items(0).SubItems(1).Text)
                    Assert.Equal("", Sql("SELECT mark FROM table1 WHERE id = 1001").Rows(0)(0))
                    f.Close()
@@ -140,9 +134,9 @@ Public Class FindTests
                    Dim f = FromMenu(Of Frm_find)(Main.mno_find)
                    Search(f)
                    Pick(f.ListView1, 1)
-                   Fire(f.ListView1, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                   Ui.Raise(f.ListView1, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                    Pick(f.ListView1, 2)
-                   Fire(f.ListView1, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
+                   Ui.Raise(f.ListView1, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
                    Dim opened = Application.OpenForms.OfType(Of frm_new)().ToList()
                    Ui.WaitUntil(Function() opened.All(Function(o) Not o.BackgroundWorker1.IsBusy))
                    Ui.Pump()

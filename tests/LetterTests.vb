@@ -1,4 +1,3 @@
-Imports System.Reflection
 
 ''' <summary>
 ''' Letters: frm_andikator (J34) and frm_findname (J37) as the main window opens them. The tests click
@@ -81,7 +80,7 @@ Public Class LetterTests
                    s.btn_serch.PerformClick()
                    Assert.Equal({"1002", "1001"}, Letter.Ids(s))
                    Assert.Equal({"1002", "رسیده", "ب-2", "1403/02/08", "دارایی", "مالیات"}, s.list_andikator.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(i) i.Text).ToArray())
-                   Letter.Raise(s.list_andikator, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                   Ui.Raise(s.list_andikator, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                    Dim f = Application.OpenForms.OfType(Of frm_andikator)().Last()
                    Assert.Equal({"1002", "1403/02/10", "ب-2", "1403/02/08", "دارایی", "مالیات", "متن دو", "8"}, {f.lab_id.Text, f.lab_date.Text, f.txt_shomare.Text, f.txt_tarikh.Text, f.txt_saheb.Text, f.txt_mozo.Text, f.txt_matn.Text, f.txt_parvande.Text})
                    Assert.Equal(1, f.cmb_noename.SelectedIndex)
@@ -89,7 +88,7 @@ Public Class LetterTests
                    f.Close()
                    s.list_andikator.Items(1).Selected = True
                    s.list_andikator.Items(0).Selected = False
-                   Letter.Raise(s.list_andikator, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
+                   Ui.Raise(s.list_andikator, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
                    f = Application.OpenForms.OfType(Of frm_andikator)().Last()
                    Assert.Equal("1001", f.lab_id.Text)
                    Assert.Equal(0, f.cmb_noename.SelectedIndex)
@@ -171,8 +170,4 @@ Friend Module Letter
         Return s.list_andikator.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
     End Function
 
-    ''' <summary>Raises a control's event as the user's key or mouse would (its protected On... method).</summary>
-    Sub Raise(ByVal c As Control, ByVal method As String, ByVal e As EventArgs)
-        c.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
-    End Sub
 End Module

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports Microsoft.Win32
 
 ' Jobs J4-J9: the main window's picture, links and font check, and the settings window (frm_base).
@@ -21,7 +20,7 @@ Public Class MainSettingsTests
 
     ' A click on a picture or label, as the user's mouse gives it.
     Private Shared Sub ClickOn(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+        Ui.Raise(c, "OnClick", EventArgs.Empty)
     End Sub
 
     ' J4: a chosen .jpg shows, its path is stored and the next main window load shows it; cancelling

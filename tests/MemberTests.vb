@@ -152,7 +152,6 @@ Public Class MemberTests
         Ui.Pump(50)
     End Sub
 
-    Private Const Hidden = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
 
     ' Runs the action on the first dialog of type T once it shows, then closes it (for forms the
     ' program opens with ShowDialog); a failure inside is thrown again by Rethrow.
@@ -177,7 +176,7 @@ Public Class MemberTests
         Ui.Pump()
         ' The window under the closed dialog is activated again, as the window system does for the
         ' user (Xvfb has no window manager to do it).
-        If owner IsNot Nothing Then GetType(Form).GetMethod("OnActivated", Hidden).Invoke(owner, {EventArgs.Empty})
+        If owner IsNot Nothing Then Ui.Raise(owner, "OnActivated", EventArgs.Empty)
         If dialogError IsNot Nothing Then Throw dialogError
     End Sub
 
@@ -186,7 +185,7 @@ Public Class MemberTests
         Dim item = list.Items.Cast(Of ListViewItem)().First(Function(x) x.SubItems(col).Text = text)
         list.SelectedItems.Clear()
         item.Selected = True
-        GetType(Control).GetMethod("OnMouseDoubleClick", Hidden).Invoke(list, {New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)})
+        Ui.Raise(list, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
     End Sub
 
     Private Shared Sub FillPerson(ByVal d As frm_shagelin, ByVal code As String, ByVal nam As String)

@@ -30,7 +30,7 @@ Public Class ScanTests
                    f.btn_scanpic.PerformClick()
                    Assert.Equal({827, 1170, 100}, Pictures.Shape(file))
                    Assert.Equal(827, f.PictureBox1.Image.Width)
-                   Letter.Raise(f.PictureBox1, "OnDoubleClick", EventArgs.Empty)
+                   Ui.Raise(f.PictureBox1, "OnDoubleClick", EventArgs.Empty)
                    f.Close()
                    Assert.Empty(Ui.Messages)
                End Sub)
@@ -139,7 +139,7 @@ Public Class ScanTests
                    f.btn_scanpic.PerformClick()
                    Assert.Equal({827, 1170, 100}, Pictures.Shape(file))
                    Assert.Equal(827, f.PictureBox1.Image.Width)
-                   Letter.Raise(f.PictureBox1, "OnDoubleClick", EventArgs.Empty)
+                   Ui.Raise(f.PictureBox1, "OnDoubleClick", EventArgs.Empty)
                    f.Close()
                    Assert.Empty(Ui.Messages)
                End Sub)
@@ -234,7 +234,7 @@ Friend Module Pictures
 
     ''' <summary>Double-clicks the selected item of a list and returns the message it showed.</summary>
     Function DoubleClick(ByVal list As ListView) As String
-        Letter.Raise(list, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
+        Ui.Raise(list, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
         Return Ui.Messages.LastOrDefault()
     End Function
 End Module

@@ -70,6 +70,11 @@ Public Module Ui
         End While
     End Sub
 
+    ''' <summary>Raises a control's event as the user's key or mouse would (its protected On... method).</summary>
+    Public Sub Raise(ByVal c As Control, ByVal method As String, ByVal e As EventArgs)
+        c.GetType().GetMethod(method, Hidden, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+    End Sub
+
     Private Sub CloseBoxes(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not f.Visible Then Continue For
