@@ -124,8 +124,8 @@ Partial Public Class frm_new
             newcon.Dispose()
             newdat.Dispose()
 
-            Me.list_namvahed.DataSource = newtable
             Me.list_namvahed.DisplayMember = "namvahed"
+            Me.list_namvahed.DataSource = newtable
         Catch ex As Exception
 
         End Try

@@ -339,8 +339,8 @@ Public Class MemberTests
                End Sub)
     End Sub
 
-    ' J14: typing a shop name lists at most six stored names that contain it, in order, matching
-    ' Arabic ي/ك too.
+    ' J14: typing a shop name lists (and shows) at most six stored names that contain it, in order,
+    ' matching Arabic ي/ك too.
     <Fact>
     Public Sub ShopNamesAreSuggestedWhileTyping()
         Login()
@@ -354,7 +354,7 @@ Public Class MemberTests
                    Dim f = OpenNew()
                    f.TabControl1.SelectedTab = f.Tab_vahed
                    f.txt_namvahed.Focus()
-                   Dim shown = Function() f.list_namvahed.Items.Cast(Of DataRowView)().Select(Function(r) CStr(r("namvahed"))).ToArray()
+                   Dim shown = Function() f.list_namvahed.Items.Cast(Of Object)().Select(Function(r) f.list_namvahed.GetItemText(r)).ToArray()
                    f.txt_namvahed.Text = "نانوایی"
                    Assert.Equal({"نانوايي بربري", "نانوایی سنتی"}, shown())
                    f.txt_namvahed.Text = "نان"
