@@ -74,27 +74,27 @@ Public Class frm_base
       End If
       If File.Exists(Application.StartupPath & "\Microsoft.Office.Interop.Excel.dll") Then
       Else
-        My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/Microsoft.Office.Interop.Excel.dll", Application.StartupPath & "\Microsoft.Office.Interop.Excel.dll", "", "", True, 100, False)
+        My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/Microsoft.Office.Interop.Excel.dll", Application.StartupPath & "\Microsoft.Office.Interop.Excel.dll", "", "", False, 100, False)
       End If
       If File.Exists(Application.StartupPath & "\Microsoft.Office.Interop.Word.dll") Then
       Else
-        My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/Microsoft.Office.Interop.Word.dll", Application.StartupPath & "\Microsoft.Office.Interop.Word.dll", "", "", True, 100, False)
+        My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/Microsoft.Office.Interop.Word.dll", Application.StartupPath & "\Microsoft.Office.Interop.Word.dll", "", "", False, 100, False)
       End If
       If File.Exists(Application.StartupPath & "\Microsoft.ReportViewer.Common.dll") Then
       Else
-        My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/Microsoft.ReportViewer.Common.dll", Application.StartupPath & "\Microsoft.ReportViewer.Common.dll", "", "", True, 100, False)
+        My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/Microsoft.ReportViewer.Common.dll", Application.StartupPath & "\Microsoft.ReportViewer.Common.dll", "", "", False, 100, False)
       End If
       If File.Exists(Application.StartupPath & "\Microsoft.ReportViewer.ProcessingObjectModel.DLL") Then
       Else
-        My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/Microsoft.ReportViewer.ProcessingObjectModel.DLL", Application.StartupPath & "\Microsoft.ReportViewer.ProcessingObjectModel.DLL", "", "", True, 100, False)
+        My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/Microsoft.ReportViewer.ProcessingObjectModel.DLL", Application.StartupPath & "\Microsoft.ReportViewer.ProcessingObjectModel.DLL", "", "", False, 100, False)
       End If
       If File.Exists(Application.StartupPath & "\Microsoft.ReportViewer.WinForms.DLL") Then
       Else
-        My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/Microsoft.ReportViewer.WinForms.DLL", Application.StartupPath & "\Microsoft.ReportViewer.WinForms.DLL", "", "", True, 100, False)
+        My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/Microsoft.ReportViewer.WinForms.DLL", Application.StartupPath & "\Microsoft.ReportViewer.WinForms.DLL", "", "", False, 100, False)
       End If
       If File.Exists(Application.StartupPath & "\Microsoft.SqlServer.Types.dll") Then
       Else
-        My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/Microsoft.SqlServer.Types.dll", Application.StartupPath & "\Microsoft.SqlServer.Types.dll", "", "", True, 100, False)
+        My.Computer.Network.DownloadFile("http://www.vendor.example/downloads/app/Microsoft.SqlServer.Types.dll", Application.StartupPath & "\Microsoft.SqlServer.Types.dll", "", "", False, 100, False)
       End If
     Catch ex As Exception
       MessageBox.Show(ex.Message, "خطا...!")

@@ -177,46 +177,71 @@ Public Class MainSettingsTests
                End Sub)
     End Sub
 
-    ' J8: on a fresh folder the download brings the templates and the empty database without an
-    ' error box (and the upgrade then runs on it, as a new user goes on); an existing data.mdb is
-    ' kept; with no folder set the code's own box shows.
+    ' J8: on a fresh folder the download brings the templates and the empty database, and a DLL
+    ' missing from the program's folder as it was built, without an error box (and the upgrade then
+    ' runs on it, as a new user goes on); an existing data.mdb is kept; with no folder set the
+    ' code's own box shows.
     <Fact>
     Public Sub DownloadFillsAFreshFolder()
         Login()
         Dim folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "fresh-" & Guid.NewGuid().ToString("N"))).FullName
-        Ui.Run(Sub()
-                   Ui.Messages.Clear()
-                   Dim b As New frm_base()
-                   b.Show()
-                   b.txt_datapath.Text = folder
-                   b.Button1.PerformClick()
-                   Assert.Empty(Ui.Messages)
-                   For Each name In {"a4", "a5", "a51", "tagaza", "moarefi", "tahod", "sabege", "ejare", "fish"}
-                       Assert.Equal(File.ReadAllBytes(Path.Combine(Root, "src", "templates", name & ".doc")),
-                                    File.ReadAllBytes(Path.Combine(folder, "templates", name & ".doc")))
-                   Next
-                   b.Button3.PerformClick()
-                   Assert.Equal({"جدول با موفقیت به روز رسانی شد"}, Ui.Messages)
-                   Ui.Messages.Clear()
-                   AddMember(7001, "nam", "کیان")
-                   b.Button1.PerformClick()
-                   Assert.Empty(Ui.Messages)
-                   Assert.Equal(1, Sql("SELECT id FROM table1 WHERE id = 7001").Rows.Count)
-                   b.txt_datapath.Text = ""
-                   b.Button1.PerformClick()
-                   Assert.Equal({"لطفا ابتدا آدرس پایگاه داده را وارد نمایید"}, Ui.Messages)
-                   b.Dispose()
-               End Sub)
+        Dim dll = Path.Combine(Application.StartupPath, "Microsoft.ReportViewer.Common.dll"), built = File.ReadAllBytes(dll)
+        Dim away = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".dll")
+        File.Move(dll, away)
+        Try
+            Ui.Run(Sub()
+                       Ui.Messages.Clear()
+                       Dim b As New frm_base()
+                       b.Show()
+                       b.txt_datapath.Text = folder
+                       b.Button1.PerformClick()
+                       Assert.Empty(Ui.Messages)
+                       Assert.Equal(built, File.ReadAllBytes(dll))
+                       For Each name In {"a4", "a5", "a51", "tagaza", "moarefi", "tahod", "sabege", "ejare", "fish"}
+                           Assert.Equal(File.ReadAllBytes(Path.Combine(Root, "src", "templates", name & ".doc")),
+                                        File.ReadAllBytes(Path.Combine(folder, "templates", name & ".doc")))
+                       Next
+                       b.Button3.PerformClick()
+                       Assert.Equal({"جدول با موفقیت به روز رسانی شد"}, Ui.Messages)
+                       Ui.Messages.Clear()
+                       AddMember(7001, "nam", "کیان")
+                       b.Button1.PerformClick()
+                       Assert.Empty(Ui.Messages)
+                       Assert.Equal(1, Sql("SELECT id FROM table1 WHERE id = 7001").Rows.Count)
+                       b.txt_datapath.Text = ""
+                       b.Button1.PerformClick()
+                       Assert.Equal({"لطفا ابتدا آدرس پایگاه داده را وارد نمایید"}, Ui.Messages)
+                       b.Dispose()
+                   End Sub)
+        Finally
+            File.Delete(dll) : File.Move(away, dll)
+        End Try
     End Sub
 
-    ' J9: on the empty database every ALTER that Jet refuses is logged and the others run; partners
-    ' get semat 2 and managers 3. Without data.mdb the "not found" box shows.
+    ' J9: on a database of an older version (table1 without tatil, raste without id, partners and
+    ' agents without id0 and the columns after tahsil, letter numbers as text; two rows each) the
+    ' upgrade logs only the columns already there; run twice it keeps every row, numbers the new
+    ' counters in row order, makes letter numbers numbers and gives partners semat 2 and agents 3.
+    ' Categories and partners are then added, edited and deleted on it. Without data.mdb the "not
+    ' found" box shows.
     <Fact>
-    Public Sub UpgradeLogsRefusalsAndSetsRoles()
+    Public Sub UpgradeBringsAnOlderDatabaseUpToDate()
         Dim folder = Login()
+        Dim rows = Function(q As String) Sql(q).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray()
+        Dim person = " (id int, nam varchar(250), namkha varchar(250), namped varchar(250), codemeli varchar(250), shenas varchar(250), tavalod varchar(250), sadere varchar(250), tahsil varchar(250))"
         Sql("ALTER TABLE table1 DROP COLUMN tatil")
-        Sql("INSERT INTO sharik (id, semat) VALUES (1, '1'), (2, '1')")
-        Sql("INSERT INTO mobasher (id, semat) VALUES (1, '1')")
+        For Each t In {"raste", "sharik", "mobasher", "andikator"}
+            Sql("DROP TABLE " & t)
+        Next
+        Sql("CREATE TABLE raste (code varchar(250), raste varchar(250))")
+        Sql("CREATE TABLE andikator (id varchar(250), [date] varchar(250), sr varchar(250), shomare varchar(250), tarikh varchar(250), saheb varchar(250), mozo varchar(250), matn memo, parvande varchar(250))")
+        Sql("INSERT INTO raste VALUES ('101010', 'نانوایی'), ('202020', 'قنادی')")
+        Sql("INSERT INTO andikator (id, mozo) VALUES ('1001', 'الف'), ('1002', 'ب')")
+        For Each t In {"sharik", "mobasher"}
+            Sql("CREATE TABLE " & t & person)
+            Sql("INSERT INTO " & t & " VALUES (3004, 'مریم', 'کریمی', 'رضا', '0012345679', '77', '1365/01/01', 'تبریز', 'دیپلم'), (3004, 'مینا', 'کریمی', 'رضا', '0012345680', '78', '1366/01/01', 'تبریز', 'دیپلم')")
+        Next
+        AddMember(3004, "nam", "اکبر")
         Ui.Run(Sub()
                    Ui.Messages.Clear()
                    Dim b As New frm_base()
@@ -226,17 +251,44 @@ Public Class MainSettingsTests
                    Assert.Equal({"پایگاه داده یافت نشد"}, Ui.Messages)
                    Ui.Messages.Clear()
                    b.txt_datapath.Text = folder
-                   b.Button3.PerformClick()
-                   Assert.Equal({"جدول با موفقیت به روز رسانی شد"}, Ui.Messages)
-                   Dim log = b.txt_log.Lines.Where(Function(l) l <> "").ToArray()
-                   Assert.Equal(126, log.Length)
-                   Assert.Equal(125, log.Count(Function(l) l.Contains("already exists")))
-                   Assert.Single(log, Function(l) l.Contains("ALTER COLUMN"))
-                   Assert.DoesNotContain(log, Function(l) l.Contains("tatil"))
+                   For Each existing In {104, 126}
+                       b.Button3.PerformClick()
+                       Dim log = b.txt_log.Lines.Where(Function(l) l <> "").ToArray()
+                       Assert.Equal(existing, log.Length)
+                       Assert.Equal(existing, log.Count(Function(l) l.Contains("already exists")))
+                   Next
+                   Assert.Equal({"جدول با موفقیت به روز رسانی شد", "جدول با موفقیت به روز رسانی شد"}, Ui.Messages)
                    b.Dispose()
                End Sub)
         Assert.Equal(0, Sql("SELECT COUNT(tatil) FROM table1").Rows(0)(0))
-        Assert.Equal({"2", "2"}, Sql("SELECT semat FROM sharik").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
-        Assert.Equal("3", Sql("SELECT semat FROM mobasher").Rows(0)(0))
+        Assert.Equal({"1 نانوایی", "2 قنادی"}, rows("SELECT id || ' ' || raste FROM raste ORDER BY id"))
+        Assert.Equal({"1 مریم 2", "2 مینا 2"}, rows("SELECT id0 || ' ' || nam || ' ' || semat FROM sharik ORDER BY id0"))
+        Assert.Equal({"1 مریم 3", "2 مینا 3"}, rows("SELECT id0 || ' ' || nam || ' ' || semat FROM mobasher ORDER BY id0"))
+        Assert.Equal({"integer 1001 الف", "integer 1002 ب"}, rows("SELECT typeof(id) || ' ' || id || ' ' || mozo FROM andikator ORDER BY id"))
+        Ui.Run(Sub()
+                   Dim f = MenuWindows.OpenFromMenu(Of frm_raste)(Function(m) m.mno_raste)
+                   f.cmb_noepar.Text = "تولیدی" : f.txt_isic.Text = "303030" : f.txt_raste.Text = "بستنی"
+                   f.btn_ins.PerformClick()
+                   Assert.Equal({"3", "2", "1"}, MenuWindows.Column(f.list_raste, 0))
+                   For Each row In {1, 2}
+                       f.list_raste.Items(row).Selected = True
+                       MenuWindows.Fire(f, "list_raste_MouseDoubleClick", f.list_raste, MenuWindows.DoubleClick())
+                       If row = 1 Then f.cmb_noepar.Text = "تولیدی" : f.txt_raste.Text &= " سنتی" : f.btn_ins.PerformClick() Else f.btn_del.PerformClick()
+                   Next
+                   Assert.Equal({"بستنی", "قنادی سنتی"}, MenuWindows.Column(f.list_raste, 2))
+                   MenuWindows.Done(f)
+                   Ui.Messages.Clear()
+                   For Each id0 In {1, 2}
+                       Dim d As New frm_shagelin With {.id = 3004, .id0 = id0, .semat = 2}
+                       d.Show()
+                       d.open()
+                       d.cmb_sex.SelectedIndex = 1 : d.txt_telmanzel.Text = "04133336666" : d.txt_mobil.Text = "09147654321"
+                       d.txt_nam.Text = "مرجان"
+                       If id0 = 1 Then d.btn_save.PerformClick() : d.Close() Else d.btn_del.PerformClick()
+                   Next
+                   Assert.Equal({"عملیات ذخیره سازی اطلاعات با موفقیت به پایان رسید", "عملیات حذف اطلاعات با موفقیت به پایان رسید"}, Ui.Messages)
+               End Sub)
+        Assert.Equal({"1 مرجان 09147654321 2"}, rows("SELECT id0 || ' ' || nam || ' ' || mobil || ' ' || semat FROM sharik"))
+        Assert.Equal(2, Sql("SELECT * FROM mobasher").Rows.Count)
     End Sub
 End Class

@@ -1,7 +1,8 @@
 ' Stand-in for the Jet 4.0 OLE DB provider (System.Data.OleDb), handing on to SQLite through
 ' Mono.Data.Sqlite; the Jet database password is ignored. This file turns the Jet SQL the program
 ' sends into SQLite SQL: positional ? and @name parameters, SELECT TOP n, order-free BETWEEN,
-' @@IDENTITY, and Jet DDL types (COUNTER, IDENTITY(seed,inc), memo, bit...).
+' @@IDENTITY, Jet DDL types (COUNTER, IDENTITY(seed,inc), memo, bit...) and the ALTER TABLE forms
+' that SQLite can only do by rebuilding the table.
 Option Strict On
 Option Explicit On
 Imports System
@@ -16,9 +17,10 @@ Namespace Global.System.Data.OleDb
     Public Counter As Boolean       ' a COUNTER column: CREATE TABLE seeds it from Seed
     Public Seed As Long = 1
     Public Table As String          ' the table of a CREATE TABLE
-    Public AddTable As String       ' ALTER TABLE t ADD COLUMN c: checked against the table first
+    Public AddTable As String       ' ALTER TABLE t ADD|ALTER COLUMN c: checked against the table first
     Public AddColumn As String
-    Public Refuse As String         ' set when Jet (as emulated here) refuses the statement
+    Public Alter As Boolean         ' ALTER COLUMN: c must be there
+    Public Rebuild As String        ' ALTER COLUMN, or ADD COLUMN ... COUNTER: c's new definition (SQLite can do neither in place)
 
     Private Const OIC As StringComparison = StringComparison.OrdinalIgnoreCase
     Private Const NameRx As String = "\[[^\]]+\]|`[^`]+`|""[^""]+""|[\w.]+"
@@ -114,14 +116,25 @@ Namespace Global.System.Data.OleDb
       If Not m.Success Then Return
       Dim def As String = m.Groups(4).Value.Trim(), col As String = Unq(Regex.Match(def, "^(" & NameRx & ")").Value)
       If Regex.IsMatch(def, "^(CONSTRAINT|PRIMARY|UNIQUE|FOREIGN|CHECK)\b", O) Then Return
-      If m.Groups(2).Value.ToUpperInvariant() = "ALTER" Then
-        r.Refuse = "Cannot change field '" & col & "' of table '" & Unq(m.Groups(1).Value) & "': ALTER COLUMN is not supported."
-        Return
-      End If
       r.AddTable = Unq(m.Groups(1).Value) : r.AddColumn = col
-      r.Sql = "ALTER TABLE " & m.Groups(1).Value & " ADD COLUMN " & Column(def, r)
-      If r.Counter Then r.Refuse = "Cannot add the AutoNumber (COUNTER) field '" & col & "' to the existing table '" & r.AddTable & "'."
+      r.Alter = m.Groups(2).Value.ToUpperInvariant() = "ALTER"
+      Dim cd As String = Column(def, r)
+      r.Sql = "ALTER TABLE " & m.Groups(1).Value & " ADD COLUMN " & cd
+      If r.Alter OrElse r.Counter Then r.Rebuild = cd
     End Sub
+
+    ' The table's CREATE TABLE text (as SQLite keeps it) for the rebuilt table, named name: the
+    ' altered column's definition replaced, or the new column added at the end.
+    Friend Function Recreate(create As String, name As String) As String
+      Dim m As Match = Regex.Match(create, "^CREATE\s+TABLE\s+(" & NameRx & ")\s*\((.*)\)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+      Dim defs As List(Of String) = SplitTop(m.Groups(2).Value)
+      If Alter Then
+        defs(defs.FindIndex(Function(d) String.Equals(Unq(Regex.Match(d.Trim(), "^(" & NameRx & ")").Value), AddColumn, OIC))) = Rebuild
+      Else
+        defs.Add(Rebuild)
+      End If
+      Return "CREATE TABLE " & name & " (" & String.Join(", ", defs) & ")"
+    End Function
 
     ' One column definition: name type[(n[,m])] rest
     Private Shared Function Column(def As String, r As JetSql) As String

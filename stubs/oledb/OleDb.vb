@@ -300,9 +300,9 @@ Namespace Global.System.Data.OleDb
           End Using
         End Using
         If has = 0 Then Throw New OleDbException("The Microsoft Jet database engine cannot find the input table or query '" & t.AddTable & "'.")
-        If found > 0 Then Throw New OleDbException("Field '" & t.AddColumn & "' already exists in table '" & t.AddTable & "'.")
+        If found > 0 AndAlso Not t.Alter Then Throw New OleDbException("Field '" & t.AddColumn & "' already exists in table '" & t.AddTable & "'.")
+        If found = 0 AndAlso t.Alter Then Throw New OleDbException("Item not found in this collection.")
       End If
-      If t.Refuse IsNot Nothing Then Throw New OleDbException(t.Refuse)
       If t.ParamCount > _params.Count Then Throw New OleDbException("No value given for one or more required parameters.")
       Dim c As SqliteCommand = _conn.Sqlite.CreateCommand()
       c.CommandText = t.Sql
@@ -329,10 +329,41 @@ Namespace Global.System.Data.OleDb
       End Using
     End Sub
 
+    ' ALTER COLUMN and ADD COLUMN ... COUNTER, as Jet runs them: the table is made anew with that
+    ' column and its rows are copied in their order (so a new counter numbers them 1, 2, ... and
+    ' an altered column holds each value in its new type), then it takes the old table's place.
+    Private Function Rebuild(t As JetSql) As Integer
+      Dim name As String = "", create As String = "", cols As New List(Of String)
+      Using k As SqliteCommand = _conn.Sqlite.CreateCommand()
+        k.CommandText = "SELECT m.name, m.sql, p.name FROM sqlite_master m, pragma_table_info(m.name) p WHERE m.type = 'table' AND m.name = @t COLLATE NOCASE"
+        k.Parameters.AddWithValue("@t", t.AddTable)
+        Using r As SqliteDataReader = k.ExecuteReader()
+          While r.Read()
+            name = """" & r.GetString(0).Replace("""", """""") & """" : create = r.GetString(1)
+            cols.Add("""" & r.GetString(2).Replace("""", """""") & """")
+          End While
+        End Using
+      End Using
+      Dim tmp As String = """~" & name.Substring(1), list As String = String.Join(", ", cols)
+      Using k As SqliteCommand = _conn.Sqlite.CreateCommand()
+        k.CommandText = "SAVEPOINT rebuild; " & t.Recreate(create, tmp) & "; INSERT INTO " & tmp & " (" & list & ") SELECT " & list & " FROM " & name &
+          " ORDER BY rowid; DROP TABLE " & name & "; ALTER TABLE " & tmp & " RENAME TO " & name & "; RELEASE rebuild"
+        Try
+          k.ExecuteNonQuery()
+        Catch
+          k.CommandText = "ROLLBACK TO rebuild; RELEASE rebuild"
+          k.ExecuteNonQuery()
+          Throw
+        End Try
+      End Using
+      Return 0
+    End Function
+
     Public Overrides Function ExecuteNonQuery() As Integer
       Dim t As JetSql = Nothing
       Using c As SqliteCommand = Bind("ExecuteNonQuery", t)
         Try
+          If t.Rebuild IsNot Nothing Then Return Rebuild(t)
           Dim n As Integer = c.ExecuteNonQuery()
           Seed(t)
           Return n

@@ -1,7 +1,7 @@
 ' Stand-in for the vendor's hosts, for running and testing lorlavo offline: one HTTP server on
 ' 127.0.0.1 that the program reaches through http_proxy. It answers the sign-in/licence SOAP
-' service (which always refuses, see LicenceService.vb) and the download server (templates and
-' the empty database). Usage: mono vendor.exe [port (default 8731)] [project root].
+' service (which always refuses, see LicenceService.vb) and the download server (templates, the
+' empty database and the program's six DLLs from bin/). Usage: mono vendor.exe [port (default 8731)] [project root].
 Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
@@ -12,11 +12,17 @@ Public Module VendorServer
     Private Root As String
     Private EmptyDb As Byte()          ' Nothing when src/data.empty is missing
     Private EmptyDbError As String     ' set when the script exists but could not be run
+    Private ReadOnly Dlls As New Dictionary(Of String, Byte())  ' name -> bytes, read from bin/ at the start
 
     Public Sub Main(args As String())
         Dim port As Integer = If(args.Length > 0, Integer.Parse(args(0)), 8731)
         Root = If(args.Length > 1, Path.GetFullPath(args(1)), FindRoot())
         BuildEmptyDb()
+        ' The DLLs that frm_base fetches when they are missing from the program's folder, as the build wrote them.
+        For Each name In {"Microsoft.Office.Interop.Excel.dll", "Microsoft.Office.Interop.Word.dll", "Microsoft.ReportViewer.Common.dll",
+                          "Microsoft.ReportViewer.ProcessingObjectModel.DLL", "Microsoft.ReportViewer.WinForms.DLL", "Microsoft.SqlServer.Types.dll"}
+            If File.Exists(Path.Combine(Root, "bin", name)) Then Dlls(name) = File.ReadAllBytes(Path.Combine(Root, "bin", name))
+        Next
         Dim listener As New TcpListener(IPAddress.Loopback, port)
         listener.Start()
         Console.WriteLine("vendor stand-in listening on 127.0.0.1:" & port)
@@ -134,6 +140,9 @@ Public Module VendorServer
             If Not File.Exists(f) Then Return notFound
             status = 200 : contentType = "application/octet-stream"
             Return File.ReadAllBytes(f)
+        ElseIf p.StartsWith("/downloads/app/", StringComparison.OrdinalIgnoreCase) AndAlso Dlls.ContainsKey(p.Substring(15)) Then
+            status = 200 : contentType = "application/octet-stream"
+            Return Dlls(p.Substring(15))
         End If
         Return notFound
     End Function
