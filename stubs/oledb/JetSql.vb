@@ -114,7 +114,7 @@ Namespace Global.System.Data.OleDb
       End If
       m = Regex.Match(r.Sql, "^ALTER\s+TABLE\s+(" & NameRx & ")\s+(ADD|ALTER)(\s+COLUMN)?\s+(.*)$", O)
       If Not m.Success Then Return
-      Dim def As String = m.Groups(4).Value.Trim(), col As String = Unq(Regex.Match(def, "^(" & NameRx & ")").Value)
+      Dim def As String = m.Groups(4).Value.Trim(), col As String = ColumnName(def)
       If Regex.IsMatch(def, "^(CONSTRAINT|PRIMARY|UNIQUE|FOREIGN|CHECK)\b", O) Then Return
       r.AddTable = Unq(m.Groups(1).Value) : r.AddColumn = col
       r.Alter = m.Groups(2).Value.ToUpperInvariant() = "ALTER"
@@ -129,11 +129,16 @@ Namespace Global.System.Data.OleDb
       Dim m As Match = Regex.Match(create, "^CREATE\s+TABLE\s+(" & NameRx & ")\s*\((.*)\)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
       Dim defs As List(Of String) = SplitTop(m.Groups(2).Value)
       If Alter Then
-        defs(defs.FindIndex(Function(d) String.Equals(Unq(Regex.Match(d.Trim(), "^(" & NameRx & ")").Value), AddColumn, OIC))) = Rebuild
+        defs(defs.FindIndex(Function(d) String.Equals(ColumnName(d), AddColumn, OIC))) = Rebuild
       Else
         defs.Add(Rebuild)
       End If
       Return "CREATE TABLE " & name & " (" & String.Join(", ", defs) & ")"
+    End Function
+
+    ' The (unquoted) name a column definition starts with.
+    Private Shared Function ColumnName(def As String) As String
+      Return Unq(Regex.Match(def.Trim(), "^(" & NameRx & ")").Value)
     End Function
 
     ' One column definition: name type[(n[,m])] rest

@@ -21,7 +21,8 @@ Public Module VendorServer
         ' The DLLs that frm_base fetches when they are missing from the program's folder, as the build wrote them.
         For Each name In {"Microsoft.Office.Interop.Excel.dll", "Microsoft.Office.Interop.Word.dll", "Microsoft.ReportViewer.Common.dll",
                           "Microsoft.ReportViewer.ProcessingObjectModel.DLL", "Microsoft.ReportViewer.WinForms.DLL", "Microsoft.SqlServer.Types.dll"}
-            If File.Exists(Path.Combine(Root, "bin", name)) Then Dlls(name) = File.ReadAllBytes(Path.Combine(Root, "bin", name))
+            Dim f = Path.Combine(Root, "bin", name)
+            If File.Exists(f) Then Dlls(name) = File.ReadAllBytes(f)
         Next
         Dim listener As New TcpListener(IPAddress.Loopback, port)
         listener.Start()
@@ -122,7 +123,7 @@ Public Module VendorServer
         status = 404
         Dim notFound = Encoding.ASCII.GetBytes("not found")
         If method <> "GET" AndAlso method <> "HEAD" Then Return notFound
-        Const tpl = "/downloads/app/templates/"
+        Const app = "/downloads/app/", tpl = "/downloads/app/templates/"
         If p.Equals("/downloads/app/data.empty", StringComparison.OrdinalIgnoreCase) Then
             If EmptyDbError IsNot Nothing Then status = 500 : Return Encoding.UTF8.GetBytes(EmptyDbError)
             If EmptyDb Is Nothing Then Return notFound
@@ -140,9 +141,9 @@ Public Module VendorServer
             If Not File.Exists(f) Then Return notFound
             status = 200 : contentType = "application/octet-stream"
             Return File.ReadAllBytes(f)
-        ElseIf p.StartsWith("/downloads/app/", StringComparison.OrdinalIgnoreCase) AndAlso Dlls.ContainsKey(p.Substring(15)) Then
+        ElseIf p.StartsWith(app, StringComparison.OrdinalIgnoreCase) AndAlso Dlls.ContainsKey(p.Substring(app.Length)) Then
             status = 200 : contentType = "application/octet-stream"
-            Return Dlls(p.Substring(15))
+            Return Dlls(p.Substring(app.Length))
         End If
         Return notFound
     End Function
