@@ -25,7 +25,7 @@ Public Class Frm_Main
             mno_smsman.Visible = True
         End If
         regKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\lorlavo", True)
-        If regKey.GetValue("background") <> "" Then
+        If regKey?.GetValue("background") <> "" Then
             PictureBox1.Image = Image.FromFile(regKey.GetValue("background"))
             TabPage3.BackgroundImage = Image.FromFile(regKey.GetValue("background"))
         Else
@@ -59,19 +59,12 @@ Public Class Frm_Main
 
         Label1.Text = ""
 
-        Dim c As New PersianCalendar
-        Dim nowdate As Date = c.AddDays(shamsidate(), -2)
-        Dim day1 As String = nowdate.ToString("yyyy/MM/dd")
-        nowdate = c.AddDays(shamsidate(), -1)
-        Dim day2 As String = nowdate.ToString("yyyy/MM/dd")
-        nowdate = shamsidate()
-        Dim day3 As String = nowdate.ToString("yyyy/MM/dd")
-        nowdate = c.AddDays(shamsidate(), 1)
-        Dim day4 As String = nowdate.ToString("yyyy/MM/dd")
-        nowdate = c.AddDays(shamsidate(), 2)
-        Dim day5 As String = nowdate.ToString("yyyy/MM/dd")
-        nowdate = c.AddDays(shamsidate(), 3)
-        Dim day6 As String = nowdate.ToString("yyyy/MM/dd")
+        Dim day1 As String = shamsidate(-2)
+        Dim day2 As String = shamsidate(-1)
+        Dim day3 As String = shamsidate()
+        Dim day4 As String = shamsidate(1)
+        Dim day5 As String = shamsidate(2)
+        Dim day6 As String = shamsidate(3)
 
         Dim sql As String = "SELECT id,nam,namkha,tozih FROM table1 WHERE tozih like '%" & day1 & "%' or tozih like '%" & day2 & "%' or tozih like '%" & day3 & "%' or tozih like '%" & day4 & "%' or tozih like '%" & day5 & "%' or tozih like '%" & day6 & "%'"
         Dim oleConobne As New OleDbConnection(oleconstring)
@@ -98,6 +91,8 @@ Public Class Frm_Main
     End Sub
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
+        Dim oldCI As CultureInfo = Thread.CurrentThread.CurrentCulture
+        Dim xlApp As Microsoft.Office.Interop.Excel.Application = Nothing
         Try
             Dim sqlcon As String = "SELECT id,id2,id3,uid,etcode,semat,sex,nam,namkha,namped,codemeli,shenas,se1,se2,se3,tavalod,sadere,raste,codeshogl,advahed,pevahed,sabti,namvahed,telvahed,mobil,codeposti,melk,metr,bakhsh,shahrdari,admanzel,pemanzel,telmanzel,tahsil,tahol,ttahol,etrais,parvane,serial,pargabl,etebar,daraje,noepar,vazyat,shenase,egdam,sodor,engeza,ebtal,gno,gserial,gsadere,gdate,khodro,pekhodro,motor,shasi,vin,cartesokht,shakhs,behdasht1,noebimeh,maskan,bedehkar,tozih,anbar,sard,shagelmard,shagelzan,shagelin,sharik,mobasher,pos,sandog,tarazo,aks,photoejare,photokhedmat,photoshenas,photomelli,shahdar,daray,azmon,angosht,amaken,par,gabztel,ozvyat,bist,tambar,bazargani,maj,bazras,tahsil1,behdasht,emza,tahvil,updates FROM main WHERE etcode = @etcode order by id3"
             Dim sqlConobne As New SqlConnection(sqlconstring)
@@ -112,9 +107,8 @@ Public Class Frm_Main
             sqlConobne.Dispose()
             If dt.Rows.Count = 0 Then Exit Sub
 
-            Dim oldCI As CultureInfo = Thread.CurrentThread.CurrentCulture
             Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
-            Dim xlApp As New _
+            xlApp = New _
                 Microsoft.Office.Interop.Excel.Application
             Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook
             Dim xlWorkSheet As Object
@@ -128,7 +122,7 @@ Public Class Frm_Main
             Next
             For row As Integer = 0 To dt.Rows.Count - 1
                 For col As Integer = 0 To dt.Columns.Count - 1
-                    data(row + 1, col) = CStr(dt.Rows(row)(col))
+                    data(row + 1, col) = dt.Rows(row)(col).ToString
                 Next
             Next
             xlWorkSheet.Range("a1" & ":" & "ct" & dt.Rows.Count + 1) = data
@@ -141,9 +135,11 @@ Public Class Frm_Main
             xlApp.Quit()
             xlApp = Nothing
             GC.Collect()
-            Thread.CurrentThread.CurrentCulture = oldCI
             dt.Dispose()
         Catch ex As Exception
+        Finally
+            If xlApp IsNot Nothing Then xlApp.Quit()
+            Thread.CurrentThread.CurrentCulture = oldCI
         End Try
     End Sub
 

@@ -50,6 +50,8 @@ Public Class frm_andikator
             txt_matn.Focus()
             Exit Sub
         End If
+        ' A failed insert puts back id 0, so the next save inserts the letter under a new number.
+        Dim oldid As Integer = id
         Try
             Dim cn_1 As New OleDbConnection(oleconstring)
             ' An Integer compared with Nothing is compared with 0, so id 0 marks a letter that has
@@ -100,6 +102,7 @@ Public Class frm_andikator
             'پيغام موفقيت عمليات ذخيره سازي اطلاعات
             MsgBox("عمليات ذخيره سازي اطلاعات با موفقيت به پايان رسيد", MsgBoxStyle.Information, "")
         Catch ex As Exception
+            id = oldid
             MessageBox.Show(ex.Message, "خطا...!")
         End Try
     End Sub

@@ -49,7 +49,7 @@ Public Class frm_login
             Dim SqlCommand As New SqlCommand
             Dim SqlDataAdapter As New SqlDataAdapter(SqlCommand)
             SqlCommand.Connection = SqlConn
-            SqlCommand.CommandText = "SELECT * FROM users Inner Join base on users.etcode=base.etcode Inner Join version on base.verkey=version.verkey WHERE (username LIKE @username and password LIKE @password)"
+            SqlCommand.CommandText = "SELECT * FROM users Inner Join base on users.etcode=base.etcode Inner Join version on base.verkey=version.verkey WHERE (username = @username and password = @password)"
             SqlCommand.Parameters.AddWithValue("@username", username)
             SqlCommand.Parameters.AddWithValue("@password", password)
             dtable.Clear()
@@ -123,7 +123,8 @@ Public Class frm_login
                                             "لطفا نسبت به شارژ و تمدید حساب خود اقدام فرمایید", "", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign)
                         End If
                         Try
-                            Process.Start(dtable.Rows(0)("msgurl").ToString)
+                            Dim page As New Uri(dtable.Rows(0)("msgurl").ToString)
+                            If page.Scheme = Uri.UriSchemeHttp Or page.Scheme = Uri.UriSchemeHttps Then Process.Start(page.AbsoluteUri)
                         Catch exp As Exception
                             MessageBox.Show(exp.Message, "Error Message", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try

@@ -183,7 +183,7 @@ Partial Public Class frm_new
 
         ' Only the exact text "False" unchecks the box. A missing or other value leaves it as
         ' designed.
-        If regKey.GetValue("rais") = "False" Then
+        If regKey?.GetValue("rais") = "False" Then
             chk_rais.Checked = False
         End If
         regKey.Close()

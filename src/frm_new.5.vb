@@ -313,7 +313,7 @@ Partial Public Class frm_new
             Me.Invoke(Sub() MsgBox("عملیات ذخیره سازی اطلاعات با خطای پایگاه داده مواجه شد" & vbCrLf & "لطفا آدرس پایگاه داده را از قسمت تنظیمات بررسی نمایید" & vbCrLf & ex.Message, MsgBoxStyle.Critical, "!...خطا"))
             ' Any failure in the save, including a bad list index or a closed database, shows the
             ' error and closes the form.
-            Me.Close()
+            Me.Invoke(Sub() Me.Close())
         End Try
 
 

@@ -60,7 +60,7 @@ L0:
                 ' Reading back the saved file shows the photo as stored after resizing, not the
                 ' original the user picked.
                 fs = New System.IO.FileStream(datapath & "\pics\" & id & ".jpg", System.IO.FileMode.Open)
-                PictureBox1.Image = System.Drawing.Image.FromStream(fs)
+                PictureBox1.Image = New Bitmap(System.Drawing.Image.FromStream(fs))
                 fs.Close()
             End If
         Catch ex As Exception
@@ -81,7 +81,7 @@ L0:
             scan(datapath & "\pics\" & id & ".jpg", 100, 50)
             Dim fs As System.IO.FileStream
             fs = New System.IO.FileStream(datapath & "\pics\" & id & ".jpg", System.IO.FileMode.Open)
-            PictureBox1.Image = System.Drawing.Image.FromStream(fs)
+            PictureBox1.Image = New Bitmap(System.Drawing.Image.FromStream(fs))
             fs.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "خطا...!")
@@ -370,7 +370,7 @@ L0:
             ' The photo is looked up by the id of the loaded row and opened read-only. If the file
             ' does not exist, the previous image stays.
             fs = New System.IO.FileStream(datapath & "\pics\" & lab_id.Text & ".jpg", System.IO.FileMode.Open, System.IO.FileAccess.Read)
-            PictureBox1.Image = System.Drawing.Image.FromStream(fs)
+            PictureBox1.Image = New Bitmap(System.Drawing.Image.FromStream(fs))
             fs.Close()
             TabControl1.Enabled = True
             ' Roles 2, 3 and 4 lose every tab listed here and see only the remaining ones.

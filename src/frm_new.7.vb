@@ -148,7 +148,7 @@ Partial Public Class frm_new
     End Sub
 
     Private Sub list_shagelin_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles list_shagelin.KeyDown
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter And list_shagelin.SelectedItems.Count > 0 Then
             ' Set before the dialog opens so the participant list is marked for reloading after
             ' edits.
             reloadshagelin = True

@@ -5,7 +5,7 @@ Partial Public Class frm_new
     Inherits System.Windows.Forms.Form
 
     Private Sub list_andikator_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles list_andikator.KeyDown
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter And list_andikator.SelectedItems.Count > 0 Then
             Dim objform As New frm_andikator
             ' The first column of list_andikator holds the numeric id. Enter and double-click open
             ' the same dialog.

@@ -119,7 +119,8 @@ Public Class frm_new_login
                     End If
                     Try
 
-                        System.Diagnostics.Process.Start(msgurl)
+                        Dim page As New Uri(msgurl)
+                        If page.Scheme = Uri.UriSchemeHttp Or page.Scheme = Uri.UriSchemeHttps Then System.Diagnostics.Process.Start(page.AbsoluteUri)
 
                     Catch ex As Exception
                         MessageBox.Show(ex.Message, "Error Message", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -42,10 +42,10 @@ Public Class frm_printfish
             ' Zero or several matches clear the depositor fields.
             If dtable.Rows.Count = 1 Then
                 txt_nam.Text = dtable.Rows(0)("nam") & " " & dtable.Rows(0)("namkha")
-                txt_codemeli.Text = dtable.Rows(0)("codemeli")
+                txt_codemeli.Text = dtable.Rows(0)("codemeli") & ""
                 txt_advahed.Text = dtable.Rows(0)("advahed") & " پلاک " & dtable.Rows(0)("pevahed")
-                txt_telvahed.Text = dtable.Rows(0)("telvahed")
-                txt_codeposti.Text = dtable.Rows(0)("codeposti")
+                txt_telvahed.Text = dtable.Rows(0)("telvahed") & ""
+                txt_codeposti.Text = dtable.Rows(0)("codeposti") & ""
             Else
                 txt_nam.Clear()
                 txt_codemeli.Clear()

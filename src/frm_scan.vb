@@ -17,7 +17,7 @@ Public Class frm_scan
                 If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     ResizePhoto(OpenFileDialog1.FileName, m, TBar_Resolution.Value, TBar_Quality.Value)
                     Dim FS As New System.IO.FileStream(m, IO.FileMode.Open)
-                    PictureBox1.BackgroundImage = Image.FromStream(FS)
+                    PictureBox1.BackgroundImage = New Bitmap(Image.FromStream(FS))
                     FS.Close()
                 End If
             End If
@@ -102,7 +102,7 @@ Public Class frm_scan
             End If
             scan(m, TBar_Resolution.Value, TBar_Quality.Value)
             Dim FS As New System.IO.FileStream(m, IO.FileMode.Open)
-            PictureBox1.BackgroundImage = Image.FromStream(FS)
+            PictureBox1.BackgroundImage = New Bitmap(Image.FromStream(FS))
             FS.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "خطا...!")

@@ -180,7 +180,7 @@ Public Class frm_shagelin
             ' When there is no photo file, the picture box keeps whatever it showed before.
             If File.Exists(datapath + "\pics\" + picid + ".jpg") Then
                 Dim fs As New FileStream(datapath + "\pics\" + picid + ".jpg", FileMode.Open, FileAccess.Read)
-                PictureBox1.Image = Image.FromStream(fs)
+                PictureBox1.Image = New Bitmap(Image.FromStream(fs))
                 fs.Close()
             End If
         Catch ex As Exception
@@ -229,7 +229,7 @@ Public Class frm_shagelin
             If Me.OpenFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                 ResizePhoto(OpenFileDialog1.FileName, datapath + "\pics\" + picid + ".jpg", 100, 50)
                 Dim fs As New FileStream(datapath + "\pics\" + picid + ".jpg", FileMode.Open)
-                PictureBox1.Image = Image.FromStream(fs)
+                PictureBox1.Image = New Bitmap(Image.FromStream(fs))
                 fs.Close()
             End If
         Catch ex As Exception
@@ -246,7 +246,7 @@ Public Class frm_shagelin
             End If
             scan(datapath + "\pics\" + picid + ".jpg", 100, 50)
             Dim fs As New FileStream(datapath + "\pics\" + picid + ".jpg", FileMode.Open)
-            PictureBox1.Image = Image.FromStream(fs)
+            PictureBox1.Image = New Bitmap(Image.FromStream(fs))
             fs.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "خطا...!")

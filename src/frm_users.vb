@@ -115,10 +115,9 @@ Public Class frm_users
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
         Dim s As String
         s = TextBox1.Text
-        ' Splitting on vbCr alone leaves the vbLf of a CRLF line break at the start of each
-        ' following line. An empty text box still yields one empty string, so one blank row is
+        ' Lines end in CRLF. An empty text box still yields one empty string, so one blank row is
         ' added.
-        For Each i As String In s.Split(vbCr)
+        For Each i As String In Split(s, vbCrLf)
             Console.WriteLine(i)
             Dim strData As String
             strData = i
@@ -181,10 +180,9 @@ Public Class frm_users
         Dim myadoledb As New OleDbDataAdapter(thycom)
         mydt.Clear()
         myad.Fill(mydt)
-        ' If no loaded row has id 1000000004, rows is empty and rows(0) throws
-        ' IndexOutOfRangeException.
+        ' If no loaded row has id 1000000004, rows is empty and no box shows.
         Dim rows() As DataRow = mydt.Select("id='1000000004'")
-        MsgBox(rows(0).Item("id"))
+        If rows.Length > 0 Then MsgBox(rows(0).Item("id"))
     End Sub
 
     ''' <summary>

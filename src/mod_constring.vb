@@ -30,10 +30,10 @@ Module mod_constring
     Public regKey As Microsoft.Win32.RegistryKey
     Public lefttoright As Boolean
     Public difTime As Integer
-    Public Function shamsidate() As String
-        ' The local clock is shifted by difTime seconds. Month and day are zero-padded, so the
-        ' result always has the form yyyy/MM/dd.
-        Dim d As Date = Now.AddSeconds(difTime)
+    Public Function shamsidate(Optional ByVal days As Integer = 0) As String
+        ' The local clock is shifted by difTime seconds, and then by days. Month and day are
+        ' zero-padded, so the result always has the form yyyy/MM/dd.
+        Dim d As Date = Now.AddSeconds(difTime).AddDays(days)
         Dim y, m, day As String
         Dim pr As New System.Globalization.PersianCalendar
         y = pr.GetYear(d)
@@ -89,7 +89,7 @@ L0:
         ' The check digit is tested against the first nine digits weighted 10 down to 2, with the
         ' sum taken mod 11. For example, "0000000019" sums to 1*2 = 2, 2 mod 11 = 2, and 11 - 2 =
         ' 9, which matches the last digit.
-        If Melli_Code.Length = 10 And IsNumeric(Melli_Code) Then
+        If Melli_Code.Length = 10 And Melli_Code Like "##########" Then
             Dim Beforecontrol As Integer = 0
             Dim LastCalc As Integer = 0
             For i As Byte = 0 To 8

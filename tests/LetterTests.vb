@@ -139,6 +139,27 @@ Public Class LetterTests
                End Sub)
     End Sub
 
+    ' A first save whose insert fails (the letters table is away) shows Jet's error; the next save
+    ' inserts the letter, under the next number.
+    <Fact>
+    Public Sub FailedInsertIsInsertedOnTheNextSave()
+        Login()
+        Sql("ALTER TABLE andikator RENAME TO away")
+        Ui.Run(Sub()
+                   Dim f As New frm_andikator With {.template = "a5.doc", .picname = ""}
+                   f.Show()
+                   f.txt_shomare.Text = "123" : f.txt_tarikh.Text = Shamsi()
+                   Letter.Fill(f, "شهرداری", "پروانه", "متن نامه")
+                   Ui.Messages.Clear()
+                   f.btn_save.PerformClick()
+                   Sql("ALTER TABLE away RENAME TO andikator")
+                   f.btn_save.PerformClick()
+                   Assert.Equal({"The Microsoft Jet database engine cannot find the input table or query 'andikator'.", "عمليات ذخيره سازي اطلاعات با موفقيت به پايان رسيد"}, Ui.Messages)
+                   f.Dispose()
+               End Sub)
+        Assert.Equal("1002", Sql("SELECT id FROM andikator").Rows.Cast(Of DataRow)().Single()(0).ToString())
+    End Sub
+
     ' The search button inside frm_andikator opens the letter search and closes the letter.
     <Fact>
     Public Sub LetterSearchButtonOpensTheSearch()

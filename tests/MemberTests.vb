@@ -129,6 +129,8 @@ Public Class MemberTests
                    Ui.Messages.Clear()
                    Leave(f.txt_codemeli, "0012345678", f.txt_telvahed)
                    Assert.Equal("", f.txt_codemeli.Text)
+                   Leave(f.txt_codemeli, "+012345678", f.txt_telvahed)
+                   Assert.Equal("", f.txt_codemeli.Text)
                    Leave(f.txt_codemeli, taken, f.txt_telvahed)
                    Assert.Equal("تهران مرکزی", f.txt_sadere.Text)
                    Leave(f.txt_codemeli, partner, f.txt_telvahed)
@@ -140,7 +142,7 @@ Public Class MemberTests
                    Leave(opened.txt_codemeli, partner, opened.txt_telvahed)
                    opened.Close()
                    Dim dup = "کد ملی وارد شده قبلا در سیستم ثبت شده است"
-                   Assert.Equal({" کد ملی وارد شده صحیح نمی باشد ", dup, dup, dup}, Ui.Messages.ToArray())
+                   Assert.Equal({" کد ملی وارد شده صحیح نمی باشد ", " کد ملی وارد شده صحیح نمی باشد ", dup, dup, dup}, Ui.Messages.ToArray())
                End Sub)
     End Sub
 
@@ -251,6 +253,9 @@ Public Class MemberTests
                    n.Close()
                    Dim f = OpenFile(id)
                    f.TabControl1.SelectedTab = f.Tab_mobasherin
+                   ' Enter on the empty person and letter lists opens nothing.
+                   Ui.Raise(f.list_shagelin, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                   Ui.Raise(f.list_andikator, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                    Dim add = Sub(kind As Integer, code As String, nam As String)
                                  f.cmb_semat.SelectedIndex = kind
                                  WhenShown(Of frm_shagelin)(Sub(d)

@@ -126,6 +126,9 @@ Public Class PrintTests
                    Assert.Contains("کد پستی: 5155555555", slip)
                    f.btn_word.PerformClick()
                    Assert.Contains("مبلغ به حروف: یک میلیون و دویست و پنجاه هزار", Docs("shown").Single())
+                   AddMember(2002, "nam", "سارا", "namkha", "نیک")
+                   f.txt_id.Text = "2002"
+                   Assert.Equal({"سارا نیک", "", ""}, {f.txt_nam.Text, f.txt_codemeli.Text, f.txt_codeposti.Text})
                    Assert.Empty(Ui.Messages)
                    f.Close()
                End Sub)

@@ -62,20 +62,27 @@ Public Class StartTests
     End Sub
 
     ' J3: behind the login, the main window opens with the user's name and lists the members whose
-    ' note holds a date from two days ago to three days ahead.
+    ' note holds a date from two days ago to three days ahead, here from the 30th of a 30-day
+    ' month (the server's clock, difTime) into the next month.
     <Fact>
     Public Sub MainWindowListsTodaysReminders()
         Login()
-        AddMember(1001, "nam", "علی", "namkha", "رضایی", "tozih", "پیگیری " & Shamsi())
-        AddMember(1002, "nam", "حسن", "namkha", "کریمی", "tozih", "پیگیری " & Shamsi(10))
-        Ui.Run(Sub()
-                   Dim f = Global.lorlavo.My.MyProject.Forms.Frm_Main
-                   f.Show()
-                   Ui.Pump()
-                   Assert.Contains("علی رضایی(1001)", f.Label1.Text)
-                   Assert.DoesNotContain("1002", f.Label1.Text)
-                   Assert.StartsWith("کاربر آزمون", f.lab_user.Text)
-                   f.Hide()
-               End Sub)
+        Dim pc As New Globalization.PersianCalendar, year = pc.GetYear(Date.Now)
+        AddMember(1001, "nam", "علی", "namkha", "رضایی", "tozih", "پیگیری " & year & "/08/03")
+        AddMember(1002, "nam", "حسن", "namkha", "کریمی", "tozih", "پیگیری " & year & "/08/10")
+        difTime = CInt(DateDiff(DateInterval.Second, Date.Now, pc.ToDateTime(year, 7, 30, 12, 0, 0, 0)))
+        Try
+            Ui.Run(Sub()
+                       Dim f = Global.lorlavo.My.MyProject.Forms.Frm_Main
+                       f.Show()
+                       Ui.Pump()
+                       Assert.Contains("علی رضایی(1001)", f.Label1.Text)
+                       Assert.DoesNotContain("1002", f.Label1.Text)
+                       Assert.StartsWith("کاربر آزمون", f.lab_user.Text)
+                       f.Hide()
+                   End Sub)
+        Finally
+            difTime = 0
+        End Try
     End Sub
 End Class
