@@ -451,6 +451,7 @@ Public Class Frm_Main
         Try
             selectscaner(CStr(CInt(Me.Handle)))
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "خطا...!")
 
         End Try
     End Sub

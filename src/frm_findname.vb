@@ -135,7 +135,7 @@ Public Class frm_findname
     End Sub
 
     Private Sub list_andikator_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles list_andikator.KeyDown
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter And list_andikator.SelectedItems.Count > 0 Then
             Dim frm As New frm_andikator()
             frm.id = list_andikator.SelectedItems.Item(0).Text
             frm.open()

@@ -173,6 +173,7 @@ Public Class frm_login
                         Application.Exit()
                     End If
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, "خطا...!")
                 End Try
                 Exit Sub
             End If

@@ -110,6 +110,7 @@ Public Class frm_new_login
                             Application.Exit()
                         End If
                     Catch ex As Exception
+                        MessageBox.Show(ex.Message, "Error Message", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
                     Return
                 End If

@@ -67,7 +67,8 @@ Public Class LetterTests
     End Sub
 
     ' J37: "جستجوی نامه" with empty criteria lists every letter, newest first; Enter and a
-    ' double-click open the selected letter filled in frm_andikator (received, A4).
+    ' double-click open the selected letter filled in frm_andikator (received, A4). Enter on the
+    ' list before the search opens nothing.
     <Fact>
     Public Sub SearchListsAllAndOpensTheLetter()
         Login()
@@ -77,6 +78,7 @@ Public Class LetterTests
                    Dim main As New Frm_Main()
                    main.mno_findname.PerformClick()
                    Dim s = Application.OpenForms.OfType(Of frm_findname)().Last()
+                   Ui.Raise(s.list_andikator, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                    s.btn_serch.PerformClick()
                    Assert.Equal({"1002", "1001"}, Letter.Ids(s))
                    Assert.Equal({"1002", "رسیده", "ب-2", "1403/02/08", "دارایی", "مالیات"}, s.list_andikator.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(i) i.Text).ToArray())
