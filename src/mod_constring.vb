@@ -89,7 +89,7 @@ L0:
         ' The check digit is tested against the first nine digits weighted 10 down to 2, with the
         ' sum taken mod 11. For example, "0000000019" sums to 1*2 = 2, 2 mod 11 = 2, and 11 - 2 =
         ' 9, which matches the last digit.
-        If Melli_Code.Length = 10 And Melli_Code Like "##########" Then
+        If Melli_Code.Length = 10 And Not Melli_Code Like "*[!0-9]*" Then
             Dim Beforecontrol As Integer = 0
             Dim LastCalc As Integer = 0
             For i As Byte = 0 To 8
