@@ -27,7 +27,7 @@ Public Class ExportTests
         End Try
     End Sub
 
-    ' J30: an export that finds nothing opens no workbook, nor does the plain search after it; an
+    ' An export that finds nothing opens no workbook, nor does the plain search after it; an
     ' export that finds files writes every column, header row first.
     <Fact>
     Public Sub FindExportsEveryColumn()
@@ -52,7 +52,7 @@ Public Class ExportTests
                End Sub)
     End Sub
 
-    ' J37: the letters found go to a workbook, header row first; an empty export opens nothing and
+    ' The letters found go to a workbook, header row first; an empty export opens nothing and
     ' the next plain search stays a search.
     <Fact>
     Public Sub LetterSearchExportsTheLettersFound()
@@ -76,7 +76,7 @@ Public Class ExportTests
                End Sub)
     End Sub
 
-    ' J39: the ledger rows of the date range (later date first in BETWEEN) go to a workbook as date,
+    ' The ledger rows of the date range (later date first in BETWEEN) go to a workbook as date,
     ' code, name, description, debit, credit; a range with no rows opens nothing.
     <Fact>
     Public Sub LedgerExportsTheRowsOfTheRange()

@@ -33,7 +33,7 @@ Public NotInheritable Class MenuWindows
 End Class
 
 Public Class FinanceTests
-    ' J38: the deposit slip writes the amount in words, finds the depositor by file number and
+    ' The deposit slip writes the amount in words, finds the depositor by file number and
     ' fills the payee's account.
     <Fact>
     Public Sub DepositSlipFillsWordsDepositorAndAccount()
@@ -57,7 +57,7 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
-    ' J38: NumToWord's rule as the amount box shows it: units, tens and hundreds joined with " و ",
+    ' NumToWord's rule as the amount box shows it: units, tens and hundreds joined with " و ",
     ' each group with its scale, empty groups left out, and 0 for an empty box.
     <Fact>
     Public Sub AmountWordsFollowTheGroupRule()
@@ -84,7 +84,7 @@ Public Class FinanceTests
         Next
     End Sub
 
-    ' J39: the ledger report lists the last N receipts (newest first) with their total.
+    ' The ledger report lists the last N receipts (newest first) with their total.
     <Fact>
     Public Sub LedgerReportListsLastReceiptsWithTotal()
         Login()
@@ -101,7 +101,7 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
-    ' J39: all entries, a count below 1 going back to 50, and a date range typed earlier date
+    ' All entries, a count below 1 going back to 50, and a date range typed earlier date
     ' first (the code binds the later one first).
     <Fact>
     Public Sub LedgerReportAllEntriesCountResetAndDateRange()
@@ -152,7 +152,7 @@ Public Class FinanceTests
         Ui.Pump()
     End Sub
 
-    ' J40: after both confirmations, each active member of the category, licence type (either yeh)
+    ' After both confirmations, each active member of the category, licence type (either yeh)
     ' and grade gets one entry and its recomputed balance; the progress bar reaches the count.
     <Fact>
     Public Sub AnnualFeePostsOneEntryPerMatchingMember()
@@ -179,7 +179,7 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
-    ' J40: the four checks stop the posting with their messages, and a No at either
+    ' The four checks stop the posting with their messages, and a No at either
     ' confirmation writes nothing.
     <Fact>
     Public Sub AnnualFeeChecksAndConfirmations()

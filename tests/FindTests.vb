@@ -46,7 +46,7 @@ Friend Module FindUi
 End Module
 
 Public Class FindTests
-    ' J27: a name search lists the member, then the partners and agents of that name; the count is
+    ' A name search lists the member, then the partners and agents of that name; the count is
     ' of members. The next search without a name lists members only.
     <Fact>
     Public Sub NameSearchAddsPartnersAndAgents()
@@ -66,7 +66,7 @@ Public Class FindTests
                End Sub)
     End Sub
 
-    ' J27: each filter, preset and order narrows or orders the list as its SQL says; deleted files
+    ' Each filter, preset and order narrows or orders the list as its SQL says; deleted files
     ' show only when asked for. Date presets put the later date first in BETWEEN.
     <Fact>
     Public Sub FiltersPresetsAndOrder()
@@ -105,7 +105,7 @@ Public Class FindTests
                End Sub)
     End Sub
 
-    ' J28: Ctrl+Enter marks the selected file and again unmarks it; the "marked" preset lists it.
+    ' Ctrl+Enter marks the selected file and again unmarks it; the "marked" preset lists it.
     <Fact>
     Public Sub CtrlEnterMarksAndUnmarks()
         Login() : SeedMembers()
@@ -126,7 +126,7 @@ Public Class FindTests
                End Sub)
     End Sub
 
-    ' J29: Enter, or a double-click, opens the selected file in frm_new with its data.
+    ' Enter, or a double-click, opens the selected file in frm_new with its data.
     <Fact>
     Public Sub EnterOrDoubleClickOpensTheFile()
         Login() : SeedMembers()
@@ -146,7 +146,7 @@ Public Class FindTests
                End Sub)
     End Sub
 
-    ' J32: the listed mobiles go to the clipboard and, with the sms right, the SMS portal opens (no
+    ' The listed mobiles go to the clipboard and, with the sms right, the SMS portal opens (no
     ' browser here, so the code's error box shows); with no rows nothing is copied.
     <Fact>
     Public Sub SmsCopiesMobilesAndOpensThePortal()
@@ -177,7 +177,7 @@ Public Class FindTests
                End Sub)
     End Sub
 
-    ' J33: selecting several rows puts their ids in the file-number box; searching on it lists them.
+    ' Selecting several rows puts their ids in the file-number box; searching on it lists them.
     <Fact>
     Public Sub SeveralSelectedFilesAreSearched()
         Login() : SeedMembers()

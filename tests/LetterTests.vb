@@ -1,11 +1,11 @@
 
 ''' <summary>
-''' Letters: frm_andikator (J34) and frm_findname (J37) as the main window opens them. The tests click
+''' Letters: frm_andikator and frm_findname as the main window opens them. The tests click
 ''' the menus of a main window of their own, never shown (it does not load, so the default instance's
 ''' first load stays with the tests that read it) and disposed, not closed.
 ''' </summary>
 Public Class LetterTests
-    ' J34: "ثبت نامه" opens a letter numbered idandi+1 dated today; the first save takes the
+    ' "ثبت نامه" opens a letter numbered idandi+1 dated today; the first save takes the
     ' number from idandi and inserts, a second save updates the same row, and the next letter
     ' gets the next number.
     <Fact>
@@ -66,7 +66,7 @@ Public Class LetterTests
         Assert.Equal(1000L, CLng(Sql("SELECT id FROM idandi").Rows(0)(0)))
     End Sub
 
-    ' J37: "جستجوی نامه" with empty criteria lists every letter, newest first; Enter and a
+    ' "جستجوی نامه" with empty criteria lists every letter, newest first; Enter and a
     ' double-click open the selected letter filled in frm_andikator (received, A4). Enter on the
     ' list before the search opens nothing.
     <Fact>

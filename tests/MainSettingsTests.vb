@@ -1,9 +1,9 @@
 Imports System.IO
 Imports Microsoft.Win32
 
-' Jobs J4-J9: the main window's picture, links and font check, and the settings window (frm_base).
+' The main window's picture, links and font check, and the settings window (frm_base).
 ' Frm_Main is never closed here (its FormClosed ends the program): each test shows a new instance
-' and hides it, leaving the default instance's first load to the J3 test.
+' and hides it, leaving the default instance's first load to StartTests.MainWindowListsTodaysReminders.
 Public Class MainSettingsTests
     Private Shared Function Setting(ByVal name As String) As Object
         Using key = Registry.CurrentUser.OpenSubKey("Software\lorlavo")
@@ -23,7 +23,7 @@ Public Class MainSettingsTests
         Ui.Raise(c, "OnClick", EventArgs.Empty)
     End Sub
 
-    ' J4: a chosen .jpg shows, its path is stored and the next main window load shows it; cancelling
+    ' A chosen .jpg shows, its path is stored and the next main window load shows it; cancelling
     ' the dialog brings back the built-in picture and clears the stored path.
     <Fact>
     Public Sub BackgroundPictureIsKeptAndRestored()
@@ -48,7 +48,7 @@ Public Class MainSettingsTests
                End Sub)
     End Sub
 
-    ' J5: each link hands its address to the browser. Mono 6.8 finds xdg-open but never runs it
+    ' Each link hands its address to the browser. Mono 6.8 finds xdg-open but never runs it
     ' and runs the address itself when an executable of that name is on PATH: so the stand-in
     ' browser is one tiny script per expected address, noting that it ran.
     <Fact>
@@ -92,7 +92,7 @@ Public Class MainSettingsTests
         End Try
     End Sub
 
-    ' J5: without the SMS permission, or (for the menu) without a data folder, nothing opens; with
+    ' Without the SMS permission, or (for the menu) without a data folder, nothing opens; with
     ' no browser on the machine the link's own error box shows.
     <Fact>
     Public Sub SmsLinksNeedPermissionAndDataFolder()
@@ -115,7 +115,7 @@ Public Class MainSettingsTests
                End Sub)
     End Sub
 
-    ' J6: with B Titr / B Mitra missing, the main window's load and frm_base's button write the
+    ' With B Titr / B Mitra missing, the main window's load and frm_base's button write the
     ' three fonts into Desktop\FONTS and ask the user to install them.
     <Fact>
     Public Sub FontsAreWrittenToTheDesktop()
@@ -142,7 +142,7 @@ Public Class MainSettingsTests
                End Sub)
     End Sub
 
-    ' J7: a browsed folder sets datapath and oleconstring; closing the window keeps the folder and
+    ' A browsed folder sets datapath and oleconstring; closing the window keeps the folder and
     ' the date direction, which the login window and the next frm_base read back.
     <Fact>
     Public Sub DataFolderAndDirectionAreKept()
@@ -177,7 +177,7 @@ Public Class MainSettingsTests
                End Sub)
     End Sub
 
-    ' J8: on a fresh folder the download brings the templates and the empty database, and a DLL
+    ' On a fresh folder the download brings the templates and the empty database, and a DLL
     ' missing from the program's folder as it was built, without an error box (and the upgrade then
     ' runs on it, as a new user goes on); an existing data.mdb is kept; with no folder set the
     ' code's own box shows.
@@ -218,7 +218,7 @@ Public Class MainSettingsTests
         End Try
     End Sub
 
-    ' J9: on a database of an older version (table1 without tatil, raste without id, partners and
+    ' On a database of an older version (table1 without tatil, raste without id, partners and
     ' agents without id0 and the columns after tahsil, letter numbers as text; two rows each) the
     ' upgrade logs only the columns already there; run twice it keeps every row, numbers the new
     ' counters in row order, makes letter numbers numbers and gives partners semat 2 and agents 3.

@@ -1,8 +1,8 @@
 Imports Microsoft.Win32
 
 ''' <summary>
-''' Member file (frm_new): view licence (J18), account entries and balance (J20), notes badge and
-''' the report settings kept in the registry (J26).
+''' Member file (frm_new): view licence, account entries and balance, notes badge and
+''' the report settings kept in the registry.
 ''' </summary>
 Public Class MemberAccountTests
     ' A file opened as search opens it, on its account tab.
@@ -30,7 +30,7 @@ Public Class MemberAccountTests
         Return Env.Sql("SELECT bedehkar FROM table1 WHERE id=?", id).Rows(0)(0).ToString()
     End Function
 
-    ' J18: "view licence" opens frm_parvane with the file's fields and the guild's name and head.
+    ' "view licence" opens frm_parvane with the file's fields and the guild's name and head.
     <Fact>
     Public Sub ViewLicenceShowsTheFilesFields()
         Login()
@@ -60,7 +60,7 @@ Public Class MemberAccountTests
                End Sub)
     End Sub
 
-    ' J20: entries are inserted, edited by double-click and deleted after confirmation; each time
+    ' Entries are inserted, edited by double-click and deleted after confirmation; each time
     ' the list, the balance on the file and table1.bedehkar follow.
     <Fact>
     Public Sub AccountEntriesInsertEditDeleteKeepTheBalance()
@@ -91,7 +91,7 @@ Public Class MemberAccountTests
                End Sub)
     End Sub
 
-    ' J20: a description under two characters is refused with its message; a file not yet saved
+    ' A description under two characters is refused with its message; a file not yet saved
     ' takes no entry; delete does nothing until an entry is picked, and nothing when answered No;
     ' with the database out of reach the error shows and the typed entry stays for another try.
     <Fact>
@@ -129,7 +129,7 @@ Public Class MemberAccountTests
                End Sub)
     End Sub
 
-    ' J20: the file shows the balance kept in table1 until an entry changes it; then the balance is
+    ' The file shows the balance kept in table1 until an entry changes it; then the balance is
     ' worked out again from every entry of this file (none of another file's), an edit keeps the
     ' entry's own date, and deleting the last entry leaves 0.
     <Fact>
@@ -157,7 +157,7 @@ Public Class MemberAccountTests
                End Sub)
     End Sub
 
-    ' J26: the notes badge shows on a file with notes, not on one without, and follows the notes box.
+    ' The notes badge shows on a file with notes, not on one without, and follows the notes box.
     <Fact>
     Public Sub NotesBadgeShowsWhenNotesArePresent()
         Login()
@@ -175,7 +175,7 @@ Public Class MemberAccountTests
                End Sub)
     End Sub
 
-    ' J26: the report text and the chief's-signature choice are kept in the registry when a file
+    ' The report text and the chief's-signature choice are kept in the registry when a file
     ' closes and come back on the next opening; a cleared text brings back the form's own text.
     <Fact>
     Public Sub ReportSettingsAreKeptAcrossOpenings()

@@ -1,4 +1,4 @@
-' Member file (frm_new) and its partners / agents / drivers (frm_shagelin): jobs J10-J20, J26.
+' Member file (frm_new) and its partners / agents / drivers (frm_shagelin).
 Public Class MemberTests
     ' A national id whose check digit passes the rule the program uses (codemelli).
     Private Shared Function NationalId(ByVal nine As String) As String
@@ -50,7 +50,7 @@ Public Class MemberTests
         Return Env.Sql("SELECT * FROM table1 WHERE id = ?", id).Rows(0)
     End Function
 
-    ' J10: the menu opens an empty file; a complete form is saved as id 1001 with every column of
+    ' The menu opens an empty file; a complete form is saved as id 1001 with every column of
     ' the insert filled, the next as max(id)+1, and the id table follows.
     <Fact>
     Public Sub NewFileFromTheMenuIsSaved()
@@ -75,7 +75,7 @@ Public Class MemberTests
         Assert.Equal(1042L, Env.Sql("SELECT id FROM id").Rows(0)(0))
     End Sub
 
-    ' J10: the checks stop at the first short field with its message, and nothing is written.
+    ' The checks stop at the first short field with its message, and nothing is written.
     <Fact>
     Public Sub SaveStopsAtTheFirstShortField()
         Login()
@@ -95,7 +95,7 @@ Public Class MemberTests
         Assert.Equal(0, Env.Sql("SELECT * FROM table1").Rows.Count)
     End Sub
 
-    ' J11: a file opened from search shows its row (expired licence as منقضی), an edit updates
+    ' A file opened from search shows its row (expired licence as منقضی), an edit updates
     ' the same row, and the plate number does not grow over load and save.
     <Fact>
     Public Sub OpenedFileIsEditedAndSaved()
@@ -115,7 +115,7 @@ Public Class MemberTests
         Assert.Equal({"09140000002", "12"}, rows.Cast(Of DataRow)().Single().ItemArray)
     End Sub
 
-    ' J12: a bad check digit is refused and cleared; a good one fills the issuing office and, on a
+    ' A bad check digit is refused and cleared; a good one fills the issuing office and, on a
     ' new file only, warns when the code is in table1, sharik or mobasher.
     <Fact>
     Public Sub NationalIdIsCheckedAndDuplicatesWarned()
@@ -197,7 +197,7 @@ Public Class MemberTests
         d.txt_telmanzel.Text = "04133336666" : d.txt_mobil.Text = "09147654321"
     End Sub
 
-    ' J17: issue is refused while a document or the guild id is missing, then sets فعال, issue
+    ' Issue is refused while a document or the guild id is missing, then sets فعال, issue
     ' date and expiry (today + etebar years); renew and cancel set their statuses; save keeps all.
     <Fact>
     Public Sub LicenceIsIssuedRenewedAndCancelled()
@@ -238,7 +238,7 @@ Public Class MemberTests
         Assert.Equal("باطل", Row(id)("vazyat"))
     End Sub
 
-    ' J19: partners and agents are added from the file once it is saved, edited and deleted from
+    ' Partners and agents are added from the file once it is saved, edited and deleted from
     ' its list; partners go to sharik, the others to mobasher.
     <Fact>
     Public Sub PartnersAndAgentsAreKeptWithTheFile()
@@ -287,7 +287,7 @@ Public Class MemberTests
         Assert.Equal({"True", "True"}, {Row(id)("sharik"), Row(id)("mobasher")})
     End Sub
 
-    ' J10: with the database gone the save shows the database error and closes the file.
+    ' With the database gone the save shows the database error and closes the file.
     <Fact>
     Public Sub SaveWithoutDatabaseShowsTheErrorAndCloses()
         Login()
@@ -303,7 +303,7 @@ Public Class MemberTests
                End Sub)
     End Sub
 
-    ' J11: status colours on open: a future expiry keeps فعال green and shows the date; باطل wins
+    ' Status colours on open: a future expiry keeps فعال green and shows the date; باطل wins
     ' over a past expiry; تغییرمحل is red.
     <Fact>
     Public Sub OpenShowsTheStatusRules()
@@ -322,7 +322,7 @@ Public Class MemberTests
         Assert.Equal({"فعال|Green|" & Env.Shamsi(30), "باطل|Red|" & Env.Shamsi(-30), "تغییرمحل|Red|-"}, seen.ToArray())
     End Sub
 
-    ' J13: leaving the last name or the mobile warns of misc records (ekhtar) that match, also when
+    ' Leaving the last name or the mobile warns of misc records (ekhtar) that match, also when
     ' stored with Arabic letters; before ekhtar exists nothing shows.
     <Fact>
     Public Sub MiscRecordsAreWarnedOnNameAndMobile()
@@ -344,7 +344,7 @@ Public Class MemberTests
                End Sub)
     End Sub
 
-    ' J14: typing a shop name lists (and shows) at most six stored names that contain it, in order,
+    ' Typing a shop name lists (and shows) at most six stored names that contain it, in order,
     ' matching Arabic ي/ك too.
     <Fact>
     Public Sub ShopNamesAreSuggestedWhileTyping()
@@ -368,7 +368,7 @@ Public Class MemberTests
                End Sub)
     End Sub
 
-    ' J15: the category combo lists the raste rows; choosing one fills the ISIC code and licence
+    ' The category combo lists the raste rows; choosing one fills the ISIC code and licence
     ' type, and save keeps them.
     <Fact>
     Public Sub CategoryFillsIsicAndLicenceType()
@@ -389,7 +389,7 @@ Public Class MemberTests
         Assert.Equal({"خواربار فروشی", "5211", "توزیعی"}, {r("raste"), r("codeshogl"), r("noepar")})
     End Sub
 
-    ' J16: select-all ticks the 22 documents; each is stored in its own flag column and restored
+    ' Select-all ticks the 22 documents; each is stored in its own flag column and restored
     ' on open.
     <Fact>
     Public Sub DocumentsChecklistIsStoredAndRestored()
@@ -419,7 +419,7 @@ Public Class MemberTests
                End Sub)
     End Sub
 
-    ' J19: the person form checks its fields and the national id, keeps a driver in mobasher, and
+    ' The person form checks its fields and the national id, keeps a driver in mobasher, and
     ' a second save updates the same row.
     <Fact>
     Public Sub PersonFormChecksAndSavesADriver()

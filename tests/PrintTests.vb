@@ -2,8 +2,8 @@ Imports System.IO
 Imports Microsoft.Reporting.WinForms
 
 ''' <summary>
-''' Printing: the RDLC reports shown in frm_report (J21, J31) and the Word templates filled by the
-''' letter, deposit slip and member-file print buttons (J22, J25, J36, J38). Word documents are read
+''' Printing: the RDLC reports shown in frm_report and the Word templates filled by the
+''' letter, deposit slip and member-file print buttons. Word documents are read
 ''' where the Word stand-in writes them: $TMPDIR/word/printed (PrintOut) and word/shown (Visible).
 ''' </summary>
 Public Class PrintTests
@@ -52,7 +52,7 @@ Public Class PrintTests
         Assert.True(seen)
     End Sub
 
-    ' J36: the letter goes into its template; False prints it (with the photo), True leaves it
+    ' The letter goes into its template; False prints it (with the photo), True leaves it
     ' open in Word; chk_A4 switches to the A4 template.
     <Fact>
     Public Sub LetterPrintsAndOpensInWord()
@@ -86,7 +86,7 @@ Public Class PrintTests
                End Sub)
     End Sub
 
-    ' J36: a template missing from <datapath>\templates shows the code's error box; nothing prints.
+    ' A template missing from <datapath>\templates shows the code's error box; nothing prints.
     <Fact>
     Public Sub MissingTemplateShowsTheErrorBox()
         Login() : Templates()
@@ -103,7 +103,7 @@ Public Class PrintTests
                End Sub)
     End Sub
 
-    ' J38: the slip carries the account, the amount in digits and words and the depositor found
+    ' The slip carries the account, the amount in digits and words and the depositor found
     ' by file number; printed, or left open in Word.
     <Fact>
     Public Sub DepositSlipPrintsAmountInWordsAndDepositor()
@@ -134,7 +134,7 @@ Public Class PrintTests
                End Sub)
     End Sub
 
-    ' J25: each of the seven buttons on the "other" tab prints its own form with the open file's
+    ' Each of the seven buttons on the "other" tab prints its own form with the open file's
     ' data.
     <Fact>
     Public Sub FileFormButtonsPrintTheirForms()
@@ -161,8 +161,8 @@ Public Class PrintTests
                End Sub)
     End Sub
 
-    ' J22: a letter preset of the member file opens frm_andikator filled in (recipient, subject,
-    ' body, template, photo name) and prints through J36.
+    ' A letter preset of the member file opens frm_andikator filled in (recipient, subject,
+    ' body, template, photo name) and prints it as a letter prints.
     <Fact>
     Public Sub LetterPresetOpensTheLetterAndPrints()
         Login() : Templates()
@@ -191,7 +191,7 @@ Public Class PrintTests
                End Sub)
     End Sub
 
-    ' J22 rules: an unpaid debt with "چاپ" ticked blocks the letter; the file's partners are named
+    ' Letter preset rules: an unpaid debt with "چاپ" ticked blocks the letter; the file's partners are named
     ' after the holder in the body.
     <Fact>
     Public Sub LetterPresetBlockedByDebtAndNamesPartners()
@@ -218,7 +218,7 @@ Public Class PrintTests
                End Sub)
     End Sub
 
-    ' J22: a preset of a partner's record (frm_shagelin) takes the partner's name and photo and the
+    ' A preset of a partner's record (frm_shagelin) takes the partner's name and photo and the
     ' file's trade.
     <Fact>
     Public Sub PartnerLetterPresetTakesTheFilesTrade()
@@ -246,7 +246,7 @@ Public Class PrintTests
                End Sub)
     End Sub
 
-    ' J31: Frm_find's print shows the search's rows in the chosen report.
+    ' Frm_find's print shows the search's rows in the chosen report.
     <Fact>
     Public Sub FindPrintShowsTheSearchedFiles()
         Login()
@@ -273,7 +273,7 @@ Public Class PrintTests
                End Sub)
     End Sub
 
-    ' J21: the account tab's print shows the statement with the file's name, balance and entries.
+    ' The account tab's print shows the statement with the file's name, balance and entries.
     <Fact>
     Public Sub AccountStatementShowsNameBalanceAndEntries()
         Login()
@@ -299,7 +299,7 @@ Public Class PrintTests
                End Sub)
     End Sub
 
-    ' J21: both arrears notices (A4, A5) take the nine parameters and show the notice text, without
+    ' Both arrears notices (A4, A5) take the nine parameters and show the notice text, without
     ' the head's name when it is unticked; a parameter name the report does not declare is refused.
     <Fact>
     Public Sub ArrearsNoticesShowTheTextAndUnknownParameterIsRefused()

@@ -1,5 +1,5 @@
 Public Class RecordsTests
-    ' J41: the first opening creates the misc-records table (counter from 1001); a record is saved,
+    ' The first opening creates the misc-records table (counter from 1001); a record is saved,
     ' found by a name typed with the other yeh/kaf spelling, edited, kept on reopening, deleted.
     <Fact>
     Public Sub MiscRecordsSaveSearchEditDelete()
@@ -32,7 +32,7 @@ Public Class RecordsTests
         Assert.Equal(0, Env.Sql("SELECT * FROM ekhtar").Rows.Count)
     End Sub
 
-    ' J41: leaving the mobile box with an 11-digit number already on member files warns with the
+    ' Leaving the mobile box with an 11-digit number already on member files warns with the
     ' count; a shorter number is not looked up.
     <Fact>
     Public Sub MiscRecordMobileOnMemberFilesWarns()
@@ -51,7 +51,7 @@ Public Class RecordsTests
                End Sub)
     End Sub
 
-    ' J42: a trade category is added, edited by double-click, updated and deleted; frm_grouphesab
+    ' A trade category is added, edited by double-click, updated and deleted; frm_grouphesab
     ' and a member file pick the categories up.
     <Fact>
     Public Sub TradeCategoriesAddEditDeleteAndPickedUp()
@@ -93,7 +93,7 @@ Public Class RecordsTests
         Assert.Equal(1, Env.Sql("SELECT * FROM raste").Rows.Count)
     End Sub
 
-    ' J42: the three checks stop an addition with their messages; without the base permission
+    ' The three checks stop an addition with their messages; without the base permission
     ' the main window does not open the categories.
     <Fact>
     Public Sub TradeCategoryChecksAndPermission()
@@ -116,7 +116,7 @@ Public Class RecordsTests
         Assert.Equal(0, Env.Sql("SELECT * FROM raste").Rows.Count)
     End Sub
 
-    ' J44: the profile shows the signed-in user's names and shows the sign-in service's refusal.
+    ' The profile shows the signed-in user's names and shows the sign-in service's refusal.
     <Fact>
     Public Sub UserProfileShowsNamesAndServiceRefusal()
         Login()

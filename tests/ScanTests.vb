@@ -1,9 +1,9 @@
 Imports System.IO
 Imports System.Drawing.Imaging
 
-''' <summary>Scanner and pictures (J23, J24, J35, J19, J43) through the scanner stand-in.</summary>
+''' <summary>Scanner and pictures through the scanner stand-in.</summary>
 Public Class ScanTests
-    ' J23: a member's photo is refused before the file is saved, then uploaded and scanned into
+    ' A member's photo is refused before the file is saved, then uploaded and scanned into
     ' pics\<id>.jpg at 100 dpi, quality 50, and shown; a double-click hands it to Process.Start,
     ' whose refusal under Mono (see OpenedByMono) the code ignores silently.
     <Fact>
@@ -36,7 +36,7 @@ Public Class ScanTests
                End Sub)
     End Sub
 
-    ' J24: documents are scanned or uploaded into the first free madarek\<id>-<n>.jpg, listed as
+    ' Documents are scanned or uploaded into the first free madarek\<id>-<n>.jpg, listed as
     ' thumbnails, opened by double-click and deleted; with all twenty taken nothing more is written.
     <Fact>
     Public Sub MemberDocumentsFillTheFirstFreeNumber()
@@ -69,7 +69,7 @@ Public Class ScanTests
                End Sub)
     End Sub
 
-    ' J35: a saved letter's pages are scanned or uploaded into docs\<id>-<n>.jpg, listed, opened
+    ' A saved letter's pages are scanned or uploaded into docs\<id>-<n>.jpg, listed, opened
     ' and deleted; an unsaved letter takes none; uploads stop after nine.
     <Fact>
     Public Sub LetterAttachmentsAreAddedOpenedAndDeleted()
@@ -118,8 +118,8 @@ Public Class ScanTests
                End Sub)
     End Sub
 
-    ' J19: a saved partner's photo goes to pics\<national id>.jpg and is shown; the double-click's
-    ' refusal under Mono is ignored silently, as in J23.
+    ' A saved partner's photo goes to pics\<national id>.jpg and is shown; the double-click's
+    ' refusal under Mono is ignored silently, as for the member's photo.
     <Fact>
     Public Sub PartnerPhotoIsNamedByNationalId()
         Dim folder = Login()
@@ -145,7 +145,7 @@ Public Class ScanTests
                End Sub)
     End Sub
 
-    ' J43: the scanner tool from the main window: the chosen folder gets Mypic(1).jpg from the
+    ' The scanner tool from the main window: the chosen folder gets Mypic(1).jpg from the
     ' scanner and Mypic(2).jpg from a picture, at the sliders' values, which the next window
     ' restores; with all twenty names taken the message shows. "انتخاب اسکنر" selects the source.
     <Fact>

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Net
 
 Public Class StartTests
-    ' J1: the program, started as a user starts it, opens its login window (frm_new_login, whose
+    ' The program, started as a user starts it, opens its login window (frm_new_login, whose
     ' load writes eztw32.dll into the working folder) and keeps running.
     <Fact>
     Public Sub ProgramStartsAtTheLoginWindow()
@@ -21,7 +21,7 @@ Public Class StartTests
         End Using
     End Sub
 
-    ' J2: the licence stand-in refuses every login.
+    ' The licence stand-in refuses every login.
     <Fact>
     Public Sub LoginIsRefusedByTheLicenceService()
         Ui.Run(Sub()
@@ -37,7 +37,7 @@ Public Class StartTests
                End Sub)
     End Sub
 
-    ' J2: with the service out of reach, the connection error shows and, with no earlier login
+    ' With the service out of reach, the connection error shows and, with no earlier login
     ' kept on this machine, the user is not let in.
     <Fact>
     Public Sub LoginWithServerDownShowsTheConnectionError()
@@ -61,7 +61,7 @@ Public Class StartTests
         End Try
     End Sub
 
-    ' J3: behind the login, the main window opens with the user's name and lists the members whose
+    ' Behind the login, the main window opens with the user's name and lists the members whose
     ' note holds a date from two days ago to three days ahead, here from the 30th of a 30-day
     ' month (the server's clock, difTime) into the next month.
     <Fact>
