@@ -67,8 +67,8 @@ Public Class Frm_Main
         Dim day6 As String = shamsidate(3)
 
         Dim sql As String = "SELECT id,nam,namkha,tozih FROM table1 WHERE tozih like '%" & day1 & "%' or tozih like '%" & day2 & "%' or tozih like '%" & day3 & "%' or tozih like '%" & day4 & "%' or tozih like '%" & day5 & "%' or tozih like '%" & day6 & "%'"
-        Dim oleConobne As New OleDbConnection(oleconstring)
-        Dim command As New OleDb.OleDbCommand(sql, oleConobne)
+        Dim oleconn As New OleDbConnection(oleconstring)
+        Dim command As New OleDb.OleDbCommand(sql, oleconn)
         Dim adapter As New OleDbDataAdapter(command)
 
         Dim dt As New System.Data.DataTable()
@@ -86,7 +86,7 @@ Public Class Frm_Main
         End If
         adapter.Dispose()
         command.Dispose()
-        oleConobne.Dispose()
+        oleconn.Dispose()
 
     End Sub
 
@@ -94,9 +94,9 @@ Public Class Frm_Main
         Dim oldCI As CultureInfo = Thread.CurrentThread.CurrentCulture
         Dim xlApp As Microsoft.Office.Interop.Excel.Application = Nothing
         Try
-            Dim sqlcon As String = "SELECT id,id2,id3,uid,etcode,semat,sex,nam,namkha,namped,codemeli,shenas,se1,se2,se3,tavalod,sadere,raste,codeshogl,advahed,pevahed,sabti,namvahed,telvahed,mobil,codeposti,melk,metr,bakhsh,shahrdari,admanzel,pemanzel,telmanzel,tahsil,tahol,ttahol,etrais,parvane,serial,pargabl,etebar,daraje,noepar,vazyat,shenase,egdam,sodor,engeza,ebtal,gno,gserial,gsadere,gdate,khodro,pekhodro,motor,shasi,vin,cartesokht,shakhs,behdasht1,noebimeh,maskan,bedehkar,tozih,anbar,sard,shagelmard,shagelzan,shagelin,sharik,mobasher,pos,sandog,tarazo,aks,photoejare,photokhedmat,photoshenas,photomelli,shahdar,daray,azmon,angosht,amaken,par,gabztel,ozvyat,bist,tambar,bazargani,maj,bazras,tahsil1,behdasht,emza,tahvil,updates FROM main WHERE etcode = @etcode order by id3"
-            Dim sqlConobne As New SqlConnection(sqlconstring)
-            Dim sqlcommand As New SqlCommand(sqlcon, sqlConobne)
+            Dim sqlquery As String = "SELECT id,id2,id3,uid,etcode,semat,sex,nam,namkha,namped,codemeli,shenas,se1,se2,se3,tavalod,sadere,raste,codeshogl,advahed,pevahed,sabti,namvahed,telvahed,mobil,codeposti,melk,metr,bakhsh,shahrdari,admanzel,pemanzel,telmanzel,tahsil,tahol,ttahol,etrais,parvane,serial,pargabl,etebar,daraje,noepar,vazyat,shenase,egdam,sodor,engeza,ebtal,gno,gserial,gsadere,gdate,khodro,pekhodro,motor,shasi,vin,cartesokht,shakhs,behdasht1,noebimeh,maskan,bedehkar,tozih,anbar,sard,shagelmard,shagelzan,shagelin,sharik,mobasher,pos,sandog,tarazo,aks,photoejare,photokhedmat,photoshenas,photomelli,shahdar,daray,azmon,angosht,amaken,par,gabztel,ozvyat,bist,tambar,bazargani,maj,bazras,tahsil1,behdasht,emza,tahvil,updates FROM main WHERE etcode = @etcode order by id3"
+            Dim sqlconn As New SqlConnection(sqlconstring)
+            Dim sqlcommand As New SqlCommand(sqlquery, sqlconn)
             sqlcommand.Parameters.AddWithValue("@etcode", "" & etcode)
             Dim sqldataadapter As New SqlDataAdapter(sqlcommand)
             Dim dt As New System.Data.DataTable()
@@ -104,7 +104,7 @@ Public Class Frm_Main
             sqldataadapter.Fill(dt)
             sqldataadapter.Dispose()
             sqlcommand.Dispose()
-            sqlConobne.Dispose()
+            sqlconn.Dispose()
             If dt.Rows.Count = 0 Then Exit Sub
 
             Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
@@ -125,7 +125,7 @@ Public Class Frm_Main
                     data(row + 1, col) = dt.Rows(row)(col).ToString
                 Next
             Next
-            xlWorkSheet.Range("a1" & ":" & "ct" & dt.Rows.Count + 1) = data
+            xlWorkSheet.Range("a1:ct" & dt.Rows.Count + 1) = data
 
 
             xlApp.DisplayAlerts = False
@@ -449,7 +449,7 @@ Public Class Frm_Main
 
     Private Sub mno_selectscaner_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mno_selectscaner.Click
         Try
-            selectscaner(CStr(CInt(Me.Handle)))
+            selectscaner(CInt(Me.Handle))
         Catch ex As Exception
             MessageBox.Show(ex.Message, "خطا...!")
 
@@ -465,7 +465,7 @@ Public Class Frm_Main
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         lab_date.Text = shamsidate()
         lab_time.Text = timenow()
-        lab_day.Text = Microsoft.VisualBasic.Right(shamsidate().ToString, 2)
+        lab_day.Text = Microsoft.VisualBasic.Right(shamsidate(), 2)
 
 
     End Sub

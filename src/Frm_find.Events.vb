@@ -121,10 +121,10 @@ Partial Public Class Frm_find
     Private Sub txt_shenase_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_shenase.GotFocus
         txt_shenase.SelectAll()
     End Sub
-    Private Sub txt_sodor_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txt_tarikh1_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
         txt_tarikh1.SelectAll()
     End Sub
-    Private Sub txt_sodor2_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txt_tarikh2_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
         txt_tarikh2.SelectAll()
     End Sub
     Private Sub txt_telvahed_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_telvahed.GotFocus
@@ -145,7 +145,7 @@ Partial Public Class Frm_find
         e.Handled = True
     End Sub
 
-    Private Sub cmb_vazyat_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_noeserch.SelectedIndexChanged
+    Private Sub cmb_noeserch_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_noeserch.SelectedIndexChanged
 
         If cmb_noeserch.SelectedIndex = 0 Then
             cmb_vazyat.SelectedIndex = 0
@@ -290,7 +290,7 @@ Partial Public Class Frm_find
 
     End Sub
 
-    Private Sub txt_codemeli_GotFocus1(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_codemeli.GotFocus
+    Private Sub txt_codemeli_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_codemeli.GotFocus
         txt_codemeli.SelectAll()
     End Sub
     Private Sub txt_advahed_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_advahed.GotFocus

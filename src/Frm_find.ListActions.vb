@@ -9,19 +9,19 @@ Partial Public Class Frm_find
         ' Ctrl+Enter is tested first because plain Enter would also match it and open the form
         ' instead of toggling the mark.
         If e.Control = True And e.KeyCode = Keys.Enter Then
-            Dim m1 As String = ""
+            Dim mark As String = ""
             ' Column 1 holds the mark. "*" becomes empty, and any other text becomes "*".
             If ListView1.SelectedItems.Item(0).SubItems(1).Text = "*" Then
-                m1 = ""
+                mark = ""
             Else
-                m1 = "*"
+                mark = "*"
             End If
             Try
                 Dim conn As New OleDb.OleDbConnection(oleconstring) ' mohem! 
                 ' OleDb binds "?" parameters by position, not by name, so the mark value must be
                 ' added before the id.
                 Dim sql As New OleDb.OleDbCommand("UPDATE table1 SET mark=? WHERE id like ?", conn)
-                sql.Parameters.AddWithValue("?", m1)
+                sql.Parameters.AddWithValue("?", mark)
                 ' The id is sent as the first column's text, and LIKE compares it against id.
                 sql.Parameters.AddWithValue("?", ListView1.SelectedItems(0).Text)
                 conn.Open()
@@ -31,26 +31,26 @@ Partial Public Class Frm_find
                 sql.Dispose()
                 ' The list cell changes only after the update runs; if it throws, the cell keeps
                 ' its old mark.
-                ListView1.SelectedItems.Item(0).SubItems(1).Text = m1
+                ListView1.SelectedItems.Item(0).SubItems(1).Text = mark
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "خطا...!")
             End Try
         ElseIf e.KeyCode = Keys.Enter Then
-            Dim fm2 As New frm_new()
+            Dim frm As New frm_new()
             ' CInt needs the first column to hold a whole number.
-            fm2.id = CInt(ListView1.SelectedItems(0).Text)
-            fm2.open()
+            frm.id = CInt(ListView1.SelectedItems(0).Text)
+            frm.open()
             ' Frm_Main is the owner, so the detail form stays with it while this screen stays
             ' usable.
-            fm2.Show(Frm_Main)
+            frm.Show(Frm_Main)
         End If
     End Sub
 
     Private Sub ListView1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseDoubleClick
-        Dim fm2 As New frm_new()
-        fm2.id = CInt(ListView1.SelectedItems(0).Text)
-        fm2.open()
-        fm2.Show(Frm_Main)
+        Dim frm As New frm_new()
+        frm.id = CInt(ListView1.SelectedItems(0).Text)
+        frm.open()
+        frm.Show(Frm_Main)
     End Sub
 
     Private Sub btn_serch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_serch.Click

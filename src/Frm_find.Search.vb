@@ -58,13 +58,13 @@ Partial Public Class Frm_find
         Dim S_tatil As String = ""
         Dim S_etebar As String = ""
         Dim S_vazyat As String = ""
-        Dim S_shenasemahal As String = ""
+        Dim s_codeshogl As String = ""
         Dim S_shenase As String = ""
         Dim S_sokht As String = ""
-        Dim s_serial As String = ""
-        Dim s_par As String = ""
-        Dim s_emza As String = ""
-        Dim S_guid As String = ""
+        Dim s_bimeh As String = ""
+        Dim s_tarikh As String = ""
+        Dim s_barcode As String = ""
+        Dim s_shahdar As String = ""
 
         s_mark = ""
         s_bedehi = ""
@@ -90,13 +90,13 @@ Partial Public Class Frm_find
         S_tatil = ""
         S_etebar = ""
         S_vazyat = ""
-        S_shenasemahal = ""
+        s_codeshogl = ""
         S_shenase = ""
         S_sokht = ""
-        s_serial = ""
-        s_par = ""
-        s_emza = ""
-        S_guid = ""
+        s_bimeh = ""
+        s_tarikh = ""
+        s_barcode = ""
+        s_shahdar = ""
         sharikmobasher = False
 
 
@@ -123,11 +123,11 @@ Partial Public Class Frm_find
         If txt_nam.Text <> "" Then
             ' Each text is searched twice: once as typed, and once with Persian ی/ک swapped for
             ' Arabic ي/ك. Records stored with either form still match.
-            S_nam = "and (nam like '%" & sqlText(txt_nam.Text) & "%' or nam like '%" & sqlText(txt_nam.Text.ToString.Replace("ی", "ي").Replace("ک", "ك")) & "%')"
+            S_nam = "and (nam like '%" & sqlText(txt_nam.Text) & "%' or nam like '%" & sqlText(txt_nam.Text.Replace("ی", "ي").Replace("ک", "ك")) & "%')"
             sharikmobasher = True
         End If
         If txt_namkha.Text <> "" Then
-            S_namkha = "and (namkha like '%" & sqlText(txt_namkha.Text) & "%' or namkha like '%" & sqlText(txt_namkha.Text.ToString.Replace("ی", "ي").Replace("ک", "ك")) & "%')"
+            S_namkha = "and (namkha like '%" & sqlText(txt_namkha.Text) & "%' or namkha like '%" & sqlText(txt_namkha.Text.Replace("ی", "ي").Replace("ک", "ك")) & "%')"
             sharikmobasher = True
         End If
 
@@ -137,7 +137,7 @@ Partial Public Class Frm_find
         End If
 
         If cmb_tahsil.Text <> "" Then
-            S_tahsil = "and (tahsil like '" & sqlText(cmb_tahsil.Text) & "' or tahsil like '%" & sqlText(cmb_tahsil.Text.ToString.Replace("ی", "ي")) & "%')"
+            S_tahsil = "and (tahsil like '" & sqlText(cmb_tahsil.Text) & "' or tahsil like '%" & sqlText(cmb_tahsil.Text.Replace("ی", "ي")) & "%')"
             sharikmobasher = False
         End If
 
@@ -149,7 +149,7 @@ Partial Public Class Frm_find
 
 
         If cmb_noebimeh.Text <> "" Then
-            s_serial = "and bimeh like '" & sqlText(cmb_noebimeh.Text) & "'"
+            s_bimeh = "and bimeh like '" & sqlText(cmb_noebimeh.Text) & "'"
             sharikmobasher = False
         End If
 
@@ -191,11 +191,11 @@ Partial Public Class Frm_find
         End If
 
         If cmb_ahkam.Text = "کامل" Then
-            S_guid = "and shahdar like 'True'"
+            s_shahdar = "and shahdar like 'True'"
             sharikmobasher = False
         End If
         If cmb_ahkam.Text = "ناقص" Then
-            S_guid = "and shahdar like 'False'"
+            s_shahdar = "and shahdar like 'False'"
             sharikmobasher = False
         End If
 
@@ -214,7 +214,7 @@ Partial Public Class Frm_find
 
 
         If lab_isic.Text <> "" Then
-            S_shenasemahal = "and codeshogl like '" & sqlText(lab_isic.Text) & "'"
+            s_codeshogl = "and codeshogl like '" & sqlText(lab_isic.Text) & "'"
             sharikmobasher = False
         End If
 
@@ -224,12 +224,12 @@ Partial Public Class Frm_find
         End If
 
         If txt_namvahed.Text <> "" Then
-            S_namvahed = "and (namvahed like '%" & sqlText(txt_namvahed.Text) & "%' or namvahed like '%" & sqlText(txt_namvahed.Text.ToString.Replace("ی", "ي").Replace("ک", "ك")) & "%')"
+            S_namvahed = "and (namvahed like '%" & sqlText(txt_namvahed.Text) & "%' or namvahed like '%" & sqlText(txt_namvahed.Text.Replace("ی", "ي").Replace("ک", "ك")) & "%')"
             sharikmobasher = False
         End If
 
         If txt_advahed.Text <> "" Then
-            S_advahed = "and (advahed like '%" & sqlText(txt_advahed.Text) & "%' or advahed like '%" & sqlText(txt_advahed.Text.ToString.Replace("ی", "ي").Replace("ک", "ك")) & "%')"
+            S_advahed = "and (advahed like '%" & sqlText(txt_advahed.Text) & "%' or advahed like '%" & sqlText(txt_advahed.Text.Replace("ی", "ي").Replace("ک", "ك")) & "%')"
             sharikmobasher = False
         End If
 
@@ -243,7 +243,7 @@ Partial Public Class Frm_find
 
 
         If cmb_noepar.Text <> "" Then
-            S_noepar = "and (noepar like '" & sqlText(cmb_noepar.Text) & "' or noepar like '" & sqlText(cmb_noepar.Text.ToString.Replace("ی", "ي")) & "')"
+            S_noepar = "and (noepar like '" & sqlText(cmb_noepar.Text) & "' or noepar like '" & sqlText(cmb_noepar.Text.Replace("ی", "ي")) & "')"
             sharikmobasher = False
         End If
 
@@ -265,7 +265,7 @@ Partial Public Class Frm_find
 
 
         If cmb_vazyat.Text <> "" Then
-            S_vazyat = "and (vazyat like '" & sqlText(cmb_vazyat.Text) & "' or vazyat like '" & sqlText(cmb_vazyat.Text.ToString.Replace("ی", "ي")) & "')"
+            S_vazyat = "and (vazyat like '" & sqlText(cmb_vazyat.Text) & "' or vazyat like '" & sqlText(cmb_vazyat.Text.Replace("ی", "ي")) & "')"
             sharikmobasher = False
         End If
 
@@ -284,7 +284,7 @@ Partial Public Class Frm_find
 
 
         If txt_shenase.Text <> "" Then
-            s_emza = "and barcode like '" & sqlText(txt_shenase.Text) & "'"
+            s_barcode = "and barcode like '" & sqlText(txt_shenase.Text) & "'"
             sharikmobasher = False
         End If
 
@@ -313,15 +313,15 @@ Partial Public Class Frm_find
         If txt_tarikh1.Text <> "    /  /" Then
 
             If rbtn_sodor.Checked = True Then
-                s_par = " and sodor Between '" & sqlText(txt_tarikh2.Text) & "' AND '" & sqlText(txt_tarikh1.Text) & "'"
+                s_tarikh = " and sodor Between '" & sqlText(txt_tarikh2.Text) & "' AND '" & sqlText(txt_tarikh1.Text) & "'"
             End If
 
             If rbtn_engeza.Checked = True Then
-                s_par = " and engeza Between '" & sqlText(txt_tarikh2.Text) & "' AND '" & sqlText(txt_tarikh1.Text) & "'"
+                s_tarikh = " and engeza Between '" & sqlText(txt_tarikh2.Text) & "' AND '" & sqlText(txt_tarikh1.Text) & "'"
             End If
 
             If rbtn_egdam.Checked = True Then
-                s_par = " and egdam Between '" & sqlText(txt_tarikh2.Text) & "' AND '" & sqlText(txt_tarikh1.Text) & "'"
+                s_tarikh = " and egdam Between '" & sqlText(txt_tarikh2.Text) & "' AND '" & sqlText(txt_tarikh1.Text) & "'"
             End If
             sharikmobasher = False
         End If
@@ -368,14 +368,14 @@ Partial Public Class Frm_find
 
             ' The fragment order does not change the result, but s_id must stay first because
             ' every other fragment begins with "and".
-            cmdstr = "SELECT id,mark,semat,nam,namkha,namped,codemeli,raste,advahed,namvahed,pevahed,telvahed,telmanzel,mobil,codeshogl,barcode,egdam,sodor,engeza,bedehkar,shahdar,daray,amaken,azmon,behdasht FROM table1 WHERE " & s_id & s_mark & S_sex & S_codemeli & S_nam & S_namkha & S_tahsil & S_tahol & s_serial & S_telvahed & S_melk & S_namvahed & S_advahed & S_shenasemahal & S_noepar & S_daraje & S_vazyat & s_emza & S_shenase & S_etebar & S_tatil & S_pevahed & s_bedehi & s_par & s_codeposti & S_sokht & S_guid & S_daray & s_amaken & s_azmon & s_behdasht & s_order
+            cmdstr = "SELECT id,mark,semat,nam,namkha,namped,codemeli,raste,advahed,namvahed,pevahed,telvahed,telmanzel,mobil,codeshogl,barcode,egdam,sodor,engeza,bedehkar,shahdar,daray,amaken,azmon,behdasht FROM table1 WHERE " & s_id & s_mark & S_sex & S_codemeli & S_nam & S_namkha & S_tahsil & S_tahol & s_bimeh & S_telvahed & S_melk & S_namvahed & S_advahed & s_codeshogl & S_noepar & S_daraje & S_vazyat & s_barcode & S_shenase & S_etebar & S_tatil & S_pevahed & s_bedehi & s_tarikh & s_codeposti & S_sokht & s_shahdar & S_daray & s_amaken & s_azmon & s_behdasht & s_order
             ' The partner and manager queries use only the id, national code, name and family-name
             ' filters. Their rows are added to the same table, so main-table columns are empty for
             ' those rows.
-            cmdstr1 = "SELECT id,semat,nam,namkha,namped FROM sharik WHERE (id LIKE '" & sqlText(txt_id.Text) & "%')" & S_codemeli & S_nam & S_namkha & s_order
-            cmdstr2 = "SELECT id,semat,nam,namkha,namped FROM mobasher WHERE (id LIKE '" & sqlText(txt_id.Text) & "%')" & S_codemeli & S_nam & S_namkha & s_order
+            cmdstr_sharik = "SELECT id,semat,nam,namkha,namped FROM sharik WHERE (id LIKE '" & sqlText(txt_id.Text) & "%')" & S_codemeli & S_nam & S_namkha & s_order
+            cmdstr_mobasher = "SELECT id,semat,nam,namkha,namped FROM mobasher WHERE (id LIKE '" & sqlText(txt_id.Text) & "%')" & S_codemeli & S_nam & S_namkha & s_order
 
-            cmdxls = "SELECT id,semat,id3,etcode,semat,nam,namkha,namped,advahed,pevahed FROM [main$] WHERE (id LIKE '" & sqlText(txt_id.Text) & "%') and etcode like '" & etcode & "'" & S_sex & S_codemeli & S_nam & S_namkha & S_tahsil & S_tahol & s_serial & S_telvahed & S_melk & S_namvahed & S_advahed & S_noepar & S_daraje & S_vazyat & s_emza & S_shenase & S_etebar & S_pevahed & s_bedehi & s_par & s_codeposti & s_order
+            cmdxls = "SELECT id,semat,id3,etcode,semat,nam,namkha,namped,advahed,pevahed FROM [main$] WHERE (id LIKE '" & sqlText(txt_id.Text) & "%') and etcode like '" & etcode & "'" & S_sex & S_codemeli & S_nam & S_namkha & S_tahsil & S_tahol & s_bimeh & S_telvahed & S_melk & S_namvahed & S_advahed & S_noepar & S_daraje & S_vazyat & s_barcode & S_shenase & S_etebar & S_pevahed & s_bedehi & s_tarikh & s_codeposti & s_order
 
 
         End If
@@ -384,8 +384,8 @@ Partial Public Class Frm_find
         ' The export path never adds partner or manager rows and selects the full column list.
         If exl = True Then
             sharikmobasher = False
-            cmdstr = "SELECT id,semat,mark,sex,nam,namkha,namped,codemeli,shenas,se1,se2,se3,tavalod,sadere,raste,codeshogl,advahed,pevahed,sabti,namvahed,telvahed,mobil,codeposti,melk,metr,bakhsh,shahrdari,admanzel,pemanzel,telmanzel,khedmat,tahsil,tahol,ttahol,etrais,parvane,serial,pargabl,etebar,tatil,daraje,noepar,vazyat,shenase,barcode,egdam,sodor,engeza,gno,gserial,gsadere,gdate,khodro,pekhodro,motor,shasi,model,tip,vin,sokht,zarfiat,datebime,datefani,nosokht,noepelak,shakhs,behdasht1,bimeh,codebime,maskan,bedehkar,tozih,anbar,sard,shagelmard,shagelzan,sharik,mobasher,pos,sandog,tarazo,aks,photoejare,photokhedmat,photoshenas,photomelli,shahdar,daray,azmon,angosht,amaken,par,gabztel,ozvyat,[20],tambar,bazargani,maj,bazras,tahsil1,behdasht,emza,tahvil FROM table1 WHERE " & s_id & s_mark & S_sex & S_codemeli & S_nam & S_namkha & S_tahsil & S_tahol & s_serial & S_telvahed & S_melk & S_namvahed & S_advahed & S_shenasemahal & S_noepar & S_daraje & S_vazyat & s_emza & S_shenase & S_etebar & S_tatil & S_pevahed & s_bedehi & s_par & s_codeposti & S_sokht & S_guid & S_daray & s_amaken & s_azmon & s_behdasht & s_order
-            cmdxls = "SELECT id,id2,id3,uid,etcode,semat,sex,nam,namkha,namped,codemeli,shenas,se1,se2,se3,tavalod,sadere,raste,codeshogl,advahed,pevahed,sabti,namvahed,telvahed,mobil,codeposti,melk,metr,bakhsh,shahrdari,admanzel,pemanzel,telmanzel,tahsil,tahol,ttahol,etrais,parvane,serial,pargabl,etebar,daraje,noepar,vazyat,shenase,egdam,sodor,engeza,ebtal,gno,gserial,gsadere,gdate,khodro,pekhodro,motor,shasi,vin,cartesokht,shakhs,behdasht1,noebimeh,maskan,bedehkar,tozih,anbar,sard,shagelmard,shagelzan,shagelin,sharik,mobasher,pos,sandog,tarazo,aks,photoejare,photokhedmat,photoshenas,photomelli,shahdar,daray,azmon,angosht,amaken,par,gabztel,ozvyat,bist,tambar,bazargani,maj,bazras,tahsil1,behdasht,emza,tahvil,updates FROM [main$] WHERE (id LIKE '%" & sqlText(txt_id.Text) & "%') and etcode like '" & etcode & "'" & S_sex & S_codemeli & S_nam & S_namkha & S_tahsil & S_tahol & s_serial & S_telvahed & S_melk & S_namvahed & S_advahed & S_noepar & S_daraje & S_etebar & S_pevahed & s_bedehi & s_order
+            cmdstr = "SELECT id,semat,mark,sex,nam,namkha,namped,codemeli,shenas,se1,se2,se3,tavalod,sadere,raste,codeshogl,advahed,pevahed,sabti,namvahed,telvahed,mobil,codeposti,melk,metr,bakhsh,shahrdari,admanzel,pemanzel,telmanzel,khedmat,tahsil,tahol,ttahol,etrais,parvane,serial,pargabl,etebar,tatil,daraje,noepar,vazyat,shenase,barcode,egdam,sodor,engeza,gno,gserial,gsadere,gdate,khodro,pekhodro,motor,shasi,model,tip,vin,sokht,zarfiat,datebime,datefani,nosokht,noepelak,shakhs,behdasht1,bimeh,codebime,maskan,bedehkar,tozih,anbar,sard,shagelmard,shagelzan,sharik,mobasher,pos,sandog,tarazo,aks,photoejare,photokhedmat,photoshenas,photomelli,shahdar,daray,azmon,angosht,amaken,par,gabztel,ozvyat,[20],tambar,bazargani,maj,bazras,tahsil1,behdasht,emza,tahvil FROM table1 WHERE " & s_id & s_mark & S_sex & S_codemeli & S_nam & S_namkha & S_tahsil & S_tahol & s_bimeh & S_telvahed & S_melk & S_namvahed & S_advahed & s_codeshogl & S_noepar & S_daraje & S_vazyat & s_barcode & S_shenase & S_etebar & S_tatil & S_pevahed & s_bedehi & s_tarikh & s_codeposti & S_sokht & s_shahdar & S_daray & s_amaken & s_azmon & s_behdasht & s_order
+            cmdxls = "SELECT id,id2,id3,uid,etcode,semat,sex,nam,namkha,namped,codemeli,shenas,se1,se2,se3,tavalod,sadere,raste,codeshogl,advahed,pevahed,sabti,namvahed,telvahed,mobil,codeposti,melk,metr,bakhsh,shahrdari,admanzel,pemanzel,telmanzel,tahsil,tahol,ttahol,etrais,parvane,serial,pargabl,etebar,daraje,noepar,vazyat,shenase,egdam,sodor,engeza,ebtal,gno,gserial,gsadere,gdate,khodro,pekhodro,motor,shasi,vin,cartesokht,shakhs,behdasht1,noebimeh,maskan,bedehkar,tozih,anbar,sard,shagelmard,shagelzan,shagelin,sharik,mobasher,pos,sandog,tarazo,aks,photoejare,photokhedmat,photoshenas,photomelli,shahdar,daray,azmon,angosht,amaken,par,gabztel,ozvyat,bist,tambar,bazargani,maj,bazras,tahsil1,behdasht,emza,tahvil,updates FROM [main$] WHERE (id LIKE '%" & sqlText(txt_id.Text) & "%') and etcode like '" & etcode & "'" & S_sex & S_codemeli & S_nam & S_namkha & S_tahsil & S_tahol & s_bimeh & S_telvahed & S_melk & S_namvahed & S_advahed & S_noepar & S_daraje & S_etebar & S_pevahed & s_bedehi & s_order
         End If
 
         BackgroundWorker1.WorkerReportsProgress = True
@@ -407,10 +407,10 @@ Partial Public Class Frm_find
             If sharikmobasher = True Then
 
                 ' The same command and adapter are reused. Each Fill adds its rows to dtable.
-                com.CommandText = cmdstr1
+                com.CommandText = cmdstr_sharik
                 da.Fill(dtable)
 
-                com.CommandText = cmdstr2
+                com.CommandText = cmdstr_mobasher
                 da.Fill(dtable)
 
             End If
@@ -553,9 +553,6 @@ Partial Public Class Frm_find
 
     Private Sub frm_find_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         txt_namkha.Focus()
-    End Sub
-    Private Sub txt_codemeli_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
-        txt_codemeli.SelectAll()
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

@@ -67,7 +67,7 @@ Partial Public Class Frm_find
     ''' InitializeComponent runs. One table is shared by all code in a single form instance.
     ''' </summary>
     Dim dtable As New DataTable
-    Dim cmdstr, cmdstr1, cmdstr2, cmdxls As String
+    Dim cmdstr, cmdstr_sharik, cmdstr_mobasher, cmdxls As String
     ''' <summary>
     ''' Both flags start False for each new form instance and keep their value for the life of that
     ''' instance unless reassigned.

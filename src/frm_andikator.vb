@@ -53,52 +53,52 @@ Public Class frm_andikator
         ' A failed insert puts back id 0, so the next save inserts the letter under a new number.
         Dim oldid As Integer = id
         Try
-            Dim cn_1 As New OleDbConnection(oleconstring)
+            Dim cn As New OleDbConnection(oleconstring)
             ' An Integer compared with Nothing is compared with 0, so id 0 marks a letter that has
             ' not been saved yet and takes the insert path.
             If id = Nothing Then
 
 
                 'id
-                Dim cmd1 As New OleDbCommand("select id from idandi", cn_1)
+                Dim cmd1 As New OleDbCommand("select id from idandi", cn)
                 ' The next number is one past the single value kept in idandi; for example, a
                 ' stored 41 gives this letter id 42. The table is then set to 42 so the following
                 ' new letter gets 43.
-                cn_1.Open() : id = CInt(cmd1.ExecuteScalar + 1) : lab_id.Text = id
-                Dim cmd As New OleDbCommand("UPDATE idandi SET id=" & id, cn_1)
+                cn.Open() : id = CInt(cmd1.ExecuteScalar + 1) : lab_id.Text = id
+                Dim cmd As New OleDbCommand("UPDATE idandi SET id=" & id, cn)
                 cmd.ExecuteNonQuery()
                 ' id is now nonzero, so pressing save again on this form runs the UPDATE instead
                 ' of inserting a second row.
-                cn_1.Close()
+                cn.Close()
 
                 cmdstr = "insert into andikator (id,[date],sr,shomare,tarikh,saheb,mozo,matn,parvande,username,template,picname) Values (?,?,?,?,?,?,?,?,?,?,?,?) "
             Else
                 cmdstr = "UPDATE andikator SET id=?,[date]=?,sr=?,shomare=?,tarikh=?,saheb=?,mozo=?,matn=?,parvande=?,username=?,template=?,picname=? WHERE id like '" & id & "'"
             End If
 
-            Dim cmd1_1 As New OleDbCommand(cmdstr, cn_1)
+            Dim cmdsave As New OleDbCommand(cmdstr, cn)
 
             ' With no selection (index -1), the letter is stored as "S", the same as index 0.
             Dim sr As String = "S"
             If cmb_noename.SelectedIndex = 1 Then sr = "R"
             ' OLE DB matches "?" placeholders by position, not by name. These parameters must stay
             ' in the same order as the columns in cmdstr.
-            cmd1_1.Parameters.Clear()
-            cmd1_1.Parameters.AddWithValue("id", id)
-            cmd1_1.Parameters.AddWithValue("date", lab_date.Text)
-            cmd1_1.Parameters.AddWithValue("sr", sr)
-            cmd1_1.Parameters.AddWithValue("shomare", txt_shomare.Text)
-            cmd1_1.Parameters.AddWithValue("tarikh", txt_tarikh.Text)
-            cmd1_1.Parameters.AddWithValue("saheb", txt_saheb.Text)
-            cmd1_1.Parameters.AddWithValue("mozo", txt_mozo.Text)
-            cmd1_1.Parameters.AddWithValue("matn", txt_matn.Text)
-            cmd1_1.Parameters.AddWithValue("parvande", txt_parvande.Text)
-            cmd1_1.Parameters.AddWithValue("username", username)
-            cmd1_1.Parameters.AddWithValue("template", template)
-            cmd1_1.Parameters.AddWithValue("picname", picname)
-            cn_1.Open()
-            cmd1_1.ExecuteNonQuery()
-            cn_1.Close()
+            cmdsave.Parameters.Clear()
+            cmdsave.Parameters.AddWithValue("id", id)
+            cmdsave.Parameters.AddWithValue("date", lab_date.Text)
+            cmdsave.Parameters.AddWithValue("sr", sr)
+            cmdsave.Parameters.AddWithValue("shomare", txt_shomare.Text)
+            cmdsave.Parameters.AddWithValue("tarikh", txt_tarikh.Text)
+            cmdsave.Parameters.AddWithValue("saheb", txt_saheb.Text)
+            cmdsave.Parameters.AddWithValue("mozo", txt_mozo.Text)
+            cmdsave.Parameters.AddWithValue("matn", txt_matn.Text)
+            cmdsave.Parameters.AddWithValue("parvande", txt_parvande.Text)
+            cmdsave.Parameters.AddWithValue("username", username)
+            cmdsave.Parameters.AddWithValue("template", template)
+            cmdsave.Parameters.AddWithValue("picname", picname)
+            cn.Open()
+            cmdsave.ExecuteNonQuery()
+            cn.Close()
             'پيغام موفقيت عمليات ذخيره سازي اطلاعات
             MsgBox("عمليات ذخيره سازي اطلاعات با موفقيت به پايان رسيد", MsgBoxStyle.Information, "")
         Catch ex As Exception
@@ -109,31 +109,31 @@ Public Class frm_andikator
 
     Sub open()
         Try
-            Dim cn_0 As New OleDbConnection(oleconstring)
-            Dim da_0 As New OleDbDataAdapter("SELECT * FROM andikator WHERE (id LIKE '" & id & "')", cn_0)
-            Dim ds_0 As New DataTable
-            ds_0.Clear()
-            ds_0.Reset()
-            da_0.Fill(ds_0)
-            cn_0.Dispose()
-            da_0.Dispose()
+            Dim cn As New OleDbConnection(oleconstring)
+            Dim da As New OleDbDataAdapter("SELECT * FROM andikator WHERE (id LIKE '" & id & "')", cn)
+            Dim table As New DataTable
+            table.Clear()
+            table.Reset()
+            da.Fill(table)
+            cn.Dispose()
+            da.Dispose()
             ' Only "S" and "R" change the combo. Any other stored value leaves the previous
             ' selection showing. Rows(0) throws when no row matches the id, and the catch below
             ' reports it.
-            If ds_0.Rows(0).Item("sr") = "S" Then cmb_noename.SelectedIndex = 0
+            If table.Rows(0).Item("sr") = "S" Then cmb_noename.SelectedIndex = 0
 
-            If ds_0.Rows(0).Item("sr") = "R" Then cmb_noename.SelectedIndex = 1
-            lab_id.Text = ds_0.Rows(0).Item("id").ToString
-            lab_date.Text = ds_0.Rows(0).Item("date").ToString
-            txt_shomare.Text = ds_0.Rows(0).Item("shomare").ToString
-            txt_tarikh.Text = ds_0.Rows(0).Item("tarikh").ToString
-            txt_saheb.Text = ds_0.Rows(0).Item("saheb").ToString
-            txt_mozo.Text = ds_0.Rows(0).Item("mozo").ToString
-            txt_matn.Text = ds_0.Rows(0).Item("matn").ToString
-            txt_parvande.Text = ds_0.Rows(0).Item("parvande").ToString
-            template = ds_0.Rows(0).Item("template").ToString
-            picname = ds_0.Rows(0).Item("picname").ToString
-            parvande = ds_0.Rows(0).Item("parvande").ToString
+            If table.Rows(0).Item("sr") = "R" Then cmb_noename.SelectedIndex = 1
+            lab_id.Text = table.Rows(0).Item("id").ToString
+            lab_date.Text = table.Rows(0).Item("date").ToString
+            txt_shomare.Text = table.Rows(0).Item("shomare").ToString
+            txt_tarikh.Text = table.Rows(0).Item("tarikh").ToString
+            txt_saheb.Text = table.Rows(0).Item("saheb").ToString
+            txt_mozo.Text = table.Rows(0).Item("mozo").ToString
+            txt_matn.Text = table.Rows(0).Item("matn").ToString
+            txt_parvande.Text = table.Rows(0).Item("parvande").ToString
+            template = table.Rows(0).Item("template").ToString
+            picname = table.Rows(0).Item("picname").ToString
+            parvande = table.Rows(0).Item("parvande").ToString
             ' Only "a4.doc" ticks the box, and ticking it raises CheckedChanged, which sets
             ' template to the same value. Other values leave the box as it was.
             If template = "a4.doc" Then

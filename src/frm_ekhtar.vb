@@ -67,11 +67,11 @@ Public Class frm_ekhtar
                 oledatadapter.SelectCommand.Parameters.AddWithValue("nam1", "%" & txt_nam.Text & "%")
                 ' The second pattern replaces the Persian yeh and keheh with the Arabic yeh and
                 ' kaf. This way a record typed on either keyboard layout still matches.
-                oledatadapter.SelectCommand.Parameters.AddWithValue("nam2", "%" & txt_nam.Text.ToString.Replace("ی", "ي").Replace("ک", "ك") & "%")
+                oledatadapter.SelectCommand.Parameters.AddWithValue("nam2", "%" & txt_nam.Text.Replace("ی", "ي").Replace("ک", "ك") & "%")
             End If
             If txt_namkha.Text <> "" Then
                 oledatadapter.SelectCommand.Parameters.AddWithValue("namkha1", "%" & txt_namkha.Text & "%")
-                oledatadapter.SelectCommand.Parameters.AddWithValue("namkha2", "%" & txt_namkha.Text.ToString.Replace("ی", "ي").Replace("ک", "ك") & "%")
+                oledatadapter.SelectCommand.Parameters.AddWithValue("namkha2", "%" & txt_namkha.Text.Replace("ی", "ي").Replace("ک", "ك") & "%")
             End If
             If txt_mobile.Text <> "" Then
                 oledatadapter.SelectCommand.Parameters.AddWithValue("mobile", "%" & txt_mobile.Text & "%")
@@ -105,8 +105,8 @@ Public Class frm_ekhtar
 
     Private Sub list_ekhtar_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles list_ekhtar.KeyDown
         If list_ekhtar.Items.Count = 0 Then Exit Sub
-        ' Only Enter, key code 13, loads the selected row into the fields.
-        If e.KeyCode = 13 Then
+        ' Only Enter loads the selected row into the fields.
+        If e.KeyCode = Keys.Enter Then
         Else
             Exit Sub
         End If

@@ -58,26 +58,26 @@ Public Class frm_findname
             If Not txt_parvande.Text = "" Then
                 parvande = "and parvande like ?"
             End If
-            Dim cn As New OleDb.OleDbConnection(oleconstring), Command As OleDb.OleDbDataAdapter
+            Dim cn As New OleDb.OleDbConnection(oleconstring), adapter As OleDb.OleDbDataAdapter
 
-            Command = New OleDb.OleDbDataAdapter("SELECT * FROM andikator WHERE " & shomare & saheb & mozo & matn & parvande & stdate & noename & " order by id DESC", cn)
+            adapter = New OleDb.OleDbDataAdapter("SELECT * FROM andikator WHERE " & shomare & saheb & mozo & matn & parvande & stdate & noename & " order by id DESC", cn)
             ' OLE DB binds ? placeholders by position, not by name, so these values must be added
             ' in the same order as their clauses appear in the query above.
-            With Command.SelectCommand.Parameters
+            With adapter.SelectCommand.Parameters
                 .AddWithValue("@shomare", txt_shomare.Text & "%")
                 If saheb <> "" Then
                     .AddWithValue("@saheb1", "%" & txt_saheb.Text & "%")
                     ' The second pattern swaps Persian ی and ک for Arabic ي and ك, so text stored
                     ' in either form still matches.
-                    .AddWithValue("@saheb2", "%" & txt_saheb.Text.ToString.Replace("ی", "ي").Replace("ک", "ك") & "%")
+                    .AddWithValue("@saheb2", "%" & txt_saheb.Text.Replace("ی", "ي").Replace("ک", "ك") & "%")
                 End If
                 If mozo <> "" Then
                     .AddWithValue("@mozo1", "%" & txt_mozo.Text & "%")
-                    .AddWithValue("@mozo2", "%" & txt_mozo.Text.ToString.Replace("ی", "ي").Replace("ک", "ك") & "%")
+                    .AddWithValue("@mozo2", "%" & txt_mozo.Text.Replace("ی", "ي").Replace("ک", "ك") & "%")
                 End If
                 If matn <> "" Then
                     .AddWithValue("@matn1", "%" & txt_matn.Text & "%")
-                    .AddWithValue("@matn2", "%" & txt_matn.Text.ToString.Replace("ی", "ي").Replace("ک", "ك") & "%")
+                    .AddWithValue("@matn2", "%" & txt_matn.Text.Replace("ی", "ي").Replace("ک", "ك") & "%")
                 End If
                 If parvande <> "" Then
                     .AddWithValue("@parvande", "%" & txt_parvande.Text & "%")
@@ -91,9 +91,9 @@ Public Class frm_findname
             ' Reset drops the previous columns as well as the rows, so the table takes its schema
             ' from this query alone.
             dtable.Reset()
-            Command.Fill(dtable)
+            adapter.Fill(dtable)
             cn.Dispose()
-            Command.Dispose()
+            adapter.Dispose()
             Dim lvitem As ListViewItem
 
             list_andikator.Items.Clear()

@@ -23,25 +23,25 @@ Public Class frm_grouphesab
     End Sub
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
-            Dim codition As String = ""
+            Dim conditionshogl As String = ""
             Dim conditiondaraje As String = ""
             Dim conditionnoepar As String = ""
             ' If no trade category is resolved, codeshogl is not filtered and every category
             ' matches.
-            If lab_isic.Text <> "" Then codition = "and codeshogl like ? "
+            If lab_isic.Text <> "" Then conditionshogl = "and codeshogl like ? "
             If cmb_daraje.Text <> "" Then conditiondaraje = "and daraje like ? "
             If cmb_noepar.Text <> "" Then conditionnoepar = "and (noepar like ? or noepar like ?) "
 
             Dim connection As New OleDbConnection(oleconstring)
             ' The "?" placeholders are positional, so parameters must be added in the same order
             ' the fragments are joined: codeshogl, the two noepar values, then daraje.
-            Dim adapter As New OleDb.OleDbDataAdapter("SELECT id,nam,namkha,bedehkar,codeshogl,daraje,noepar FROM table1 WHERE vazyat not like 'باطل' and vazyat not like 'حذف' " + codition + conditionnoepar + conditiondaraje, connection)
+            Dim adapter As New OleDb.OleDbDataAdapter("SELECT id,nam,namkha,bedehkar,codeshogl,daraje,noepar FROM table1 WHERE vazyat not like 'باطل' and vazyat not like 'حذف' " + conditionshogl + conditionnoepar + conditiondaraje, connection)
             If lab_isic.Text <> "" Then adapter.SelectCommand.Parameters.AddWithValue("codeshogl", lab_isic.Text)
             If cmb_noepar.Text <> "" Then
                 adapter.SelectCommand.Parameters.AddWithValue("noepar1", cmb_noepar.Text)
                 ' Each licence type is matched in two spellings, with "ی" and with "ي", so rows
                 ' stored either way are included.
-                adapter.SelectCommand.Parameters.AddWithValue("noepar2", cmb_noepar.Text.ToString.Replace("ی", "ي"))
+                adapter.SelectCommand.Parameters.AddWithValue("noepar2", cmb_noepar.Text.Replace("ی", "ي"))
             End If
             If cmb_daraje.Text <> "" Then adapter.SelectCommand.Parameters.AddWithValue("daraje", cmb_daraje.Text)
             Dim dt As New DataTable
@@ -60,7 +60,7 @@ Public Class frm_grouphesab
             ProgressBar1.Maximum = dt.Rows.Count
             Dim insert As String = "insert into hesabaza (code,name,sharh,bedehkar,bestankar,`user`,`time`,`date`) Values (?,?,?,?,?,?,?,?) "
             Dim cmd As New OleDbCommand(insert, connection)
-            Dim smsm As String
+            Dim mande As String
             For b As Integer = 0 To dt.Rows.Count - 1
                 ' The row count is passed rather than a percentage. This matches
                 ' ProgressBar1.Maximum, so with 250 rows the last report is 250.
@@ -78,7 +78,7 @@ Public Class frm_grouphesab
                 cmd.Parameters.AddWithValue("user", username)
                 cmd.Parameters.AddWithValue("time", timenow)
                 cmd.Parameters.AddWithValue("date", shamsidate)
-                smsm = ""
+                mande = ""
                 ' The connection is opened and closed for each member, so the three statements for
                 ' one member run together.
                 connection.Open()
@@ -92,9 +92,9 @@ Public Class frm_grouphesab
                 cmd.CommandText = "SELECT sum(bedehkar)-sum(bestankar) FROM hesabaza WHERE code like ?"
                 ' The row inserted just above guarantees at least one match, so the sum comes back
                 ' as a value rather than DBNull.
-                smsm = Val(cmd.ExecuteScalar().ToString)
+                mande = Val(cmd.ExecuteScalar().ToString)
                 cmd.Parameters.Clear()
-                cmd.Parameters.AddWithValue("bedehkar", Val(smsm))
+                cmd.Parameters.AddWithValue("bedehkar", Val(mande))
                 cmd.Parameters.AddWithValue("id", dt.Rows(b)("id").ToString)
                 cmd.CommandText = "UPDATE table1 SET bedehkar=? WHERE id like ?"
                 cmd.ExecuteScalar()
@@ -169,7 +169,7 @@ Public Class frm_grouphesab
 
     Private Sub cmb_raste_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_raste.GotFocus
         Try
-            Dim darjhelem As String = cmb_raste.Text
+            Dim raste As String = cmb_raste.Text
             Dim code As String = lab_isic.Text
             Dim connection As New OleDbConnection(oleconstring)
             Dim adapter As New OleDb.OleDbDataAdapter("SELECT raste,id FROM raste order by id DESC", connection)
@@ -184,7 +184,7 @@ Public Class frm_grouphesab
             cmb_raste.ValueMember = "id"
             ' Rebinding the DataSource changes the text, which clears lab_isic, so the text is
             ' restored first and then the code.
-            cmb_raste.Text = darjhelem
+            cmb_raste.Text = raste
             lab_isic.Text = code
         Catch ex As Exception
             System.Windows.Forms.MessageBox.Show(ex.Message, "خطا...!")

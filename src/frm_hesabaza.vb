@@ -23,21 +23,21 @@ Public Class frm_hesabaza
             If Val(cmb_count.Text) < 1 Then
                 cmb_count.Text = 50
             End If
-            Dim irow As Integer = Val(cmb_count.Text)
+            Dim topcount As Integer = Val(cmb_count.Text)
             Dim conn As New OleDb.OleDbConnection(oleconstring)
             ' code like '%' is a base condition that lets every optional filter start with " and
             ' ".
-            Dim command As New OleDb.OleDbDataAdapter("SELECT top " & irow & " date,code,name,sharh,bedehkar,bestankar,id FROM hesabaza" + " WHERE code like '%' " + tarik + bestankar + " order by id DESC", conn)
+            Dim adapter As New OleDb.OleDbDataAdapter("SELECT top " & topcount & " date,code,name,sharh,bedehkar,bestankar,id FROM hesabaza" + " WHERE code like '%' " + tarik + bestankar + " order by id DESC", conn)
             If tarik <> "" Then
                 ' OleDb binds ? by position and ignores the names, so the order of these two calls
                 ' decides which box fills each side of Between.
-                command.SelectCommand.Parameters.AddWithValue("@tarikh2", txt_tarikh2.Text)
-                command.SelectCommand.Parameters.AddWithValue("@tarikh1", txt_tarikh1.Text)
+                adapter.SelectCommand.Parameters.AddWithValue("@tarikh2", txt_tarikh2.Text)
+                adapter.SelectCommand.Parameters.AddWithValue("@tarikh1", txt_tarikh1.Text)
             End If
             Dim newtable As New DataTable
             newtable.Clear()
             newtable.Reset()
-            command.Fill(newtable)
+            adapter.Fill(newtable)
             list_ghesab.Items.Clear()
 
             ' With no rows, the old total stays shown and no export happens.
@@ -59,14 +59,13 @@ Public Class frm_hesabaza
 
             ' The same TOP query is repeated as a subquery so the total covers exactly the rows
             ' listed.
-            Dim command2 As New OleDb.OleDbCommand("SELECT SUM(innerTable.bestankar) FROM (SELECT TOP " & irow & " * FROM hesabaza" + " WHERE code like '%' " + tarik + bestankar + " order by id DESC) as innerTable", conn)
+            Dim sumcommand As New OleDb.OleDbCommand("SELECT SUM(innerTable.bestankar) FROM (SELECT TOP " & topcount & " * FROM hesabaza" + " WHERE code like '%' " + tarik + bestankar + " order by id DESC) as innerTable", conn)
             If tarik <> "" Then
-                command2.Parameters.AddWithValue("@tarikh2", txt_tarikh2.Text)
-                command2.Parameters.AddWithValue("@tarikh1", txt_tarikh1.Text)
+                sumcommand.Parameters.AddWithValue("@tarikh2", txt_tarikh2.Text)
+                sumcommand.Parameters.AddWithValue("@tarikh1", txt_tarikh1.Text)
             End If
             conn.Open()
-            command2.ExecuteScalar()
-            txt_bedehi.Text = Val(command2.ExecuteScalar.ToString)
+            txt_bedehi.Text = Val(sumcommand.ExecuteScalar.ToString)
 
             conn.Close()
 

@@ -194,328 +194,328 @@ Partial Public Class frm_new
         If IsFontInstalled("B Titr") Then
 
 
-            Dim f12 As New System.Drawing.Font("B Titr", 9, FontStyle.Bold)
+            Dim titrfont As New System.Drawing.Font("B Titr", 9, FontStyle.Bold)
 
             lab_vazyat.AutoSize = False
-            lab_vazyat.Font = f12
+            lab_vazyat.Font = titrfont
             lab_vazyat.Height = 24
 
             lab_engeza.AutoSize = False
-            lab_engeza.Font = f12
+            lab_engeza.Font = titrfont
             lab_engeza.Height = 24
 
             lab_bedehi.AutoSize = False
-            lab_bedehi.Font = f12
+            lab_bedehi.Font = titrfont
             lab_bedehi.Height = 24
 
             cmb_sex.AutoSize = False
-            cmb_sex.Font = f12
+            cmb_sex.Font = titrfont
             SetComboEditHeight(cmb_sex, 18)
 
             txt_codemeli.AutoSize = False
-            txt_codemeli.Font = f12
+            txt_codemeli.Font = titrfont
             txt_codemeli.Height = 24
 
             txt_nam.AutoSize = False
-            txt_nam.Font = f12
+            txt_nam.Font = titrfont
             txt_nam.Height = 24
 
             txt_namkha.AutoSize = False
-            txt_namkha.Font = f12
+            txt_namkha.Font = titrfont
             txt_namkha.Height = 24
 
             txt_namped.AutoSize = False
-            txt_namped.Font = f12
+            txt_namped.Font = titrfont
             txt_namped.Height = 24
 
 
             txt_tavalod.AutoSize = False
-            txt_tavalod.Font = f12
+            txt_tavalod.Font = titrfont
             txt_tavalod.Height = 24
 
 
             txt_shenas.AutoSize = False
-            txt_shenas.Font = f12
+            txt_shenas.Font = titrfont
             txt_shenas.Height = 24
 
             txt_se1.AutoSize = False
-            txt_se1.Font = f12
+            txt_se1.Font = titrfont
             txt_se1.Height = 24
 
             txt_se2.AutoSize = False
-            txt_se2.Font = f12
+            txt_se2.Font = titrfont
             txt_se2.Height = 24
 
             txt_se3.AutoSize = False
-            txt_se3.Font = f12
+            txt_se3.Font = titrfont
             SetComboEditHeight(txt_se3, 18)
 
             txt_sadere.AutoSize = False
-            txt_sadere.Font = f12
+            txt_sadere.Font = titrfont
             txt_sadere.Height = 24
 
             cmb_khedmat.AutoSize = False
-            cmb_khedmat.Font = f12
+            cmb_khedmat.Font = titrfont
             SetComboEditHeight(cmb_khedmat, 18)
 
             cmb_tahsil.AutoSize = False
-            cmb_tahsil.Font = f12
+            cmb_tahsil.Font = titrfont
             SetComboEditHeight(cmb_tahsil, 18)
 
             cmb_tahol.AutoSize = False
-            cmb_tahol.Font = f12
+            cmb_tahol.Font = titrfont
             SetComboEditHeight(cmb_tahol, 18)
 
             txt_ttahol.AutoSize = False
-            txt_ttahol.Font = f12
+            txt_ttahol.Font = titrfont
             txt_ttahol.Height = 24
 
             cmb_noebimeh.AutoSize = False
-            cmb_noebimeh.Font = f12
+            cmb_noebimeh.Font = titrfont
             SetComboEditHeight(cmb_noebimeh, 18)
 
 
             txt_codebime.AutoSize = False
-            txt_codebime.Font = f12
+            txt_codebime.Font = titrfont
             txt_codebime.Height = 24
             txt_telvahed.AutoSize = False
-            txt_telvahed.Font = f12
+            txt_telvahed.Font = titrfont
             txt_telvahed.Height = 24
 
             txt_telmanzel.AutoSize = False
-            txt_telmanzel.Font = f12
+            txt_telmanzel.Font = titrfont
             txt_telmanzel.Height = 24
 
             txt_mobil.AutoSize = False
-            txt_mobil.Font = f12
+            txt_mobil.Font = titrfont
             txt_mobil.Height = 24
 
             cmb_melk.AutoSize = False
-            cmb_melk.Font = f12
+            cmb_melk.Font = titrfont
             SetComboEditHeight(cmb_melk, 18)
 
             txt_advahed.AutoSize = False
-            txt_advahed.Font = f12
+            txt_advahed.Font = titrfont
 
 
             txt_pevahed.AutoSize = False
-            txt_pevahed.Font = f12
+            txt_pevahed.Font = titrfont
             txt_pevahed.Height = 24
 
             txt_sabti.AutoSize = False
-            txt_sabti.Font = f12
+            txt_sabti.Font = titrfont
             txt_sabti.Height = 24
 
             txt_namvahed.AutoSize = False
-            txt_namvahed.Font = f12
+            txt_namvahed.Font = titrfont
             txt_namvahed.Height = 24
 
             txt_codeposti.AutoSize = False
-            txt_codeposti.Font = f12
+            txt_codeposti.Font = titrfont
             txt_codeposti.Height = 24
 
             txt_shenasemahal.AutoSize = False
-            txt_shenasemahal.Font = f12
+            txt_shenasemahal.Font = titrfont
             txt_shenasemahal.Height = 24
 
             cmb_shahrdari.AutoSize = False
-            cmb_shahrdari.Font = f12
+            cmb_shahrdari.Font = titrfont
             SetComboEditHeight(cmb_shahrdari, 18)
 
             cmb_raste.AutoSize = False
-            cmb_raste.Font = f12
+            cmb_raste.Font = titrfont
             SetComboEditHeight(cmb_raste, 18)
 
             txt_metr.AutoSize = False
-            txt_metr.Font = f12
+            txt_metr.Font = titrfont
             txt_metr.Height = 24
 
             txt_anbar.AutoSize = False
-            txt_anbar.Font = f12
+            txt_anbar.Font = titrfont
             txt_anbar.Height = 24
 
             txt_sard.AutoSize = False
-            txt_sard.Font = f12
+            txt_sard.Font = titrfont
             txt_sard.Height = 24
 
             txt_shagelmard.AutoSize = False
-            txt_shagelmard.Font = f12
+            txt_shagelmard.Font = titrfont
             txt_shagelmard.Height = 24
 
             txt_shagelzan.AutoSize = False
-            txt_shagelzan.Font = f12
+            txt_shagelzan.Font = titrfont
             txt_shagelzan.Height = 24
 
             cmb_maskan.AutoSize = False
-            cmb_maskan.Font = f12
+            cmb_maskan.Font = titrfont
             SetComboEditHeight(cmb_maskan, 18)
 
 
             txt_admanzel.AutoSize = False
-            txt_admanzel.Font = f12
+            txt_admanzel.Font = titrfont
 
 
             txt_pemanzel.AutoSize = False
-            txt_pemanzel.Font = f12
+            txt_pemanzel.Font = titrfont
             txt_pemanzel.Height = 24
 
             cmb_shakhs.AutoSize = False
-            cmb_shakhs.Font = f12
+            cmb_shakhs.Font = titrfont
             SetComboEditHeight(cmb_shakhs, 18)
 
 
             cmb_noepar.AutoSize = False
-            cmb_noepar.Font = f12
+            cmb_noepar.Font = titrfont
             SetComboEditHeight(cmb_noepar, 18)
 
             cmb_daraje.AutoSize = False
-            cmb_daraje.Font = f12
+            cmb_daraje.Font = titrfont
             SetComboEditHeight(cmb_daraje, 18)
 
             cmb_etebar.AutoSize = False
-            cmb_etebar.Font = f12
+            cmb_etebar.Font = titrfont
             SetComboEditHeight(cmb_etebar, 18)
 
             cmb_tatil.AutoSize = False
-            cmb_tatil.Font = f12
+            cmb_tatil.Font = titrfont
             SetComboEditHeight(cmb_tatil, 18)
 
             cmb_vazyat.AutoSize = False
-            cmb_vazyat.Font = f12
+            cmb_vazyat.Font = titrfont
             SetComboEditHeight(cmb_vazyat, 18)
 
             txt_shenase.AutoSize = False
-            txt_shenase.Font = f12
+            txt_shenase.Font = titrfont
             txt_shenase.Height = 24
 
 
             txt_egdam.AutoSize = False
-            txt_egdam.Font = f12
+            txt_egdam.Font = titrfont
             txt_egdam.Height = 24
 
 
             txt_sodor.AutoSize = False
-            txt_sodor.Font = f12
+            txt_sodor.Font = titrfont
             txt_sodor.Height = 24
 
 
             txt_engeza.AutoSize = False
-            txt_engeza.Font = f12
+            txt_engeza.Font = titrfont
             txt_engeza.Height = 24
 
             txt_parvane.AutoSize = False
-            txt_parvane.Font = f12
+            txt_parvane.Font = titrfont
             txt_parvane.Height = 24
 
             txt_serial.AutoSize = False
-            txt_serial.Font = f12
+            txt_serial.Font = titrfont
             txt_serial.Height = 24
 
             cmb_gno.AutoSize = False
-            cmb_gno.Font = f12
+            cmb_gno.Font = titrfont
             SetComboEditHeight(cmb_gno, 18)
 
             txt_gserial.AutoSize = False
-            txt_gserial.Font = f12
+            txt_gserial.Font = titrfont
             txt_gserial.Height = 24
             cmb_gsadere.AutoSize = False
-            cmb_gsadere.Font = f12
+            cmb_gsadere.Font = titrfont
             SetComboEditHeight(cmb_gsadere, 18)
 
             txt_gdate.AutoSize = False
-            txt_gdate.Font = f12
+            txt_gdate.Font = titrfont
             txt_gdate.Height = 24
 
             cmb_getebar.AutoSize = False
-            cmb_getebar.Font = f12
+            cmb_getebar.Font = titrfont
             SetComboEditHeight(cmb_getebar, 18)
 
             cmb_khodro.AutoSize = False
-            cmb_khodro.Font = f12
+            cmb_khodro.Font = titrfont
             SetComboEditHeight(cmb_khodro, 18)
 
 
             txt_pe1.AutoSize = False
-            txt_pe1.Font = f12
+            txt_pe1.Font = titrfont
             txt_pe1.Height = 24
 
             cmb_pe2.AutoSize = False
-            cmb_pe2.Font = f12
+            cmb_pe2.Font = titrfont
             SetComboEditHeight(cmb_pe2, 18)
 
             txt_pekhodro.AutoSize = False
-            txt_pekhodro.Font = f12
+            txt_pekhodro.Font = titrfont
             txt_pekhodro.Height = 24
 
 
             txt_pe4.AutoSize = False
-            txt_pe4.Font = f12
+            txt_pe4.Font = titrfont
             txt_pe4.Height = 24
 
 
             txt_motor.AutoSize = False
-            txt_motor.Font = f12
+            txt_motor.Font = titrfont
             txt_motor.Height = 24
 
             txt_shasi.AutoSize = False
-            txt_shasi.Font = f12
+            txt_shasi.Font = titrfont
             txt_shasi.Height = 24
 
             txt_model.AutoSize = False
-            txt_model.Font = f12
+            txt_model.Font = titrfont
             txt_model.Height = 24
 
             txt_tip.AutoSize = False
-            txt_tip.Font = f12
+            txt_tip.Font = titrfont
             txt_tip.Height = 24
 
             txt_vin.AutoSize = False
-            txt_vin.Font = f12
+            txt_vin.Font = titrfont
             txt_vin.Height = 24
 
             txt_cartesokht.AutoSize = False
-            txt_cartesokht.Font = f12
+            txt_cartesokht.Font = titrfont
             txt_cartesokht.Height = 24
 
             txt_zarfiat.AutoSize = False
-            txt_zarfiat.Font = f12
+            txt_zarfiat.Font = titrfont
             txt_zarfiat.Height = 24
 
             txt_datebime.AutoSize = False
-            txt_datebime.Font = f12
+            txt_datebime.Font = titrfont
             txt_datebime.Height = 24
 
             txt_datefani.AutoSize = False
-            txt_datefani.Font = f12
+            txt_datefani.Font = titrfont
             txt_datefani.Height = 24
 
             cmb_nosokht.AutoSize = False
-            cmb_nosokht.Font = f12
+            cmb_nosokht.Font = titrfont
             SetComboEditHeight(cmb_nosokht, 18)
 
             cmb_noepelak.AutoSize = False
-            cmb_noepelak.Font = f12
+            cmb_noepelak.Font = titrfont
             SetComboEditHeight(cmb_noepelak, 18)
 
             txt_sharh.AutoSize = False
-            txt_sharh.Font = f12
+            txt_sharh.Font = titrfont
             SetComboEditHeight(txt_sharh, 18)
 
 
             txt_bedehkar.AutoSize = False
-            txt_bedehkar.Font = f12
+            txt_bedehkar.Font = titrfont
             txt_bedehkar.Height = 24
 
             txt_bestankar.AutoSize = False
-            txt_bestankar.Font = f12
+            txt_bestankar.Font = titrfont
             txt_bestankar.Height = 24
 
             txt_ghesabdate.AutoSize = False
-            txt_ghesabdate.Font = f12
+            txt_ghesabdate.Font = titrfont
             txt_ghesabdate.Height = 24
 
             txt_tozih.AutoSize = False
-            txt_tozih.Font = f12
+            txt_tozih.Font = titrfont
 
         End If
 

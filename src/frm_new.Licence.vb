@@ -114,7 +114,7 @@ Partial Public Class frm_new
                 ' be added in the same order as the two LIKE clauses. The second pattern swaps the
                 ' Persian forms of ی and ک for the Arabic ي and ك, so names stored with either set
                 ' of characters still match.
-                newdat.SelectCommand.Parameters.AddWithValue("@namvahed2", "%" & Me.txt_namvahed.Text.ToString.Replace("ی", "ي").Replace("ک", "ك") & "%")
+                newdat.SelectCommand.Parameters.AddWithValue("@namvahed2", "%" & Me.txt_namvahed.Text.Replace("ی", "ي").Replace("ک", "ك") & "%")
             End If
             Dim newtable As New DataTable
             newtable.Clear()
@@ -280,14 +280,14 @@ Partial Public Class frm_new
             Me.lab_vazyat.ForeColor = Color.Green
             Me.txt_sodor.Text = shamsidate()
 
-            Dim newdate As New PersianCalendar
+            Dim persianCal As New PersianCalendar
             Dim y, m, d As String
             ' Expiry is today's Persian year plus the years in cmb_etebar, with the current month
             ' and day kept. That text must be numeric or CDbl throws here. Example: year Y with 5
             ' selected gives Y+5, month 3 becomes "03" and day 7 becomes "07".
-            y = newdate.GetYear(Now) + CDbl(Me.cmb_etebar.Text)
-            m = newdate.GetMonth(Now)
-            d = newdate.GetDayOfMonth(Now)
+            y = persianCal.GetYear(Now) + CDbl(Me.cmb_etebar.Text)
+            m = persianCal.GetMonth(Now)
+            d = persianCal.GetDayOfMonth(Now)
             If m < 10 Then m = "0" & m
             If d < 10 Then d = "0" & d
             Me.txt_engeza.Text = y & "/" & m & "/" & d
@@ -328,18 +328,18 @@ Partial Public Class frm_new
             rais_nam = "رئیس اتحادیه"
         End If
 
-        Dim sex As String
+        Dim onvan As String
         ' Only the exact stored value for women selects the female title. Any other value,
         ' including empty, gets the male one.
         If dtable.Rows(0).Item("sex").ToString = "خانم" Then
-            sex = "خانم "
+            onvan = "خانم "
         Else
-            sex = "آقای "
+            onvan = "آقای "
         End If
 
         ' Parameter names here must match those declared in each rdlc. SetParameters fails if a
         ' name is not in the report.
-        Dim ReportParameter1 As New Microsoft.Reporting.WinForms.ReportParameter("nam", "صورتحساب " & sex & dtable.Rows(0).Item("nam").ToString & " " & dtable.Rows(0).Item("namkha").ToString)
+        Dim ReportParameter1 As New Microsoft.Reporting.WinForms.ReportParameter("nam", "صورتحساب " & onvan & dtable.Rows(0).Item("nam").ToString & " " & dtable.Rows(0).Item("namkha").ToString)
         Dim ReportParameter2 As New Microsoft.Reporting.WinForms.ReportParameter("etnam", etsarbarg)
         Dim ReportParameter3 As New Microsoft.Reporting.WinForms.ReportParameter("advahed", dtable.Rows(0).Item("advahed").ToString & " پلاک " & dtable.Rows(0).Item("pevahed").ToString)
         Dim ReportParameter4 As New Microsoft.Reporting.WinForms.ReportParameter("jam", "مبلغ قابل پرداخت : " & txt_bedehi.Text)
@@ -360,7 +360,7 @@ Partial Public Class frm_new
         frm_report.ReportViewer1.LocalReport.DataSources.Add(datasource_hesabaza)
         frm_report.ReportViewer1.RefreshReport()
         frm_report.ReportViewer1.SetDisplayMode(Microsoft.Reporting.WinForms.DisplayMode.PrintLayout)
-        frm_report.ReportViewer1.ZoomMode = 1
+        frm_report.ReportViewer1.ZoomMode = Microsoft.Reporting.WinForms.ZoomMode.PageWidth
         frm_report.Show(Me)
     End Sub
 

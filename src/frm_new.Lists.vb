@@ -59,11 +59,11 @@ Partial Public Class frm_new
             olecon.Dispose()
             oleadp.Dispose()
 
-            Dim semat() As String = New String(4) {}
-            semat(1) = "اصلی"
-            semat(2) = "شریک"
-            semat(3) = "مباشر"
-            semat(4) = "راننده"
+            Dim sematnames() As String = New String(4) {}
+            sematnames(1) = "اصلی"
+            sematnames(2) = "شریک"
+            sematnames(3) = "مباشر"
+            sematnames(4) = "راننده"
             list_shagelin.Items.Clear()
             Dim c As Integer
             For c = 0 To dtable_shagelin.Rows.Count - 1
@@ -74,7 +74,7 @@ Partial Public Class frm_new
                 ' Role codes 1 to 4 index the labels; a non-numeric code gives 0 and an empty
                 ' label. A code above 4 raises an error, caught below, which leaves the list
                 ' partly filled.
-                lst.SubItems.Add(semat(CInt(Val(dtable_shagelin.Rows(c)("semat").ToString()))) & "")
+                lst.SubItems.Add(sematnames(CInt(Val(dtable_shagelin.Rows(c)("semat").ToString()))) & "")
                 lst.SubItems.Add(dtable_shagelin.Rows(c)("nam") & " " & dtable_shagelin.Rows(c)("namkha") & "")
                 lst.SubItems.Add(dtable_shagelin.Rows(c)("namped") & "")
                 list_shagelin.Items.Add(lst)
@@ -186,10 +186,9 @@ Partial Public Class frm_new
         ' empty. A trailing line break adds an empty item.
         For Each textline As String In Me.txt_ghesab.Text.Split(Chr(13))
             Console.WriteLine(textline)
-            Dim a As String = textline
             Dim lst As New ListViewItem
             lst.Text = ""
-            For Each textline2 As String In a.Split(Chr(9))
+            For Each textline2 As String In textline.Split(Chr(9))
                 Console.WriteLine(textline2)
                 lst.SubItems.Add(textline2 & "")
             Next

@@ -3,9 +3,8 @@ Partial Public Class frm_new
     Inherits System.Windows.Forms.Form
 
     Private Sub txt_sodor_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        ' Chr(Keys.Delete) is character 46, the period, and Chr(Keys.Back) is backspace, so both
-        ' are accepted alongside the characters in keydate.
-        If InStr(keydate, e.KeyChar) > 0 Or e.KeyChar = Chr(Keys.Enter) Or e.KeyChar = Chr(Keys.Delete) Or e.KeyChar = Chr(Keys.Back) Then
+        ' The period and Chr(Keys.Back), backspace, are accepted alongside the characters in keydate.
+        If InStr(keydate, e.KeyChar) > 0 Or e.KeyChar = Chr(Keys.Enter) Or e.KeyChar = "."c Or e.KeyChar = Chr(Keys.Back) Then
             e.Handled = False
         Else
             e.Handled = True
@@ -13,7 +12,7 @@ Partial Public Class frm_new
     End Sub
 
     Private Sub txt_engeza_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If InStr(keydate, e.KeyChar) > 0 Or e.KeyChar = Chr(Keys.Enter) Or e.KeyChar = Chr(Keys.Delete) Or e.KeyChar = Chr(Keys.Back) Then
+        If InStr(keydate, e.KeyChar) > 0 Or e.KeyChar = Chr(Keys.Enter) Or e.KeyChar = "."c Or e.KeyChar = Chr(Keys.Back) Then
             e.Handled = False
         Else
             e.Handled = True
@@ -26,7 +25,7 @@ Partial Public Class frm_new
 
     Private Sub txt_serial_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_serial.KeyPress
         ' Only characters in keynum, plus Enter, backspace and the period, reach the box.
-        If InStr(keynum, e.KeyChar) > 0 Or e.KeyChar = Chr(Keys.Enter) Or e.KeyChar = Chr(Keys.Delete) Or e.KeyChar = Chr(Keys.Back) Then
+        If InStr(keynum, e.KeyChar) > 0 Or e.KeyChar = Chr(Keys.Enter) Or e.KeyChar = "."c Or e.KeyChar = Chr(Keys.Back) Then
             e.Handled = False
         Else
             e.Handled = True
@@ -34,9 +33,6 @@ Partial Public Class frm_new
     End Sub
 
     Private Sub cmd_Preview_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmd_Preview.Click
-        On Error GoTo L0
-L0:
-1:
     End Sub
 
     Private Sub PictureBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
@@ -93,7 +89,7 @@ L0:
     End Sub
 
     Private Sub txt_shenase_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_shenase.KeyPress
-        If InStr(keynum, e.KeyChar) > 0 Or e.KeyChar = Chr(Keys.Enter) Or e.KeyChar = Chr(Keys.Delete) Or e.KeyChar = Chr(Keys.Back) Then
+        If InStr(keynum, e.KeyChar) > 0 Or e.KeyChar = Chr(Keys.Enter) Or e.KeyChar = "."c Or e.KeyChar = Chr(Keys.Back) Then
             e.Handled = False
         Else
             e.Handled = True
@@ -105,7 +101,7 @@ L0:
     End Sub
 
     Private Sub txt_bedehkar_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_bedehkar.KeyPress
-        If InStr(keynum, e.KeyChar) > 0 Or e.KeyChar = Chr(Keys.Enter) Or e.KeyChar = Chr(Keys.Delete) Or e.KeyChar = Chr(Keys.Back) Then
+        If InStr(keynum, e.KeyChar) > 0 Or e.KeyChar = Chr(Keys.Enter) Or e.KeyChar = "."c Or e.KeyChar = Chr(Keys.Back) Then
             e.Handled = False
         Else
             e.Handled = True
@@ -117,7 +113,7 @@ L0:
     End Sub
 
     Private Sub txt_tavalod_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_tavalod.KeyPress
-        If InStr(keynum, e.KeyChar) > 0 Or e.KeyChar = Chr(Keys.Enter) Or e.KeyChar = Chr(Keys.Delete) Or e.KeyChar = Chr(Keys.Back) Then
+        If InStr(keynum, e.KeyChar) > 0 Or e.KeyChar = Chr(Keys.Enter) Or e.KeyChar = "."c Or e.KeyChar = Chr(Keys.Back) Then
             e.Handled = False
         Else
             e.Handled = True
@@ -134,7 +130,7 @@ L0:
     End Sub
 
     Private Sub txt_bestankar_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_bestankar.KeyPress
-        If InStr(keynum, e.KeyChar) > 0 Or e.KeyChar = Chr(Keys.Enter) Or e.KeyChar = Chr(Keys.Delete) Or e.KeyChar = Chr(Keys.Back) Then
+        If InStr(keynum, e.KeyChar) > 0 Or e.KeyChar = Chr(Keys.Enter) Or e.KeyChar = "."c Or e.KeyChar = Chr(Keys.Back) Then
             e.Handled = False
         Else
             e.Handled = True

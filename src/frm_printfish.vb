@@ -27,7 +27,7 @@ Public Class frm_printfish
     ''' <summary>
     ''' Runs a query on every keystroke in txt_id.
     ''' </summary>
-    Private Sub txt_parvande_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_id.TextChanged
+    Private Sub txt_id_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_id.TextChanged
         Try
             Dim oleconn As New OleDbConnection(oleconstring)
             Dim dtadapter As New OleDbDataAdapter("SELECT id,nam,namkha,codemeli,advahed,pevahed,telvahed,codeposti " & _

@@ -1,22 +1,22 @@
 Public Class frm_scan
     Private Sub btn_uploadpic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_uploadpic.Click
         Try
-            Dim m As String = "" 'ذخیره سازی آدرس
+            Dim savepath As String = "" 'ذخیره سازی آدرس
             Dim c As Integer 'شمارنده 
             For c = 1 To 20
                 ' Takes the first missing name from Mypic(1).jpg to Mypic(20).jpg. This relies on
-                ' lab_path ending in "\". If all 20 exist, m stays empty.
+                ' lab_path ending in "\". If all 20 exist, savepath stays empty.
                 If Not System.IO.File.Exists(lab_path.Text & "Mypic(" & c & ").jpg") Then
-                    m = lab_path.Text & "Mypic(" & c & ").jpg"
+                    savepath = lab_path.Text & "Mypic(" & c & ").jpg"
                     Exit For
                 End If
             Next
-            If m = "" Then
+            If savepath = "" Then
                 MsgBox("در محل ذخیره انتخاب شده فایلهای قبلی را حذف کنید", MsgBoxStyle.Exclamation, "")
             Else
                 If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                    ResizePhoto(OpenFileDialog1.FileName, m, TBar_Resolution.Value, TBar_Quality.Value)
-                    Dim FS As New System.IO.FileStream(m, IO.FileMode.Open)
+                    ResizePhoto(OpenFileDialog1.FileName, savepath, TBar_Resolution.Value, TBar_Quality.Value)
+                    Dim FS As New System.IO.FileStream(savepath, IO.FileMode.Open)
                     PictureBox1.BackgroundImage = New Bitmap(Image.FromStream(FS))
                     FS.Close()
                 End If
@@ -88,20 +88,20 @@ Public Class frm_scan
     End Sub
     Private Sub btn_scanpic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_scanpic.Click
         Try
-            Dim m As String = "" 'ذخیره سازی آدرس
+            Dim savepath As String = "" 'ذخیره سازی آدرس
             Dim c As Integer 'شمارنده 
             For c = 1 To 20
                 If Not System.IO.File.Exists(lab_path.Text & "Mypic(" & c & ").jpg") Then
-                    m = lab_path.Text & "Mypic(" & c & ").jpg"
+                    savepath = lab_path.Text & "Mypic(" & c & ").jpg"
                     Exit For
                 End If
             Next
-            If m = "" Then
+            If savepath = "" Then
                 MsgBox("در محل ذخیره انتخاب شده فایلهای قبلی را حذف کنید", MsgBoxStyle.Exclamation, "")
                 Exit Sub
             End If
-            scan(m, TBar_Resolution.Value, TBar_Quality.Value)
-            Dim FS As New System.IO.FileStream(m, IO.FileMode.Open)
+            scan(savepath, TBar_Resolution.Value, TBar_Quality.Value)
+            Dim FS As New System.IO.FileStream(savepath, IO.FileMode.Open)
             PictureBox1.BackgroundImage = New Bitmap(Image.FromStream(FS))
             FS.Close()
         Catch ex As Exception

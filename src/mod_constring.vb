@@ -9,7 +9,7 @@ Module mod_constring
     Public expdate As String
     Public cpuid As String
     Public appname As String = System.IO.Path.GetFileNameWithoutExtension(Reflection.Assembly.GetExecutingAssembly().Location)
-    Public apppath As String = Application.StartupPath.ToString + "\"
+    Public apppath As String = Application.StartupPath + "\"
     Public msgurl As String
     Public webTime As DateTime
     Public login As String
@@ -45,18 +45,14 @@ Module mod_constring
     End Function
     Public Function timenow() As String
         Dim d As Date = Now.AddSeconds(difTime)
-        Dim a, b, c As String
-        a = d.Hour
-        b = d.Minute
-        c = d.Second
-        If a < 10 Then a = 0 & a
-        If b < 10 Then b = 0 & b
-        If c < 10 Then c = 0 & c
-        Dim s As String
-        s = a & ":" & b & ":" & c
-        ' Only this formatted value is returned.
-        s = Format(TimeSerial(a, b, c), "HH:mm:ss")
-        Return s
+        Dim hours, minutes, seconds As String
+        hours = d.Hour
+        minutes = d.Minute
+        seconds = d.Second
+        If hours < 10 Then hours = 0 & hours
+        If minutes < 10 Then minutes = 0 & minutes
+        If seconds < 10 Then seconds = 0 & seconds
+        Return Format(TimeSerial(hours, minutes, seconds), "HH:mm:ss")
     End Function
     Function updates() As String
         Dim y, m, d, h, mi, s As String
@@ -80,9 +76,9 @@ Module mod_constring
         ' Fewer than three parts, a non-numeric part or an impossible day or month jumps to L0,
         ' and the function then returns its default of False.
         On Error GoTo L0
-        Dim PrC As New System.Globalization.PersianCalendar
+        Dim persianCal As New System.Globalization.PersianCalendar
         Dim sAll() As String = Split(shDate, "/")
-        Return (IsDate(PrC.ToDateTime(CInt(sAll(0)), CInt(sAll(1)), CInt(sAll(2)), 0, 0, 0, 0)))
+        Return (IsDate(persianCal.ToDateTime(CInt(sAll(0)), CInt(sAll(1)), CInt(sAll(2)), 0, 0, 0, 0)))
 L0:
     End Function
     Public Function codemelli(Melli_Code As String) As Boolean
@@ -148,9 +144,9 @@ L0:
     Public Function ShamsiDateDiff(Date1 As String, Date2 As String, Optional ByVal Seperator As String = "/") As Integer
         Dim D1() As String = Date1.Split(Seperator)
         Dim D2() As String = Date2.Split(Seperator)
-        Dim loc As System.Globalization.PersianCalendar = New System.Globalization.PersianCalendar()
-        Dim d1miladi As DateTime = loc.ToDateTime(D1(0), D1(1), D1(2), 0, 0, 0, 0)
-        Dim d2miladi As DateTime = loc.ToDateTime(D2(0), _
+        Dim persianCal As System.Globalization.PersianCalendar = New System.Globalization.PersianCalendar()
+        Dim d1miladi As DateTime = persianCal.ToDateTime(D1(0), D1(1), D1(2), 0, 0, 0, 0)
+        Dim d2miladi As DateTime = persianCal.ToDateTime(D2(0), _
         D2(1), D2(2), _
         0, 0, 0, 0)
         ' Result is Date2 minus Date1 in whole days, negative when Date2 is earlier. Day 5 to day

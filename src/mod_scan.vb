@@ -3,8 +3,8 @@ Module mod_scan
     ''' <summary>
     ''' Lets the user pick the TWAIN source that later scans use.
     ''' </summary>
-    Public Sub selectscaner(ByVal hwnd As String)
-        TWAIN_SelectImageSource(CInt(hwnd))
+    Public Sub selectscaner(ByVal hwnd As Integer)
+        TWAIN_SelectImageSource(hwnd)
     End Sub
 
     ''' <summary>

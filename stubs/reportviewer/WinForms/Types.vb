@@ -13,7 +13,6 @@ Namespace Microsoft.Reporting.WinForms
         PrintLayout = 1
     End Enum
 
-    ' The program assigns both ZoomMode.PageWidth and the integer 1; 1 is PageWidth here.
     Public Enum ZoomMode
         FullPage = 0
         PageWidth = 1
