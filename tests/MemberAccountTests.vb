@@ -19,7 +19,7 @@ Public Class MemberAccountTests
     End Sub
 
     ' Double-clicks the account row with that description.
-    Private Shared Sub Pick(ByVal f As frm_new, ByVal sharh As String)
+    Private Shared Sub DoubleClickEntry(ByVal f As frm_new, ByVal sharh As String)
         For Each i As ListViewItem In f.list_ghesab.Items
             i.Selected = (i.SubItems(2).Text = sharh)
         Next
@@ -73,13 +73,13 @@ Public Class MemberAccountTests
                    Entry(f, "واریز فیش", "", "200")
                    Assert.Equal({"300", "300", "300"}, {f.txt_bedehi.Text, f.lab_bedehi.Text, Stored(6002)})
                    Assert.Equal({"حق عضویت", "واریز فیش"}, MenuWindows.Column(f.list_ghesab, 2).OrderBy(Function(s) s).ToArray())
-                   Pick(f, "حق عضویت")
+                   DoubleClickEntry(f, "حق عضویت")
                    Assert.Equal({Shamsi(), "500", ""}, {f.txt_ghesabdate.Text, f.txt_bedehkar.Text, f.txt_bestankar.Text})
                    f.txt_bedehkar.Text = "800"
                    f.btn_ins.PerformClick()
                    Assert.Equal({"600", "600"}, {f.txt_bedehi.Text, Stored(6002)})
                    Assert.Equal(2, f.list_ghesab.Items.Count)
-                   Pick(f, "واریز فیش")
+                   DoubleClickEntry(f, "واریز فیش")
                    f.btn_del.PerformClick()
                    Assert.Equal({"800", "800", "800"}, {f.txt_bedehi.Text, f.lab_bedehi.Text, Stored(6002)})
                    Assert.Equal({"800"}, MenuWindows.Column(f.list_ghesab, 3))
@@ -106,7 +106,7 @@ Public Class MemberAccountTests
                    Entry(f, "ورودیه", "100", "")
                    Ui.Messages.Clear()
                    f.btn_del.PerformClick()
-                   Pick(f, "ورودیه")
+                   DoubleClickEntry(f, "ورودیه")
                    Ui.Answers.Enqueue(DialogResult.No)
                    f.btn_del.PerformClick()
                    Assert.Equal({"آیا برای حذف این اطلاعات مطمئن هستید؟"}, Ui.Messages.ToArray())
@@ -143,12 +143,12 @@ Public Class MemberAccountTests
                    Ui.Messages.Clear()
                    Dim f = OpenFile(6004)
                    Assert.Equal({"75", "75"}, {f.txt_bedehi.Text, f.lab_bedehi.Text})
-                   Pick(f, "حق عضویت سالانه")
+                   DoubleClickEntry(f, "حق عضویت سالانه")
                    f.txt_bestankar.Text = "400"
                    f.btn_ins.PerformClick()
                    Assert.Equal({"-400", "-400"}, {f.txt_bedehi.Text, Stored(6004)})
                    Assert.Equal({"1401/03/01"}, MenuWindows.Column(f.list_ghesab, 1))
-                   Pick(f, "حق عضویت سالانه")
+                   DoubleClickEntry(f, "حق عضویت سالانه")
                    f.btn_del.PerformClick()
                    Assert.Equal({"0", "0"}, {f.txt_bedehi.Text, Stored(6004)})
                    Assert.Empty(f.list_ghesab.Items)

@@ -22,7 +22,7 @@ Namespace Global.System.Data.OleDb
     Public Alter As Boolean         ' ALTER COLUMN: c must be there
     Public Rebuild As String        ' ALTER COLUMN, or ADD COLUMN ... COUNTER: c's new definition (SQLite can do neither in place)
 
-    Private Const OIC As StringComparison = StringComparison.OrdinalIgnoreCase
+    Private Const IgnoreCase As StringComparison = StringComparison.OrdinalIgnoreCase
     Private Const NameRx As String = "\[[^\]]+\]|`[^`]+`|""[^""]+""|[\w.]+"
     Private Shared ReadOnly NotFunc As String() = {"AND", "OR", "NOT", "WHERE", "ON", "HAVING", "SELECT", "WHEN", "THEN", "ELSE", "BY", "IN", "IS", "LIKE", "BETWEEN", "SET", "VALUES", "AS"}
 
@@ -40,7 +40,7 @@ Namespace Global.System.Data.OleDb
         ElseIf t = "?" OrElse (t.StartsWith("@") AndAlso Not t.StartsWith("@@")) Then
           tk(i) = "@p" & r.ParamCount
           r.ParamCount += 1
-        ElseIf String.Equals(t, "@@IDENTITY", OIC) Then
+        ElseIf String.Equals(t, "@@IDENTITY", IgnoreCase) Then
           tk(i) = "last_insert_rowid()"
         End If
       Next
@@ -129,7 +129,7 @@ Namespace Global.System.Data.OleDb
       Dim m As Match = Regex.Match(create, "^CREATE\s+TABLE\s+(" & NameRx & ")\s*\((.*)\)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
       Dim defs As List(Of String) = SplitTop(m.Groups(2).Value)
       If Alter Then
-        defs(defs.FindIndex(Function(d) String.Equals(ColumnName(d), AddColumn, OIC))) = Rebuild
+        defs(defs.FindIndex(Function(d) String.Equals(ColumnName(d), AddColumn, IgnoreCase))) = Rebuild
       Else
         defs.Add(Rebuild)
       End If
@@ -223,7 +223,7 @@ Namespace Global.System.Data.OleDb
     End Function
 
     Private Shared Function Kw(t As String, w As String) As Boolean
-      Return String.Equals(t, w, OIC)
+      Return String.Equals(t, w, IgnoreCase)
     End Function
 
     Private Shared Function IsName(t As String) As Boolean
@@ -243,7 +243,7 @@ Namespace Global.System.Data.OleDb
     End Function
 
     ' Index of the matching bracket, walking forward from "(" (dir 1) or back from ")" (dir -1).
-    Private Shared Function Match(tk As List(Of String), i As Integer, dir As Integer) As Integer
+    Private Shared Function MatchingBracket(tk As List(Of String), i As Integer, dir As Integer) As Integer
       Dim d As Integer = 0
       While i >= 0 AndAlso i < tk.Count
         If tk(i) = "(" Then d += dir
@@ -260,7 +260,7 @@ Namespace Global.System.Data.OleDb
     Private Shared Function OperandStart(tk As List(Of String), i As Integer) As Integer
       Do
         If tk(i) = ")" Then
-          i = Match(tk, i, -1)
+          i = MatchingBracket(tk, i, -1)
           Dim p As Integer = PrevTok(tk, i)
           If p >= 0 AndAlso IsName(tk(p)) Then i = p
         Else
@@ -284,9 +284,9 @@ Namespace Global.System.Data.OleDb
         If (tk(i) = "-" OrElse tk(i) = "+") AndAlso NextTok(tk, i) >= 0 Then i = NextTok(tk, i)
         Dim n As Integer = NextTok(tk, i)
         If tk(i) = "(" Then
-          i = Match(tk, i, 1)
+          i = MatchingBracket(tk, i, 1)
         ElseIf n >= 0 AndAlso tk(n) = "(" AndAlso IsName(tk(i)) Then
-          i = Match(tk, n, 1)
+          i = MatchingBracket(tk, n, 1)
         Else
           While n >= 0 AndAlso tk(n) = "." AndAlso NextTok(tk, n) >= 0
             i = NextTok(tk, n) : n = NextTok(tk, i)

@@ -290,16 +290,16 @@ Namespace Global.System.Data.OleDb
       If _conn.State <> ConnectionState.Open Then Throw New InvalidOperationException(what & " requires an open and available Connection. The connection's current state is Closed.")
       t = JetSql.Translate(CommandText)
       If t.AddTable IsNot Nothing Then
-        Dim has As Long, found As Long
+        Dim columnCount As Long, found As Long
         Using k As SqliteCommand = _conn.Sqlite.CreateCommand()
           k.CommandText = "SELECT count(*), count(CASE WHEN name = @c COLLATE NOCASE THEN 1 END) FROM pragma_table_info(@t)"
           k.Parameters.AddWithValue("@c", t.AddColumn)
           k.Parameters.AddWithValue("@t", t.AddTable)
           Using r As SqliteDataReader = k.ExecuteReader()
-            r.Read() : has = r.GetInt64(0) : found = r.GetInt64(1)
+            r.Read() : columnCount = r.GetInt64(0) : found = r.GetInt64(1)
           End Using
         End Using
-        If has = 0 Then Throw New OleDbException("The Microsoft Jet database engine cannot find the input table or query '" & t.AddTable & "'.")
+        If columnCount = 0 Then Throw New OleDbException("The Microsoft Jet database engine cannot find the input table or query '" & t.AddTable & "'.")
         If found > 0 AndAlso Not t.Alter Then Throw New OleDbException("Field '" & t.AddColumn & "' already exists in table '" & t.AddTable & "'.")
         If found = 0 AndAlso t.Alter Then Throw New OleDbException("Item not found in this collection.")
       End If
