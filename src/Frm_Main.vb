@@ -181,7 +181,6 @@ Public Class Frm_Main
                 MsgBox("لطفا ابتدا آدرس پایگاه داده را از بخش اطلاعات پایه وارد نمایید", MsgBoxStyle.Critical, "")
                 Exit Sub
             End If
-            Dim oleconn As New OleDbConnection(oleconstring)
             Dim dt1 As New DataTable
             Dim da As New OleDbDataAdapter("select id from idandi", oleconstring)
             dt1.Reset()

@@ -9,19 +9,19 @@ Partial Public Class Frm_find
         ' Ctrl+Enter is tested first because plain Enter would also match it and open the form
         ' instead of toggling the mark.
         If e.Control = True And e.KeyCode = Keys.Enter Then
-            Dim mark As String = ""
+            Dim newmark As String = ""
             ' Column 1 holds the mark. "*" becomes empty, and any other text becomes "*".
             If ListView1.SelectedItems.Item(0).SubItems(1).Text = "*" Then
-                mark = ""
+                newmark = ""
             Else
-                mark = "*"
+                newmark = "*"
             End If
             Try
                 Dim conn As New OleDb.OleDbConnection(oleconstring) ' mohem! 
                 ' OleDb binds "?" parameters by position, not by name, so the mark value must be
                 ' added before the id.
                 Dim sql As New OleDb.OleDbCommand("UPDATE table1 SET mark=? WHERE id like ?", conn)
-                sql.Parameters.AddWithValue("?", mark)
+                sql.Parameters.AddWithValue("?", newmark)
                 ' The id is sent as the first column's text, and LIKE compares it against id.
                 sql.Parameters.AddWithValue("?", ListView1.SelectedItems(0).Text)
                 conn.Open()
@@ -31,7 +31,7 @@ Partial Public Class Frm_find
                 sql.Dispose()
                 ' The list cell changes only after the update runs; if it throws, the cell keeps
                 ' its old mark.
-                ListView1.SelectedItems.Item(0).SubItems(1).Text = mark
+                ListView1.SelectedItems.Item(0).SubItems(1).Text = newmark
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "خطا...!")
             End Try

@@ -428,7 +428,6 @@ Partial Public Class frm_new
     Private Sub txt_namkha_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_namkha.LostFocus
         Dim search1 As String = ""
         Dim search2 As String = ""
-        Dim search3 As String = ""
         ' With both names empty there is nothing to compare, so no query runs.
         If Len(Me.txt_nam.Text) + Len(Me.txt_namkha.Text) = 0 Then
             Exit Sub

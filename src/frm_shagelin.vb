@@ -286,8 +286,8 @@ Public Class frm_shagelin
             ' boxes, so changes that have not been saved do not show in it.
             Call open()
 
-            Dim frm_andikator As New frm_andikator
-            frm_andikator.parvande = id
+            Dim frm As New frm_andikator
+            frm.parvande = id
             Dim azian As String
             ' The honorific depends on the stored sex text matching the second cmb_sex item
             ' exactly.
@@ -303,69 +303,69 @@ Public Class frm_shagelin
             oleconn.Open()
 
             ' The next letter number is the stored value plus 1. Nothing is written back here.
-            frm_andikator.txt_shomare.Text = olecmd.ExecuteScalar + 1
-            frm_andikator.lab_id.Text = frm_andikator.txt_shomare.Text
+            frm.txt_shomare.Text = olecmd.ExecuteScalar + 1
+            frm.lab_id.Text = frm.txt_shomare.Text
             oleconn.Close()
-            frm_andikator.lab_date.Text = shamsidate()
-            frm_andikator.txt_tarikh.Text = shamsidate()
-            frm_andikator.txt_saheb.Text = ""
-            frm_andikator.txt_mozo.Text = ""
-            frm_andikator.txt_matn.Text = ""
+            frm.lab_date.Text = shamsidate()
+            frm.txt_tarikh.Text = shamsidate()
+            frm.txt_saheb.Text = ""
+            frm.txt_mozo.Text = ""
+            frm.txt_matn.Text = ""
             ' Each letter type sets the recipient, subject, body and Word template. The index
             ' follows the item order of cmb_noename. If nothing is selected (-1), all three text
             ' fields stay empty.
             If cmb_noename.SelectedIndex = 0 Then
-                frm_andikator.txt_saheb.Text = "دایره تشخیص هویت اداره آگاهی"
-                frm_andikator.txt_mozo.Text = "اخذ گواهی عدم سوء پیشینه کیفری"
-                frm_andikator.txt_matn.Text = "احتراما بدینوسیله " & azian & dtable.Rows(0)("nam") & " " & dtable.Rows(0)("namkha") & " به کد ملی " & dtable.Rows(0)("codemeli") & "به همراه مدارک پیوستی جهت اخذ گواهی عدم سوء پیشینه کیفری به حضور معرفی می گردند. "
-                frm_andikator.template = "a5.doc"
-                frm_andikator.picname = dtable.Rows(0)("codemeli").ToString
+                frm.txt_saheb.Text = "دایره تشخیص هویت اداره آگاهی"
+                frm.txt_mozo.Text = "اخذ گواهی عدم سوء پیشینه کیفری"
+                frm.txt_matn.Text = "احتراما بدینوسیله " & azian & dtable.Rows(0)("nam") & " " & dtable.Rows(0)("namkha") & " به کد ملی " & dtable.Rows(0)("codemeli") & "به همراه مدارک پیوستی جهت اخذ گواهی عدم سوء پیشینه کیفری به حضور معرفی می گردند. "
+                frm.template = "a5.doc"
+                frm.picname = dtable.Rows(0)("codemeli").ToString
             End If
             If cmb_noename.SelectedIndex = 1 Then
 
-                frm_andikator.txt_saheb.Text = "بهداری نیروی انتظامی کلینیک کوثر"
-                frm_andikator.txt_mozo.Text = "انجام آزمایش تست مرفین"
+                frm.txt_saheb.Text = "بهداری نیروی انتظامی کلینیک کوثر"
+                frm.txt_mozo.Text = "انجام آزمایش تست مرفین"
 
-                frm_andikator.txt_matn.Text = "احتراما بدینوسیله " & azian & dtable.Rows(0)("nam") & " " & dtable.Rows(0)("namkha") & " به کد ملی " & dtable.Rows(0)("codemeli") & "جهت انجام آزمایش تست مرفین به حضور معرفی می گردند لذا خواهشمند است نسبت به ارسال نتیجه آزمایش تست مرفین  نامبرده به این اتحادیه اقدامات لازم را معمول فرمائید."
-                frm_andikator.template = "a5.doc"
-                frm_andikator.picname = dtable.Rows(0)("codemeli").ToString
+                frm.txt_matn.Text = "احتراما بدینوسیله " & azian & dtable.Rows(0)("nam") & " " & dtable.Rows(0)("namkha") & " به کد ملی " & dtable.Rows(0)("codemeli") & "جهت انجام آزمایش تست مرفین به حضور معرفی می گردند لذا خواهشمند است نسبت به ارسال نتیجه آزمایش تست مرفین  نامبرده به این اتحادیه اقدامات لازم را معمول فرمائید."
+                frm.template = "a5.doc"
+                frm.picname = dtable.Rows(0)("codemeli").ToString
 
             End If
             If cmb_noename.SelectedIndex = 2 Then
 
-                frm_andikator.txt_saheb.Text = "اداره نظارت بر اماکن عمومی استان"
-                frm_andikator.txt_mozo.Text = "معرفی به پلیس نظارت بر اماکن عمومی"
-                frm_andikator.txt_matn.Text = "معرفی " & azian & dtable.Rows(0)("nam") & " " & dtable.Rows(0)("namkha") & " به اداره نظارت بر اماکن عمومی"
-                frm_andikator.template = "moarefi.doc"
-                frm_andikator.picname = dtable.Rows(0)("codemeli").ToString
+                frm.txt_saheb.Text = "اداره نظارت بر اماکن عمومی استان"
+                frm.txt_mozo.Text = "معرفی به پلیس نظارت بر اماکن عمومی"
+                frm.txt_matn.Text = "معرفی " & azian & dtable.Rows(0)("nam") & " " & dtable.Rows(0)("namkha") & " به اداره نظارت بر اماکن عمومی"
+                frm.template = "moarefi.doc"
+                frm.picname = dtable.Rows(0)("codemeli").ToString
 
             End If
             If cmb_noename.SelectedIndex = 3 Then
 
-                frm_andikator.txt_saheb.Text = "اداره نظارت بر اماکن عمومی استان"
-                frm_andikator.txt_mozo.Text = "تعهد"
+                frm.txt_saheb.Text = "اداره نظارت بر اماکن عمومی استان"
+                frm.txt_mozo.Text = "تعهد"
 
-                frm_andikator.txt_matn.Text = "تعهد " & azian & dtable.Rows(0)("nam") & " " & dtable.Rows(0)("namkha")
-                frm_andikator.template = "tahod.doc"
-                frm_andikator.picname = dtable.Rows(0)("codemeli").ToString
+                frm.txt_matn.Text = "تعهد " & azian & dtable.Rows(0)("nam") & " " & dtable.Rows(0)("namkha")
+                frm.template = "tahod.doc"
+                frm.picname = dtable.Rows(0)("codemeli").ToString
 
             End If
             If cmb_noename.SelectedIndex = 4 Then
-                frm_andikator.txt_saheb.Text = "اداره کل آموزش فنی و حرفه ای  استان"
-                frm_andikator.txt_mozo.Text = "معرفی به آزمون"
+                frm.txt_saheb.Text = "اداره کل آموزش فنی و حرفه ای  استان"
+                frm.txt_mozo.Text = "معرفی به آزمون"
 
                 ' Rows(1) is the table1 row loaded by open(). If the record had no table1 row,
                 ' this throws and the Catch below shows the error.
-                frm_andikator.txt_matn.Text = "احتراما بدینوسیله " & azian & dtable.Rows(0)("nam") & " " & dtable.Rows(0)("namkha") & " به کد ملی " & dtable.Rows(0)("codemeli") & " جهت آزمون در رسته " & dtable.Rows(1)("raste") & " به حضور معرفی می گردند لذا خواهشمند است نسبت به ارسال نتیجه آزمون فنی نامبرده به این اتحادیه اقدامات لازم را معمول فرمائید."
+                frm.txt_matn.Text = "احتراما بدینوسیله " & azian & dtable.Rows(0)("nam") & " " & dtable.Rows(0)("namkha") & " به کد ملی " & dtable.Rows(0)("codemeli") & " جهت آزمون در رسته " & dtable.Rows(1)("raste") & " به حضور معرفی می گردند لذا خواهشمند است نسبت به ارسال نتیجه آزمون فنی نامبرده به این اتحادیه اقدامات لازم را معمول فرمائید."
 
-                frm_andikator.template = "a5.doc"
-                frm_andikator.picname = dtable.Rows(0)("codemeli").ToString
+                frm.template = "a5.doc"
+                frm.picname = dtable.Rows(0)("codemeli").ToString
             End If
 
-            frm_andikator.txt_parvande.Text = id
+            frm.txt_parvande.Text = id
 
-            frm_andikator.cmb_noename.SelectedIndex = 0
-            frm_andikator.ShowDialog(Me)
+            frm.cmb_noename.SelectedIndex = 0
+            frm.ShowDialog(Me)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "خطا...!")
         End Try

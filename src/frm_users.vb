@@ -175,9 +175,6 @@ Public Class frm_users
         mycom.Parameters.AddWithValue("@etcode", etcode & "")
         Dim myad As New SqlDataAdapter(mycom)
         Dim mydt As New DataTable
-        Dim thycon As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & OpenFileDialog1.FileName & ";Persist Security Info=False;Jet OLEDB:Database Password=YOUR_DB_PASSWORD")
-        Dim thycom As New OleDbCommand("select id,update main", thycon)
-        Dim myadoledb As New OleDbDataAdapter(thycom)
         mydt.Clear()
         myad.Fill(mydt)
         ' If no loaded row has id 1000000004, rows is empty and no box shows.
