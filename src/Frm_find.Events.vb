@@ -2,7 +2,7 @@ Imports Microsoft.Reporting.WinForms
 Partial Public Class Frm_find
     Inherits System.Windows.Forms.Form
 
-#Region "sms"
+#Region "excel"
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim con As New OleDb.OleDbConnection
